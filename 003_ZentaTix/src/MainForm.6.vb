@@ -2,13 +2,6 @@ Imports System.IO.Ports.SerialPort
 Imports System.Threading
 Imports System.Runtime.InteropServices
 
-Module Module1
-    ''' <summary>
-    ''' GetTickCount returns milliseconds since system start as a signed Integer, so it turns
-    ''' negative after about 24.9 days of uptime.
-    ''' </summary>
-    Public Declare Function GetTickCount Lib "kernel32" () As Integer
-End Module
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
