@@ -1,0 +1,16 @@
+#!/bin/bash
+# The README's test command: builds the programs, the stand-ins and the tests, starts the stand-ins,
+# and runs the tests with Mono under Xvfb. Ends with a line "N passed, N failed".
+set -eo pipefail
+cd "$(dirname "$0")/.."
+dotnet build tests/Tests.vbproj -nologo -v q
+bash stubs/serial-device.sh
+packages="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"
+status=0
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1400x1000x24" env LD_PRELOAD="$PWD/stubs/ptyshim/bin/ptyshim.so" \
+    mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/Tests.exe \
+    -noshadow -xml tests/bin/results.xml || status=$?
+passed=$(grep -o 'passed="[0-9]*"' tests/bin/results.xml | head -1 | tr -dc 0-9)
+failed=$(grep -o 'failed="[0-9]*"' tests/bin/results.xml | head -1 | tr -dc 0-9)
+echo "${passed:-0} passed, ${failed:-0} failed"
+exit $status
