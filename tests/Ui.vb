@@ -91,6 +91,12 @@ Public Module Ui
         Return Text(form, name)
     End Function
 
+    ' Runs a form in a process of its own (see Program.vb), for a program's exit, which ends the process.
+    Public Function RunInOwnProcess(ParamArray args As String()) As Process
+        Dim info As New ProcessStartInfo("mono", Assembly.GetExecutingAssembly().Location & " " & String.Join(" ", args.Select(Function(a) """" & a & """"))) With {.UseShellExecute = False}
+        Return Process.Start(info)
+    End Function
+
     ' Disposes the form without closing it: closing runs the program's exit, which ends the process.
     Public Sub Dispose(form As Form)
         Run(Sub() form.Dispose())

@@ -3,7 +3,7 @@
 # and runs the tests with Mono under Xvfb. Ends with a line "N passed, N failed".
 set -eo pipefail
 cd "$(dirname "$0")/.."
-dotnet build tests/Tests.vbproj -nologo -v q
+dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
 bash stubs/serial-device.sh
 packages="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"
 status=0
