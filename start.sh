@@ -1,11 +1,12 @@
 #!/bin/bash
 # Starts one program as a user runs it, with the stand-ins it needs (see README.md):
-#   bash start.sh ZentaTix
+#   bash start.sh ZentaTix|AgingForm
 set -e
 cd "$(dirname "$0")"
 case "$1" in
     ZentaTix) project=003_ZentaTix/src/ZentaTix.vbproj ;;
-    *) echo "usage: bash start.sh ZentaTix"; exit 2 ;;
+    AgingForm) project=003_ZentaTix/AgingForm/AgingForm.vbproj ;;
+    *) echo "usage: bash start.sh ZentaTix|AgingForm"; exit 2 ;;
 esac
 dotnet build "$project" -nologo -v q
 bash stubs/serial-device.sh

@@ -82,6 +82,7 @@ Module DeviceSim
         Dim command As String = If(space < 0, body, body.Substring(0, space))
         Dim value As String = If(space < 0, "", body.Substring(space + 1))
         Dim reply As String = If(command.StartsWith("sb"), DeviceCommand(command.Substring(2), value), JigCommand(command, value))
+        If reply Is Nothing Then Exit Sub
         If reply.EndsWith(" fail") Then errCount += 1
         Send("[" & reply & "]", crlf)
     End Sub
