@@ -148,6 +148,34 @@ ErrorHandler:
     End Function
 
 
+    ''' <summary>
+    ''' Reads the instrument's error queue until it answers 0 (no error); Val takes the leading
+    ''' number, so "-113,..." reads as -113. Errors found are shown, the last one read last.
+    ''' </summary>
+    Private Sub CheckInstrumentErrors()
+        On Error GoTo ErrorHandler
+        Dim strErr As String = ""
+        Dim errString As String
+
+        myScope.WriteString(":SYSTem:ERRor?")
+        errString = myScope.ReadString()
+        While (Val(errString) <> 0)
+            strErr = strErr & errString
+            myScope.WriteString(":SYSTem:ERRor?")
+            errString = myScope.ReadString()
+        End While
+        If strErr <> "" Then
+            MsgBox("INST Error: " & vbCrLf & strErr, MsgBoxStyle.Exclamation, "VISA COM Error")
+        End If
+
+        Return
+
+ErrorHandler:
+        MsgBox("VISA COM Error: " & vbCrLf & Err.Number & ", " & Err.Source & ", " & Err.Description, _
+              MsgBoxStyle.Exclamation, "VISA COM Error")
+        End
+    End Sub
+
     Private Sub runTimeTimer_Tick(sender As Object, e As EventArgs) Handles runTimeTimer.Tick
         lblTime.Text = Now
 
