@@ -1,13 +1,14 @@
 #!/bin/bash
 # Starts one program as a user runs it, with the stand-ins it needs (see README.md):
-#   bash start.sh ZentaTix|AgingForm|TD_JIG
+#   bash start.sh ZentaTix|AgingForm|TD_JIG|JalleZa
 set -e
 cd "$(dirname "$0")"
 case "$1" in
     ZentaTix) project=003_ZentaTix/src/ZentaTix.vbproj ;;
     AgingForm) project=003_ZentaTix/AgingForm/AgingForm.vbproj ;;
     TD_JIG) project=003_ZentaTix/TD_JIG/TD_JIG.vbproj ;;
-    *) echo "usage: bash start.sh ZentaTix|AgingForm|TD_JIG"; exit 2 ;;
+    JalleZa) project=002_JalleZa/src/JalleZa.vbproj; bash services.sh ;;
+    *) echo "usage: bash start.sh ZentaTix|AgingForm|TD_JIG|JalleZa"; exit 2 ;;
 esac
 dotnet build "$project" -nologo -v q
 bash stubs/serial-device.sh

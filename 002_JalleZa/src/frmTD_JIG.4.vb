@@ -65,6 +65,8 @@ Partial Public Class frmTD_JIG
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
 
             cboComPort.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
+            ' Set before rdbCmat_10 below, whose handler opens this port.
+            ParaComport = cboComPort.Text
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
             Me.txbScopeID.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
@@ -223,7 +225,6 @@ Partial Public Class frmTD_JIG
                 txbMinValue.Text = filedata
             End If
 
-            ParaComport = cboComPort.Text
             ' The scope ID text is placed between the fixed prefix and "::0::INSTR" to form a VISA
             ' USB resource name. It must therefore carry the remaining middle fields in
             ' "::"-separated form.

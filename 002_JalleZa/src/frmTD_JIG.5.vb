@@ -118,7 +118,7 @@ exit_sub_error:  'if error then go to..
 
         strYear = Year(Now)
         strMonth = Month(Now)
-        strDay = Day(Now)
+        strDay = DateAndTime.Day(Now)
         tmpSaveFilePath = System.AppDomain.CurrentDomain.BaseDirectory
         If DevNum = 1 Then
             ' BaseDirectory already ends with a backslash, so the folder name is appended
@@ -144,7 +144,7 @@ exit_sub_error:  'if error then go to..
         End If
 
         ' Month and day are not zero-padded, so the 5th of month 3 gives a name ending "_3_5.csv".
-        SaveFileName = tmpSaveFilePath & "\" & Year(Now) & "_" & Month(Now) & "_" & Day(Now) & ".csv"
+        SaveFileName = tmpSaveFilePath & "\" & Year(Now) & "_" & Month(Now) & "_" & DateAndTime.Day(Now) & ".csv"
 
         If System.IO.File.Exists(SaveFileName) = True Then
             WriteObject = New System.IO.StreamWriter(SaveFileName, True) 'defined strameriter

@@ -338,7 +338,10 @@ Partial Public Class frmTD_JIG
 
         End Try
     End Sub
-    Private Sub TesterLogTransDB()
+    ''' <summary>
+    ''' Writes this IQC result into the cartridge's row. Returns True on failure.
+    ''' </summary>
+    Private Function UploadDB_IQC() As Boolean
         Dim str_pdSelect As String
         Dim str_update As String
         Dim testStep = 11
@@ -361,13 +364,12 @@ Partial Public Class frmTD_JIG
                        "QC_R10Value='" & RegMeasure.MeasureValue(InputCntVal) & "'"
 
 
-        ' An UPDATE changes no rows when the serial is absent. The completion message is shown
-        ' either way.
-        str_update = "update telranorCartridgeTbl set " & str_pdSelect & " where PV_SN ='" & EscapeSqlValue(txbPV_SN.Text) & "';"
+        ' The row is the measured serial's: after a "[START]" scan the serial box holds that text.
+        ' An UPDATE changes no rows when the serial is absent, and that still counts as success.
+        str_update = "update telranorCartridgeTbl set " & str_pdSelect & " where PV_SN ='" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';"
         cmd = str_update
-        DBCommand(cmd)
-        cmdDisplay("Save Measure DB complete!")
-    End Sub
+        Return DBCommand(cmd)
+    End Function
 
     ''' <summary>
     ''' True loads the first set of limits. False loads the K-prefixed set.

@@ -680,9 +680,9 @@ Partial Public Class frmTD_JIG
             End If
 
             ' Appending "" turns Nothing into an empty string before escaping.
-            StrCmd = "update telranorCartridgeTbl set " & strValue & " where PV_SN ='" & MySqlHelper.EscapeString(RegTD_VALUE.PV_SN & "") & "';"
+            cmd = "update telranorCartridgeTbl set " & strValue & " where PV_SN ='" & MySqlHelper.EscapeString(RegTD_VALUE.PV_SN & "") & "';"
 
-            DBCommand(StrCmd)
+            DBCommand(cmd)
 
             Return False
 
