@@ -93,7 +93,7 @@ Public Class AgingFormTests
     <Fact>
     Public Sub ExitStopsTheChannelsAndSavesTheLimitsForTheNextStart()
         Click(form, "cmdSerial")
-        Dim program As Process = Ui.RunInOwnProcess("ZentaTix.AgingForm, AgingForm", "cboComPort=" & Device.Port, "cmdSerial",
+        Dim program As Process = Ui.RunInOwnProcess("AgingForm", "cboComPort=" & Device.Port, "cmdSerial",
                                                     "txbDevTemp=55", "txbCartTemp=54", "txbShotCount=7", "btnRun5", "btnExit")
         Assert.True(program.WaitForExit(20000))
         Assert.EndsWith(",SHOT FAIL", Log(5).Last())

@@ -3,6 +3,8 @@ Imports System.IO
 ' The stand-ins the tests need: the serial device on /dev/ttyUSB0 and its settings file.
 Public Module Device
     Public Const Port As String = "/dev/ttyUSB0"
+    ' The second stand-in, for JalleZa's test jig, whose form stays open for the whole run.
+    Public Const JigPort As String = "/dev/ttyUSB1"
     Private started As Boolean
 
     Public ReadOnly Property Root As String
@@ -18,12 +20,13 @@ Public Module Device
     Public Sub Start()
         If started Then Exit Sub
         Settings("")
+        Settings("", JigPort)
         Process.Start("bash", Path.Combine(Root, "stubs", "serial-device.sh")).WaitForExit()
         started = True
     End Sub
 
-    ' Settings of the serial device stand-in (see stubs/DeviceSim), e.g. "mute=1".
-    Public Sub Settings(lines As String)
-        File.WriteAllText("/tmp/devsim.ini", lines)
+    ' Settings of the serial device stand-in on that port (see stubs/DeviceSim), e.g. "mute=1".
+    Public Sub Settings(lines As String, Optional onPort As String = Port)
+        File.WriteAllText("/tmp/devsim-" & Path.GetFileName(onPort) & ".ini", lines)
     End Sub
 End Module

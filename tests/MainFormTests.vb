@@ -184,7 +184,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub ExitEndsTheProgram()
-        Dim program As Process = Ui.RunInOwnProcess("ZentaTix.MainForm, ZentaTix", "cboComPort=" & Device.Port, "cmdSerial", "btnExit")
+        Dim program As Process = Ui.RunInOwnProcess("ZentaTix", "cboComPort=" & Device.Port, "cmdSerial", "btnExit")
         Assert.True(program.WaitForExit(20000))
         Assert.Equal(0, program.ExitCode)
     End Sub

@@ -90,7 +90,7 @@ Public Class TD_JIGTests
     <Fact>
     Public Sub ExitEndsTheProgram()
         Device.Start()
-        Dim program As Process = Ui.RunInOwnProcess("ZentaTix.TD_JIG, TD_JIG", "cboComPort=" & Device.Port, "cmdSerial", "btnExit")
+        Dim program As Process = Ui.RunInOwnProcess("TD_JIG", "cboComPort=" & Device.Port, "cmdSerial", "btnExit")
         Assert.True(program.WaitForExit(20000))
         Assert.Equal(0, program.ExitCode)
     End Sub

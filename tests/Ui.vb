@@ -29,12 +29,37 @@ Public Module Ui
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             If form.GetType().Name = "MessageBoxForm" Then
                 SyncLock Messages
-                    Messages.Add(CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)))
+                    Messages.Add(MessageText(form))
                 End SyncLock
-                form.Close()
+                Confirm(form)
+            ElseIf Answers.ContainsKey(If(form.Name <> "", form.Name, form.GetType().Name)) AndAlso form.Visible Then
+                Dim key As String = If(form.Name <> "", form.Name, form.GetType().Name)
+                Dim answer As Action(Of Form) = Answers(key)
+                Answers.Remove(key)
+                answer(form)
             End If
         Next
     End Sub
+
+    ' What a dialog of that name (or type, for Mono's unnamed ones) gets done the next time it shows.
+    Public ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
+
+    ' Answers one of Mono's message boxes with its first button (OK, or Yes), as a user confirming.
+    Public Sub Confirm(box As Form)
+        CType(box.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button())(0).PerformClick()
+    End Sub
+
+    ' Picks a file in Mono's file dialog, as a user typing its name and pressing Open does.
+    Public Sub PickFile(dialog As Form, file As String)
+        Dim owner As Object = dialog.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+        CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = file
+        CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), Button).PerformClick()
+    End Sub
+
+    ' The text of one of Mono's message boxes.
+    Public Function MessageText(box As Form) As String
+        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    End Function
 
     Public Function Run(Of T)(work As Func(Of T)) As T
         If host Is Nothing Then Start()
@@ -91,9 +116,11 @@ Public Module Ui
         Return Text(form, name)
     End Function
 
-    ' Runs a form in a process of its own (see Program.vb), for a program's exit, which ends the process.
-    Public Function RunInOwnProcess(ParamArray args As String()) As Process
-        Dim info As New ProcessStartInfo("mono", Assembly.GetExecutingAssembly().Location & " " & String.Join(" ", args.Select(Function(a) """" & a & """"))) With {.UseShellExecute = False}
+    ' Runs a program from its start in a process of its own with the given steps (see Program.vb),
+    ' for what ends the process. Its output holds the texts of its message boxes.
+    Public Function RunInOwnProcess(program As String, ParamArray steps As String()) As Process
+        Dim info As New ProcessStartInfo("mono", String.Join(" ", {Assembly.GetExecutingAssembly().Location, program & ".exe"}.Concat(steps).Select(Function(a) """" & a & """"))) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
         Return Process.Start(info)
     End Function
 

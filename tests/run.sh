@@ -1,10 +1,12 @@
 #!/bin/bash
-# The README's test command: builds the programs, the stand-ins and the tests, starts the stand-ins,
-# and runs the tests with Mono under Xvfb. Ends with a line "N passed, N failed".
+# The README's test command: builds the programs, the stand-ins and the tests, starts the stand-ins
+# and the servers (services.sh), and runs the tests with Mono under Xvfb. Ends with a line
+# "N passed, N failed".
 set -eo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
 bash stubs/serial-device.sh
+bash services.sh
 packages="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"
 status=0
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1400x1000x24" env LD_PRELOAD="$PWD/stubs/ptyshim/bin/ptyshim.so" \

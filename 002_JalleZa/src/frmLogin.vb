@@ -17,18 +17,17 @@ Public Class frmLogin
     End Sub
 
     ''' <summary>
-    ''' The right password unlocks setup and opens its panel; runSetupWindow also hides this
-    ''' dialog. A wrong one closes the dialog and leaves EnableSetup as it was, for the caller to
-    ''' act on. An empty or missing setting never matches.
+    ''' The right password unlocks setup and opens its panel. Either way the dialog closes (Mono
+    ''' ends ShowDialog on Close, not on the Hide in runSetupWindow), and a wrong password leaves
+    ''' EnableSetup as it was, for the caller to act on. An empty or missing setting never matches.
     ''' </summary>
     Private Sub btnLoginOk_Click(sender As Object, e As EventArgs) Handles btnLoginOk.Click
         Dim password As String = ConfigurationManager.AppSettings("SetupPassword")
         If password <> "" AndAlso txbPassword.Text = password Then
             frmTD_JIG.EnableSetup = True
             frmTD_JIG.runSetupWindow()
-        Else
-            Me.Close()
         End If
+        Me.Close()
     End Sub
 
     ''' <summary>

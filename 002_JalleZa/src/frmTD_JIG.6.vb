@@ -101,7 +101,7 @@ Partial Public Class frmTD_JIG
     End Function
 
     Private Sub cmdSerial_Click(sender As Object, e As EventArgs) Handles cmdSerial.Click
-
+        LoadComportName()
     End Sub
 
     ' Invoked when user clicks on the Exit button or title bar control box X

@@ -1,9 +1,9 @@
 ' Stand-in for the serial device that the programs talk to (cartridge and main unit, aging rack,
-' TD jig). It is not the device: it keeps one stored value per command and answers in the device's
-' line format. It runs on the far end of a socat pseudo-terminal pair (see serial-device.sh); the
-' programs open the near end, /dev/ttyUSB0, as a serial port.
-' Settings, read again for every line and every second, from the file named by DEVSIM_SETTINGS
-' (default /tmp/devsim.ini), one key=value a line:
+' TD jig and test jig). It is not the device: it keeps one stored value per command and answers in
+' the device's line format. It runs on the far end of a socat pseudo-terminal pair (see
+' serial-device.sh), whose path is its argument; the programs open the near end as a serial port.
+' Settings, read again for every line and every second, from the file named as the far end plus
+' ".ini" (e.g. /tmp/devsim-ttyUSB0.ini), one key=value a line:
 '   mute=1         answer nothing at all
 '   silent=3       aging channel 3 answers nothing
 '   aerror=3,7     aging channel 3 reports error 7 on its next report
@@ -13,6 +13,7 @@ Imports System.Threading
 
 Module DeviceSim
     Private output As FileStream
+    Private settingsFile As String
     Private ReadOnly started As DateTime = DateTime.Now
     Private firstCommand As DateTime = DateTime.MinValue
     Private rfCount As Integer
@@ -30,6 +31,7 @@ Module DeviceSim
     Private ReadOnly Aging As New Dictionary(Of Integer, Integer)
 
     Sub Main(args As String())
+        settingsFile = args(0) & ".ini"
         output = New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
         Dim input As New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
         Dim agingThread As New Thread(AddressOf AgingLoop) With {.IsBackground = True}
@@ -55,9 +57,8 @@ Module DeviceSim
     End Sub
 
     Private Function Setting(key As String) As String
-        Dim path As String = If(Environment.GetEnvironmentVariable("DEVSIM_SETTINGS"), "/tmp/devsim.ini")
-        If Not File.Exists(path) Then Return ""
-        For Each entry As String In File.ReadAllLines(path)
+        If Not File.Exists(settingsFile) Then Return ""
+        For Each entry As String In File.ReadAllLines(settingsFile)
             If entry.StartsWith(key & "=") Then Return entry.Substring(key.Length + 1).Trim()
         Next
         Return ""

@@ -1,0 +1,66 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+
+' JalleZa's frmTD_JIG for the tests: the program's default instance (My.Forms), which frmLogin,
+' frmMqtt and frmModelSelect reach by its name, shown as the start shows it. One serves the whole
+' run: disposing it runs the program's exit, which ends the process.
+Public Module Jig
+    Private form As Form
+    Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
+    Public ReadOnly SettingsFile As String = Path.Combine(Folder, "Config", "TD_Select_Config.ini")
+
+    ' A station's settings line, in Read_ini's order: station, port, scope, delays and on-time, the
+    ' grade windows, the ten capacitors, scope scale, method, PD2 factors, dummy shots, K windows,
+    ' capacitor matching, 10-capacitor mode and the minimum current.
+    Public Function Settings(station As Integer) As String
+        Return station & "," & Device.JigPort & ",0x1797::CN56526457,10,2000,50,1.83,1.78,1.73,1.72,1.67,1.62,1.61,1.56,1.51," &
+               "C1,C2,C3,C4,C5,C6,C7,C8,C9,C10,1E-3,0,0.5,0,AVG,10,0,100,100,0.05,2,300," &
+               "1.83,1.78,1.73,1.72,1.67,1.62,1.61,1.56,1.51,1,2,3,4,5,True,0.5"
+    End Function
+
+    ' Opens the form on a station: the first time as the start does, later as a user changes the
+    ' station: 설정 and the password, then 종료, which loads the settings again.
+    Public Function Open(station As Integer) As Form
+        Device.Start()
+        Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile))
+        File.WriteAllText(SettingsFile, Settings(station) & vbCrLf)
+        If form Is Nothing Then
+            form = Run(Function()
+                           Dim forms As Object = GetType(JalleZa.frmTD_JIG).Assembly.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                           Dim main As Form = CType(forms.GetType().GetProperty("frmTD_JIG").GetValue(forms), Form)
+                           main.Show()
+                           Return main
+                       End Function)
+        Else
+            Login(ConfigurationManager.AppSettings("SetupPassword"))
+            Click(form, "btnSetup")
+            Click(form, "btnSetupExit")
+        End If
+        SyncLock Ui.Messages
+            Ui.Messages.Clear()
+        End SyncLock
+        Return form
+    End Function
+
+    ' Types the password into the login dialog the next time it shows.
+    Public Sub Login(password As String)
+        Ui.Answers("frmLogin") = Sub(login)
+                                     Ctl(login, "txbPassword").Text = password
+                                     CType(Ctl(login, "btnLoginOk"), Button).PerformClick()
+                                 End Sub
+    End Sub
+
+    ' The first value that a query of JalleZa's database gives.
+    Public Function Query(sql As String, ParamArray values As Object()) As Object
+        Using connection As New MySqlConnection(ConfigurationManager.ConnectionStrings("JalleZa").ConnectionString)
+            connection.Open()
+            Dim command As New MySqlCommand(sql, connection)
+            For i As Integer = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@" & i, values(i))
+            Next
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+End Module
