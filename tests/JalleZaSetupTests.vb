@@ -73,7 +73,7 @@ Public Class JalleZaSetupTests
             End Sub)
         Click(form, "btnName1")
         Assert.Equal("PDF", Text(form, "txbPrintApply"))
-        Dim label As String = Path.Combine(Jig.Folder, "label.lbx")
+        Dim label As String = Path.Combine(Jig.Folder, "picked.lbx")
         File.WriteAllText(label, "")
         Ui.Answers("DialogForm") = Sub(dialog) Ui.PickFile(dialog, label)
         Click(form, "btnLabel1")

@@ -10,6 +10,8 @@ Public Module Jig
     Private form As Form
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly SettingsFile As String = Path.Combine(Folder, "Config", "TD_Select_Config.ini")
+    Public ReadOnly Label As String = Path.Combine(Folder, "label.lbx")
+    Public Const Topic As String = "welnodex/iqc"
 
     ' A station's settings line, in Read_ini's order: station, port, scope, delays and on-time, the
     ' grade windows, the ten capacitors, scope scale, method, PD2 factors, dummy shots, K windows,
@@ -26,6 +28,9 @@ Public Module Jig
         Device.Start()
         Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile))
         File.WriteAllText(SettingsFile, Settings(station) & vbCrLf)
+        File.WriteAllText(Path.Combine(Folder, "Config", "TD_Select_Printer_Config.ini"), "PDF," & Label & ",Code,Text,1,False" & vbCrLf)
+        File.WriteAllText(Path.Combine(Folder, "Config", "TD_Mqtt_Config.ini"), "localhost," & Topic & vbCrLf)
+        File.WriteAllText(Label, "")
         If form Is Nothing Then
             form = Run(Function()
                            Dim forms As Object = GetType(JalleZa.frmTD_JIG).Assembly.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
@@ -38,11 +43,34 @@ Public Module Jig
             Click(form, "btnSetup")
             Click(form, "btnSetupExit")
         End If
+        Run(Sub()
+                CType(Ctl(form, "chbAutoMeasure"), CheckBox).Checked = True
+                CType(Ctl(form, "chbUseBarcode"), CheckBox).Checked = True
+            End Sub)
         SyncLock Ui.Messages
             Ui.Messages.Clear()
         End SyncLock
         Return form
     End Function
+
+    ' A new T/D with its incoming values, as the supplier's data puts it in the database.
+    Public Function NewUnit() As String
+        Dim serial As String = "DIT" & (DateTime.Now.Ticks \ 10000 Mod 10000000).ToString("0000000")
+        Query("REPLACE INTO jomtCartridgeTbl (PV_SN, PV_Date, PV_Frequency, PV_Impedance, PV_Capacitance, PV_Resistance) VALUES (@0, '2026-12-01', '7000', '52', '1.05', '3.2')", serial)
+        Return serial
+    End Function
+
+    ' A barcode scan: the scanner types the characters into the serial box at once. The status box
+    ' is emptied first, so that the status this scan brings can be waited for.
+    Public Sub Scan(text As String)
+        SetText(form, "txbRun", "")
+        Run(Sub()
+                Dim box As TextBox = CType(Ctl(form, "txbPV_SN"), TextBox)
+                For Each c As Char In text
+                    box.AppendText(c)
+                Next
+            End Sub)
+    End Sub
 
     ' Types the password into the login dialog the next time it shows.
     Public Sub Login(password As String)

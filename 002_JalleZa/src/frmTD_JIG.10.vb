@@ -278,6 +278,7 @@ Partial Public Class frmTD_JIG
                 txbPV_SN.BackColor = Control.DefaultBackColor
                 txbPV_SN.Clear()
                 txbPV_SN.AppendText(Tempstr)
+                txtPVSN = Tempstr
                 LoadDB()
                 LoadGrade()
                 cmdDisplay("Start measurement.")

@@ -303,6 +303,7 @@ Partial Public Class frmTD_JIG
     End Sub
 
     Private Sub btnRunIQCDB_Click(sender As Object, e As EventArgs) Handles btnRunIQCDB.Click
+        txtPVSN = txbPV_SN.Text
         LoadDB()
     End Sub
 

@@ -193,7 +193,7 @@ Partial Public Class frmTD_JIG
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
             Me.txbKEyeTyp.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
-            Me.txbEyeMin.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
+            Me.txbKEyeMin.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
 
             ' Text is converted to Decimal on assignment. Non-numeric text, or a value outside the

@@ -209,9 +209,9 @@ Partial Public Class frmTD_JIG
         If (CntRegMesIQC.IQC_ReOkCnt Or CntRegMesIQC.IQC_ReNgCnt) <> 0 Then
             If RegMeasure.QC_LastDate <> getNowDate() Then
                 If RegMeasure.MeasureOkNg = "OK" Then
-                    RegMesIQC.IQC_ReNgCnt += 1
-                ElseIf RegMeasure.MeasureOkNg = "NG" Then
                     RegMesIQC.IQC_ReOkCnt += 1
+                ElseIf RegMeasure.MeasureOkNg = "NG" Then
+                    RegMesIQC.IQC_ReNgCnt += 1
                 End If
             End If
         End If
@@ -344,7 +344,7 @@ Partial Public Class frmTD_JIG
     Private Function UploadDB_IQC() As Boolean
         Dim str_pdSelect As String
         Dim str_update As String
-        Dim testStep = 11
+        Dim testStep = RegMeasure.MeasureTestStep
 
         str_pdSelect = "TestStep='" & testStep & "'," &
                        "QC_DateTime='" & getNowDateTime() & "'," &
@@ -384,7 +384,7 @@ Partial Public Class frmTD_JIG
             LuxMIN = txbLuxMin.Text
             EyeMAX = txbEyeMax.Text
             EyeTYP = txbEyeTyp.Text
-            EyeMIN = txbEyeTyp.Text
+            EyeMIN = txbEyeMin.Text
         Else
             ProMAX = txbKProMax.Text
             ProTYP = txbKProTyp.Text
@@ -394,7 +394,7 @@ Partial Public Class frmTD_JIG
             LuxMIN = txbKLuxMin.Text
             EyeMAX = txbKEyeMax.Text
             EyeTYP = txbKEyeTyp.Text
-            EyeMIN = txbKEyeTyp.Text
+            EyeMIN = txbKEyeMin.Text
         End If
     End Sub
 

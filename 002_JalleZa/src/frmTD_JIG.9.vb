@@ -428,7 +428,7 @@ Partial Public Class frmTD_JIG
                     If RegMeasure.MeasureOkNg = "OK" Then
                         strPass = True
                     Else
-                        mqttBroker = False
+                        strPass = False
                     End If
 
                     ' This is an array of single-key objects, and every value is a quoted string.

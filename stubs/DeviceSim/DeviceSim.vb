@@ -19,13 +19,14 @@ Module DeviceSim
     Private rfCount As Integer
     Private errCount As Integer
 
-    ' One stored value per command ("sb" commands of WELNODEX Manager), so a read returns what was
-    ' written. rdstconf reads what wrstconf wrote.
+    ' One stored value per command, so a read returns what was written. rdstconf reads what
+    ' wrstconf wrote; carttdsn the serial that cartinfo wrote.
     Private ReadOnly Store As New Dictionary(Of String, String) From {
         {"cartfreq", "7000"}, {"ctpower", "0"}, {"rshotcnt", "6100"}, {"tshotcnt", "6100"},
         {"cartmanu", "TELRANOR"}, {"ctmodel", "11"}, {"carttype", "1"}, {"cartsn", "2612000001"},
         {"frontsen", "0"}, {"rearsen", "0"}, {"ctabroad", "82"}, {"ctagency", "0"},
-        {"wrstconf", "jomt,2612000001,10,82,0"}, {"runmode", "SERVICE"}, {"setfreq", "7000"}}
+        {"wrstconf", "jomt,2612000001,10,82,0"}, {"runmode", "SERVICE"}, {"setfreq", "7000"},
+        {"cartinfo", "none,0,0,0,0,0"}}
 
     ' Aging channels that run: channel -> shot count.
     Private ReadOnly Aging As New Dictionary(Of Integer, Integer)
@@ -105,14 +106,13 @@ Module DeviceSim
         Return command & " success"
     End Function
 
-    ' Commands without the "sb" prefix: the TD jig and the aging rack.
+    ' Commands without the "sb" prefix: the TD jig, the aging rack and the test jig. Most answer
+    ' with their value; cartinfo answers its fields with ", " between them, as the jig does.
     Private Function JigCommand(command As String, value As String) As String
         Dim fields As String() = value.Split(","c)
         Select Case command
             Case "setfreq"
                 Store("setfreq") = value
-                Return command & " " & value
-            Case "setsvfrq"
                 Return command & " " & value
             Case "getrdfrq"
                 Return command & " " & Store("setfreq")
@@ -121,6 +121,22 @@ Module DeviceSim
                 If Setting("silent") = fields(0) Then Return Nothing
                 If fields(1) = "1" Then Aging(channel) = 0 Else Aging.Remove(channel)
                 Return "aenabler " & channel & "," & fields(1)
+            Case "setrlone", "setrlsel"
+                Return command & " " & value.Replace(" ", "")
+            Case "runshot"
+                rfCount += 1
+                Return command & " " & value
+            Case "getctcon"
+                Return command & " 1"
+            Case "cartauth"
+                Return command & " success"
+            Case "carttdsn"
+                Return command & " " & Store("cartinfo").Split(","c)(0)
+            Case "cartinfo"
+                Store("cartinfo") = value
+                Return command & " " & String.Join(", ", fields)
+            Case "setsvfrq", "runbeep", "setmfreq", "rshdelay", "setctype", "setdtype", "sethertz", "setontim"
+                Return command & " " & value
         End Select
         Return command & " fail"
     End Function
