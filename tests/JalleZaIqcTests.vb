@@ -27,13 +27,6 @@ Public Class JalleZaIqcTests
         Return CStr(Jig.Query("SELECT " & column & " FROM jomtCartridgeTbl WHERE PV_SN = @0", serial))
     End Function
 
-    ' The day's log. Save_CSV puts "LogData" right after the program's base folder, which the
-    ' program's own start gives with a closing slash and the test runner without one.
-    Private Function Log() As String
-        Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory & "LogData", "IQC", Now.Year & "_" & Now.Month & "_" & Now.Day & ".csv")
-        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
-    End Function
-
     ' A subscriber on the broker and topic of the settings; its output is the next message.
     Private Function Subscribe() As Process
         Dim info As New ProcessStartInfo("mosquitto_sub", "-h localhost -t " & Jig.Topic & " -C 1 -W 60") With {.UseShellExecute = False, .RedirectStandardOutput = True}
@@ -55,7 +48,7 @@ Public Class JalleZaIqcTests
         Assert.Equal({"PRO", "C1"}, {Text(form, "txbGrade"), Text(form, "txbCapacitor")})
         Assert.Equal({"PRO", "11", "1.78"}, {Stored("QC_Grade", serial), Stored("TestStep", serial), Stored("QC_Current", serial)})
         Assert.Equal(before + 1, TodaysCount())
-        Assert.Contains("," & serial & ",11,OK,PRO,C1,1.78,", Log())
+        Assert.Contains("," & serial & ",11,OK,PRO,C1,1.78,", String.Join(vbLf, Jig.Log("IQC")))
         Dim message As String = subscriber.StandardOutput.ReadToEnd()
         Assert.Contains("{""td_serial"":""" & serial & """}", message)
         Assert.Contains("{""test_result"":""True""}", message)
@@ -71,7 +64,7 @@ Public Class JalleZaIqcTests
         Assert.Equal("수량등록완료", WaitText(form, "txbRun", "수량등록완료", 30))
         Assert.Equal("OVER", Text(form, "txbGrade"))
         Assert.Equal({"OVER", "12"}, {Stored("QC_Grade", serial), Stored("TestStep", serial)})
-        Assert.Contains("," & serial & ",12,NG,OVER,N/A,", Log())
+        Assert.Contains("," & serial & ",12,NG,OVER,N/A,", String.Join(vbLf, Jig.Log("IQC")))
         Assert.Contains("{""test_result"":""False""}", subscriber.StandardOutput.ReadToEnd())
     End Sub
 
@@ -116,7 +109,7 @@ Public Class JalleZaIqcTests
         Assert.Equal("EYE", Text(form, "txbGrade"))
         Assert.Equal({"완료", "N/A"}, {Text(form, "btnRunIQC"), Text(form, "txbPV_Freq")})
         Assert.Equal(before, TodaysCount())
-        Assert.DoesNotContain("DITTEST", Log())
+        Assert.DoesNotContain("DITTEST", String.Join(vbLf, Jig.Log("IQC")))
         Click(form, "btnRunIQC")
         Assert.Equal("검사시작", Text(form, "btnRunIQC"))
     End Sub

@@ -16,18 +16,19 @@ Public Module Jig
     ' A station's settings line, in Read_ini's order: station, port, scope, delays and on-time, the
     ' grade windows, the ten capacitors, scope scale, method, PD2 factors, dummy shots, K windows,
     ' capacitor matching, 10-capacitor mode and the minimum current.
-    Public Function Settings(station As Integer) As String
+    Public Function Settings(station As Integer, Optional tenCapacitors As Boolean = True) As String
         Return station & "," & Device.JigPort & ",0x1797::CN56526457,10,2000,50,1.83,1.78,1.73,1.72,1.67,1.62,1.61,1.56,1.51," &
-               "C1,C2,C3,C4,C5,C6,C7,C8,C9,C10,1E-3,0,0.5,0,AVG,10,0,100,100,0.05,2,300," &
-               "1.83,1.78,1.73,1.72,1.67,1.62,1.61,1.56,1.51,1,2,3,4,5,True,0.5"
+               "C1,C2,C3,C4,C5,C6,C7,C8,C9,C10,1E-3,0,0.5,0,AVG,0.05,0,100,100,0.05,2,300," &
+               "1.83,1.78,1.73,1.72,1.67,1.62,1.61,1.56,1.51,1,2,3,4,5," & tenCapacitors & ",0.5"
     End Function
 
     ' Opens the form on a station: the first time as the start does, later as a user changes the
     ' station: 설정 and the password, then 종료, which loads the settings again.
-    Public Function Open(station As Integer) As Form
+    Public Function Open(station As Integer, Optional tenCapacitors As Boolean = True) As Form
         Device.Start()
+        Ui.Answers.Clear()
         Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile))
-        File.WriteAllText(SettingsFile, Settings(station) & vbCrLf)
+        File.WriteAllText(SettingsFile, Settings(station, tenCapacitors) & vbCrLf)
         File.WriteAllText(Path.Combine(Folder, "Config", "TD_Select_Printer_Config.ini"), "PDF," & Label & ",Code,Text,1,False" & vbCrLf)
         File.WriteAllText(Path.Combine(Folder, "Config", "TD_Mqtt_Config.ini"), "localhost," & Topic & vbCrLf)
         File.WriteAllText(Label, "")
@@ -60,10 +61,20 @@ Public Module Jig
         Return serial
     End Function
 
-    ' A barcode scan: the scanner types the characters into the serial box at once. The status box
-    ' is emptied first, so that the status this scan brings can be waited for.
+    ' The day's log of a station ("IQC", "PD1", "PD3"). Save_CSV puts "LogData" right after the
+    ' program's base folder, which the program's own start gives with a closing slash and the test
+    ' runner without one.
+    Public Function Log(station As String) As String()
+        Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory & "LogData", station, Now.Year & "_" & Now.Month & "_" & Now.Day & ".csv")
+        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file), {})
+    End Function
+
+    ' A barcode scan: the operator clicks the serial box and the scanner types the characters into
+    ' it at once. The status box is emptied first, so that the status this scan brings can be
+    ' waited for.
     Public Sub Scan(text As String)
         SetText(form, "txbRun", "")
+        Raise(form, "txbPV_SN", "OnClick")
         Run(Sub()
                 Dim box As TextBox = CType(Ctl(form, "txbPV_SN"), TextBox)
                 For Each c As Char In text
@@ -72,7 +83,7 @@ Public Module Jig
             End Sub)
     End Sub
 
-    ' Types the password into the login dialog the next time it shows.
+    ' Types the password into the login dialog when it shows.
     Public Sub Login(password As String)
         Ui.Answers("frmLogin") = Sub(login)
                                      Ctl(login, "txbPassword").Text = password
@@ -80,7 +91,7 @@ Public Module Jig
                                  End Sub
     End Sub
 
-    ' The first value that a query of JalleZa's database gives.
+    ' The first value that a query of JalleZa's database gives (Nothing for NULL).
     Public Function Query(sql As String, ParamArray values As Object()) As Object
         Using connection As New MySqlConnection(ConfigurationManager.ConnectionStrings("JalleZa").ConnectionString)
             connection.Open()
@@ -88,7 +99,8 @@ Public Module Jig
             For i As Integer = 0 To values.Length - 1
                 command.Parameters.AddWithValue("@" & i, values(i))
             Next
-            Return command.ExecuteScalar()
+            Dim value As Object = command.ExecuteScalar()
+            Return If(IsDBNull(value), Nothing, value)
         End Using
     End Function
 End Module

@@ -33,15 +33,12 @@ Public Module Ui
                 End SyncLock
                 Confirm(form)
             ElseIf Answers.ContainsKey(If(form.Name <> "", form.Name, form.GetType().Name)) AndAlso form.Visible Then
-                Dim key As String = If(form.Name <> "", form.Name, form.GetType().Name)
-                Dim answer As Action(Of Form) = Answers(key)
-                Answers.Remove(key)
-                answer(form)
+                Answers(If(form.Name <> "", form.Name, form.GetType().Name))(form)
             End If
         Next
     End Sub
 
-    ' What a dialog of that name (or type, for Mono's unnamed ones) gets done the next time it shows.
+    ' What a dialog of that name (or type, for Mono's unnamed ones) gets done while it shows.
     Public ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
 
     ' Answers one of Mono's message boxes with its first button (OK, or Yes), as a user confirming.
@@ -122,6 +119,15 @@ Public Module Ui
         Dim info As New ProcessStartInfo("mono", String.Join(" ", {Assembly.GetExecutingAssembly().Location, program & ".exe"}.Concat(steps).Select(Function(a) """" & a & """"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
         Return Process.Start(info)
+    End Function
+
+    ' Waits, with the UI thread running, until the condition holds or the time is up.
+    Public Function WaitFor(condition As Func(Of Boolean), seconds As Integer) As Boolean
+        Dim deadline As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do Until condition() OrElse DateTime.Now > deadline
+            Thread.Sleep(100)
+        Loop
+        Return condition()
     End Function
 
     ' Disposes the form without closing it: closing runs the program's exit, which ends the process.

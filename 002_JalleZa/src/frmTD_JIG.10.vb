@@ -117,12 +117,13 @@ Partial Public Class frmTD_JIG
         SaveLocalCount()
         LoadLocalCount()
 
-        ' Built after the counts are saved and reloaded, because it reads the count boxes. It has
-        ' 27 fields and an empty one after the capacitor. Fields are not quoted, so a comma in any
-        ' box adds a column.
+        ' Built after the counts are saved and reloaded, because it reads the count boxes. Its 27
+        ' fields follow the PD1 header of Save_CSV. Fields are not quoted, so a comma in any box
+        ' adds a column.
         Dim strText As String = getNowDate() & "," _
             & getNowTime() & "," _
         & txbPV_SN.Text & "," _
+        & RegMeasure.MeasureTestStep & "," _
         & txbPV_Date.Text & "," _
         & txbPV_Freq.Text & "," _
         & txbPV_Z.Text & "," _
@@ -130,7 +131,6 @@ Partial Public Class frmTD_JIG
         & txbPV_R.Text & "," _
         & txbGradePD1.Text & "," _
         & txbCapacitorPD1.Text & "," _
-        & "," _
         & txbTotalCntPD1.Text & "," _
         & txbOkCntPD1.Text & "," _
         & txbNgCntPD1.Text & "," _

@@ -61,6 +61,7 @@ Partial Public Class frmTD_JIG
                 End If
             End If
         End If
+        SetCartModelType()
         '[cartinfo scan_data,cart_type,freq,$tmp_value,  motorontime,  timeout]
         tmpCmdMessage = "cartinfo"
         ' Example, PRO body with 20mm checked: "[cartinfo DITH0001,<type>,<freq>,0,30000,30000]"

@@ -87,7 +87,7 @@ Partial Public Class frmTD_JIG
             RunProcess()
         Else
             Try
-                Dim pv_sn As String = "DIT012345"
+                Dim pv_sn As String = txbPV_SN.Text
                 Dim saveValue As Boolean
 
                 If cboDotReason.SelectedIndex >= 0 Then
@@ -658,7 +658,6 @@ Partial Public Class frmTD_JIG
     End Sub
 
     Private Sub ResetDotMeasureWindows()
-        cboDotReason.Items.Clear()
         cboDotReason.Text = "===실패 이유 선택==="
         cboDotReason.Enabled = False
 

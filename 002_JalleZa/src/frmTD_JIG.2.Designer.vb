@@ -544,7 +544,6 @@ Partial Class frmTD_JIG
         Me.gpbIQC.Controls.Add(Me.btnCal)
         Me.gpbIQC.Controls.Add(Me.btnRunIQCDB)
         Me.gpbIQC.Controls.Add(Me.btnRunIQC)
-        Me.gpbIQC.Controls.Add(Me.gpbProduct1)
         Me.gpbIQC.Controls.Add(Me.gbTDRun)
         Me.gpbIQC.Controls.Add(Me.gbTestWindow)
         Me.gpbIQC.Controls.Add(Me.txbCmdWindow)

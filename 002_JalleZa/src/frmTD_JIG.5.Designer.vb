@@ -836,6 +836,7 @@ Partial Class frmTD_JIG
         Me.Controls.Add(Me.gpbSetup)
         Me.Controls.Add(Me.gpbSpec)
         Me.Controls.Add(Me.gpbIQC)
+        Me.Controls.Add(Me.gpbProduct1)
         Me.Controls.Add(Me.gpbProduct3)
         Me.Controls.Add(Me.gpbProduct4)
         Me.Controls.Add(Me.gpbProduct2)

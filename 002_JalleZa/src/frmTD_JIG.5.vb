@@ -451,6 +451,7 @@ exit_sub_error:  'if error then go to..
             ckbPlay.Checked = True
             ckbSerialUse.Visible = True
             loadProduct1Windows()
+            OkNgTestStepSet()
             ResetRegMesPD1()
             If LoadRegPD1() Then
                 Exit Sub

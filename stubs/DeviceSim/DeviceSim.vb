@@ -7,6 +7,7 @@
 '   mute=1         answer nothing at all
 '   silent=3       aging channel 3 answers nothing
 '   aerror=3,7     aging channel 3 reports error 7 on its next report
+'   press=[line]   the jig sends this line once, as when its button is pressed (again on a change)
 Imports System.IO
 Imports System.Text
 Imports System.Threading
@@ -16,6 +17,7 @@ Module DeviceSim
     Private settingsFile As String
     Private ReadOnly started As DateTime = DateTime.Now
     Private firstCommand As DateTime = DateTime.MinValue
+    Private pressed As String = ""
     Private rfCount As Integer
     Private errCount As Integer
 
@@ -84,6 +86,7 @@ Module DeviceSim
         Dim command As String = If(space < 0, body, body.Substring(0, space))
         Dim value As String = If(space < 0, "", body.Substring(space + 1))
         Dim reply As String = If(command.StartsWith("sb"), DeviceCommand(command.Substring(2), value), JigCommand(command, value))
+        Console.WriteLine(request & " -> " & reply)
         If reply Is Nothing Then Exit Sub
         If reply.EndsWith(" fail") Then errCount += 1
         Send("[" & reply & "]", crlf)
@@ -142,11 +145,16 @@ Module DeviceSim
     End Function
 
     ' Once a second each running aging channel reports its shot count and temperatures in tenths
-    ' of a degree, rising with the shots; the rack reports its outside temperature.
+    ' of a degree, rising with the shots; the rack reports its outside temperature. A jig button
+    ' pressed in the settings sends its line.
     Private Sub AgingLoop()
         Do
             Thread.Sleep(1000)
             SyncLock Aging
+                If Setting("press") <> pressed Then
+                    pressed = Setting("press")
+                    If pressed <> "" Then Send(pressed, True)
+                End If
                 If Aging.Count > 0 Then Send("[sendtemp 235]", True)
                 For Each channel As Integer In Aging.Keys.ToList()
                     If Setting("silent") = CStr(channel) Then Continue For
