@@ -10,11 +10,8 @@ Public Class AgingFormTests
     Private ReadOnly form As AgingForm
 
     Public Sub New()
-        Device.Start()
         File.Delete(Path.Combine(folder, "Config", "Aging_Config.ini"))
-        form = Ui.Open(Of AgingForm)()
-        Run(Sub() CType(Ctl(form, "cboComPort"), ComboBox).SelectedItem = Device.Port)
-        Click(form, "cmdSerial")
+        form = OpenOnPort(Of AgingForm)()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

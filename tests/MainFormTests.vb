@@ -9,10 +9,7 @@ Public Class MainFormTests
     Private ReadOnly form As MainForm
 
     Public Sub New()
-        Device.Start()
-        form = Ui.Open(Of MainForm)()
-        Run(Sub() CType(Ctl(form, "cboComPort"), ComboBox).SelectedItem = Device.Port)
-        Click(form, "cmdSerial")
+        form = OpenOnPort(Of MainForm)()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

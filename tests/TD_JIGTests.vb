@@ -7,10 +7,7 @@ Public Class TD_JIGTests
     Private form As TD_JIG
 
     Private Sub Open()
-        Device.Start()
-        form = Ui.Open(Of TD_JIG)()
-        Run(Sub() CType(Ctl(form, "cboComPort"), ComboBox).SelectedItem = Device.Port)
-        Click(form, "cmdSerial")
+        form = OpenOnPort(Of TD_JIG)()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

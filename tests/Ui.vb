@@ -83,6 +83,15 @@ Public Module Ui
                    End Function)
     End Function
 
+    ' Opens a form and its serial port on the device stand-in, as a user picks the port and opens it.
+    Public Function OpenOnPort(Of T As {Form, New})() As T
+        Device.Start()
+        Dim form As T = Open(Of T)()
+        Run(Sub() CType(Ctl(form, "cboComPort"), ComboBox).SelectedItem = Device.Port)
+        Click(form, "cmdSerial")
+        Return form
+    End Function
+
     Public Function Ctl(form As Form, name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function
