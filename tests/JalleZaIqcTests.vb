@@ -79,7 +79,7 @@ Public Class JalleZaIqcTests
     <Fact>
     Public Sub TheStartScanPrintsTheLabelWhenPrintingIsOn()
         Dim serial As String = Jig.NewUnit()
-        Dim printed As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since As DateTime = DateTime.Now
         Run(Sub() CType(Ctl(form, "ckbWarPnt"), CheckBox).Checked = True)
         Jig.Scan(serial)
