@@ -3,8 +3,8 @@ Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Runs the forms under test on one UI thread, as a program does, and answers their message boxes:
-' each one shown is closed and its text kept in Messages.
+' Runs the forms under test on one UI thread, as a program does, and answers their dialogs: each
+' message box is confirmed and its text kept in Messages; other dialogs get what Answers holds.
 Public Module Ui
     Private host As Control
     Public ReadOnly Messages As New List(Of String)
@@ -32,7 +32,7 @@ Public Module Ui
                     Messages.Add(MessageText(form))
                 End SyncLock
                 Confirm(form)
-            ElseIf Answers.ContainsKey(If(form.Name <> "", form.Name, form.GetType().Name)) AndAlso form.Visible Then
+            ElseIf form.Visible AndAlso Answers.ContainsKey(If(form.Name <> "", form.Name, form.GetType().Name)) Then
                 Answers(If(form.Name <> "", form.Name, form.GetType().Name))(form)
             End If
         Next
