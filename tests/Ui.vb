@@ -115,10 +115,7 @@ Public Module Ui
 
     ' Waits, with the UI thread running, until the control's text is the one expected or the time is up.
     Public Function WaitText(form As Form, name As String, expected As String, seconds As Integer) As String
-        Dim deadline As DateTime = DateTime.Now.AddSeconds(seconds)
-        Do While Text(form, name) <> expected AndAlso DateTime.Now < deadline
-            Thread.Sleep(100)
-        Loop
+        WaitFor(Function() Text(form, name) = expected, seconds)
         Return Text(form, name)
     End Function
 
