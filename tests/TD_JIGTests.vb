@@ -72,6 +72,7 @@ Public Class TD_JIGTests
         Assert.True(Run(Function() Ctl(form, "btnFrqRd").Visible))
         Click(form, "btnFrqRd")
         Assert.Equal("6543", WaitText(form, "txbFreq", "6543", 5))
+        Assert.False(WaitFor(Function() Text(form, "txbFreq") <> "6543", 8), "the value read is overwritten after the reply timeout")
     End Sub
 
     <Fact>

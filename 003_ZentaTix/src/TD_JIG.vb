@@ -297,6 +297,7 @@ ErrorHandler:
 
                             Case "getrdfrq"
                                 txbFreq.Text = querydata(1)
+                                EnableRunTime = False
                         End Select
 
                         txbFreq.Refresh()
