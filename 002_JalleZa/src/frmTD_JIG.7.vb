@@ -144,7 +144,7 @@ Partial Public Class frmTD_JIG
                 ' Today's row is found by the first text match of the date string.
                 If UBound(Split(SameSearch, WorkDate)) > 0 Then
                     'Load the last data that have the date.
-                    SameSearch = Mid(SameSearch, InStr(SameSearch, WorkDate), InStr(SameSearch, vbCrLf) - 1)
+                    SameSearch = Mid(SameSearch, InStr(SameSearch, WorkDate), InStr(InStr(SameSearch, WorkDate), SameSearch, vbCrLf) - InStr(SameSearch, WorkDate))
                     ViewCountSet(SameSearch)
                 Else
                     'If there is no data with this date, the data information is 0.
