@@ -9,9 +9,10 @@ Public Class JalleZaSetupTests
     Private Function Start(ParamArray steps As String()) As String
         Device.Start()
         Dim program As Process = Ui.RunInOwnProcess("JalleZa", steps)
-        Dim output As String = program.StandardOutput.ReadToEnd()
-        Assert.True(program.WaitForExit(60000))
-        Return output
+        Dim ended As Boolean = program.WaitForExit(60000)
+        If Not ended Then program.Kill()
+        Assert.True(ended)
+        Return program.StandardOutput.ReadToEnd()
     End Function
 
     Private Function OpenSetup() As Form

@@ -4,8 +4,8 @@ Imports System.Reflection
 Imports MySql.Data.MySqlClient
 
 ' JalleZa's frmTD_JIG for the tests: the program's default instance (My.Forms), which frmLogin,
-' frmMqtt and frmModelSelect reach by its name, shown as the start shows it. One serves the whole
-' run: disposing it runs the program's exit, which ends the process.
+' frmMqtt and frmModelSelect reach by its name, made and shown as the start does it. One serves the
+' whole run: disposing it runs the program's exit, which ends the process.
 Public Module Jig
     Private form As Form
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
@@ -34,6 +34,8 @@ Public Module Jig
         File.WriteAllText(Label, "")
         If form Is Nothing Then
             form = Run(Function()
+                           Dim start As Object = Activator.CreateInstance(GetType(JalleZa.frmTD_JIG).Assembly.GetType("JalleZa.My.MyApplication"), True)
+                           start.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(start, Nothing)
                            Dim forms As Object = GetType(JalleZa.frmTD_JIG).Assembly.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
                            Dim main As Form = CType(forms.GetType().GetProperty("frmTD_JIG").GetValue(forms), Form)
                            main.Show()

@@ -6,7 +6,8 @@ Imports System.Threading
 ' and answers each message box, printing "MSG " and its text. Arguments: the program's file, then
 ' the steps in order: "[form.]control=text" sets a control's text, "[form.]control" clicks it (a
 ' button or radio button) on the main form, or on the dialog named. A step waits until its control
-' is there and enabled, and a step on the main form until the one before it has ended.
+' is there, enabled and where a user sees it, and a step on the main form until the one before it
+' has ended.
 Module Program
     <STAThread>
     Sub Main(args As String())
@@ -32,6 +33,7 @@ Module Program
             Dim found As Control() = If(owner Is Nothing, {}, owner.Controls.Find(names.Last(), True))
             If found.Length = 0 OrElse Not found(0).Enabled Then Continue Do
             Dim target As Control = found(0)
+            If Not CBool(target.Invoke(Function() Ui.Reachable(target))) Then Continue Do
             If parts.Length = 2 Then
                 last = target.BeginInvoke(Sub() target.Text = parts(1))
             Else

@@ -105,8 +105,24 @@ Public Module Ui
     End Sub
 
     Public Sub Click(form As Form, name As String)
-        Run(Sub() CType(Ctl(form, name), Button).PerformClick())
+        Run(Sub()
+                Assert.True(Reachable(Ctl(form, name)), name & " is not where a user can click it")
+                CType(Ctl(form, name), Button).PerformClick()
+            End Sub)
     End Sub
+
+    ' Whether a user sees the whole control: it and what holds it are visible, and it lies inside
+    ' the client area of each control that holds it.
+    Public Function Reachable(target As Control) As Boolean
+        Dim whole As Rectangle = target.RectangleToScreen(target.ClientRectangle)
+        Dim holder As Control = target
+        Do While holder.Visible
+            holder = holder.Parent
+            If holder Is Nothing Then Return True
+            If Not holder.RectangleToScreen(holder.ClientRectangle).Contains(whole) Then Return False
+        Loop
+        Return False
+    End Function
 
     ' Raises an event that has no Perform method, e.g. Raise(label, "OnDoubleClick").
     Public Sub Raise(form As Form, name As String, method As String)
