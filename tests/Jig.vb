@@ -34,9 +34,10 @@ Public Module Jig
         File.WriteAllText(Label, "")
         If form Is Nothing Then
             form = Run(Function()
-                           Dim start As Object = Activator.CreateInstance(GetType(JalleZa.frmTD_JIG).Assembly.GetType("JalleZa.My.MyApplication"), True)
+                           Dim program As Assembly = GetType(JalleZa.frmTD_JIG).Assembly
+                           Dim start As Object = Activator.CreateInstance(program.GetType("JalleZa.My.MyApplication"), True)
                            start.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(start, Nothing)
-                           Dim forms As Object = GetType(JalleZa.frmTD_JIG).Assembly.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                           Dim forms As Object = program.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
                            Dim main As Form = CType(forms.GetType().GetProperty("frmTD_JIG").GetValue(forms), Form)
                            main.Show()
                            Return main

@@ -106,8 +106,9 @@ Public Module Ui
 
     Public Sub Click(form As Form, name As String)
         Run(Sub()
-                Assert.True(Reachable(Ctl(form, name)), name & " is not where a user can click it")
-                CType(Ctl(form, name), Button).PerformClick()
+                Dim button As Button = CType(Ctl(form, name), Button)
+                Assert.True(Reachable(button), name & " is not where a user can click it")
+                button.PerformClick()
             End Sub)
     End Sub
 
