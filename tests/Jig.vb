@@ -74,7 +74,8 @@ Public Module Jig
 
     ' A barcode scan: the operator clicks the serial box and the scanner types the characters into
     ' it at once. The status box is emptied first, so that the status this scan brings can be
-    ' waited for.
+    ' waited for. The scan is over when the form's scan timer has counted down and stopped: under
+    ' Mono it ticks only as the UI thread wakes, so a scan left running would end in a later test.
     Public Sub Scan(text As String)
         SetText(form, "txbRun", "")
         Raise(form, "txbPV_SN", "OnClick")
@@ -84,6 +85,8 @@ Public Module Jig
                     box.AppendText(c)
                 Next
             End Sub)
+        Dim timer As Timer = CType(form.GetType().GetField("_InputTimer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Timer)
+        WaitFor(Function() Not Run(Function() timer.Enabled), 10)
     End Sub
 
     ' Types the password into the login dialog when it shows.
