@@ -125,8 +125,13 @@ Public Class JalleZaProductionTests
         Dim form As Form = Jig.Open(2)
         Check(form, "rdb20mm")
         Check(form, "ckbUseModelSelect")
-        Ui.Answers("frmModelSelect") = Sub(dialog) CType(Ctl(dialog, "rdbModelLuxWindow"), RadioButton).Checked = True
+        Dim dialog As Form = Run(Function() Jig.NewDialog("frmModelSelect"))
         Jig.Scan(serial)
+        Assert.True(Ui.WaitFor(Function() Run(Function() dialog.Visible), 10))
+        Thread.Sleep(2000)
+        Assert.Equal({"True", "입력 대기", "False", "False"}, Run(Function() {dialog.Visible.ToString(), Ctl(dialog, "txbModelSelectWindow").Text,
+                                                                          Checked(dialog, "rdbModelProWindow").ToString(), Checked(dialog, "rdbModelLuxWindow").ToString()}))
+        Check(dialog, "rdbModelLuxWindow")
         Assert.True(Ui.WaitFor(Function() Stored("TestStep", serial) = "21", 20))
         Assert.Equal({"LUX", "EYE"}, {Stored("P1_Model", serial), Stored("P1_CartType", serial)})
     End Sub

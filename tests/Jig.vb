@@ -9,6 +9,7 @@ Imports MySql.Data.MySqlClient
 Public Module Jig
     Private form As Form
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ReadOnly program As Assembly = GetType(JalleZa.frmTD_JIG).Assembly
     Public ReadOnly SettingsFile As String = Path.Combine(Folder, "Config", "TD_Select_Config.ini")
     Public ReadOnly Label As String = Path.Combine(Folder, "label.lbx")
     Public Const Topic As String = "welnodex/iqc"
@@ -34,10 +35,9 @@ Public Module Jig
         File.WriteAllText(Label, "")
         If form Is Nothing Then
             form = Run(Function()
-                           Dim program As Assembly = GetType(JalleZa.frmTD_JIG).Assembly
                            Dim start As Object = Activator.CreateInstance(program.GetType("JalleZa.My.MyApplication"), True)
                            start.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(start, Nothing)
-                           Dim forms As Object = program.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                           Dim forms As Object = DefaultForms()
                            Dim main As Form = CType(forms.GetType().GetProperty("frmTD_JIG").GetValue(forms), Form)
                            main.Show()
                            Return main
@@ -55,6 +55,18 @@ Public Module Jig
             Ui.Messages.Clear()
         End SyncLock
         Return form
+    End Function
+
+    ' The program's default instances (My.Forms), one set for each thread: the UI thread's is the program's.
+    Private Function DefaultForms() As Object
+        Return program.GetType("JalleZa.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+    End Function
+
+    ' A new default instance of the program's dialog (My.Forms), as the first one after a start.
+    Public Function NewDialog(name As String) As Form
+        Dim forms As Object = DefaultForms()
+        forms.GetType().GetProperty(name).SetValue(forms, Nothing)
+        Return CType(forms.GetType().GetProperty(name).GetValue(forms), Form)
     End Function
 
     ' A new T/D with its incoming values, as the supplier's data puts it in the database.

@@ -39,6 +39,8 @@ Public Class frmModelSelect
         rdbModelLuxWindow.Checked = False
         rdbTypeFaceWindow.Checked = False
         rdbTypeEyeWindow.Checked = False
+        ' The focus starts on the status box: a radio button that takes it with none checked checks itself.
+        ActiveControl = txbModelSelectWindow
 
         rdbModelProWindow.Enabled = True
         rdbModelLuxWindow.Enabled = True
