@@ -129,8 +129,8 @@ Public Class JalleZaProductionTests
         Jig.Scan(serial)
         Assert.True(Ui.WaitFor(Function() Run(Function() dialog.Visible), 10))
         Thread.Sleep(2000)
-        Assert.Equal({"True", "입력 대기", "False", "False"}, Run(Function() {dialog.Visible.ToString(), Ctl(dialog, "txbModelSelectWindow").Text,
-                                                                          Checked(dialog, "rdbModelProWindow").ToString(), Checked(dialog, "rdbModelLuxWindow").ToString()}))
+        Assert.True(Run(Function() dialog.Visible))
+        Assert.Equal({"입력 대기", "False", "False"}, {Text(dialog, "txbModelSelectWindow"), Checked(dialog, "rdbModelProWindow").ToString(), Checked(dialog, "rdbModelLuxWindow").ToString()})
         Check(dialog, "rdbModelLuxWindow")
         Assert.True(Ui.WaitFor(Function() Stored("TestStep", serial) = "21", 20))
         Assert.Equal({"LUX", "EYE"}, {Stored("P1_Model", serial), Stored("P1_CartType", serial)})
