@@ -23,6 +23,15 @@ Public Module Ui
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
         ready.WaitOne()
+        ' The runner unloads this domain at the end, and Mono aborts the threads still in it: an
+        ' abort that lands in a paint goes to Mono's error dialog, which waits for ever. So the UI
+        ' thread leaves its loop first, as WM_QUIT makes it, without closing the forms (closing
+        ' JalleZa's runs the program's exit).
+        AddHandler AppDomain.CurrentDomain.DomainUnload,
+            Sub()
+                host.Invoke(Sub() GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostQuitMessage", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {0}))
+                thread.Join(10000)
+            End Sub
     End Sub
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)

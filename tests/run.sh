@@ -18,6 +18,7 @@ for attempt in 1 2; do
         tests/bin/Debug/net48/Tests.exe -noshadow -xml tests/bin/results.xml || status=$?
     [ -s tests/bin/results.xml ] && break
     echo "The test runner ended without results (exit $status)."
+    sleep 3  # the last X server, stopped but not waited for, gives up its display number first
 done
 passed=$(grep -o 'passed="[0-9]*"' tests/bin/results.xml | head -1 | tr -dc 0-9)
 failed=$(grep -o 'failed="[0-9]*"' tests/bin/results.xml | head -1 | tr -dc 0-9)
