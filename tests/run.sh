@@ -10,15 +10,16 @@ bash services.sh
 packages="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"
 # Mono now and then dies in its own native code (a corrupted heap, then a crash report that hangs)
 # before the runner writes its results: such a run is stopped after 10 minutes and run once more.
+# The X server keeps running as it is when a client leaves (-noreset): a reset then let the tests'
+# first window now and then find no display.
 for attempt in 1 2; do
     rm -f tests/bin/results.xml
     status=0
-    MONO_IOMAP=all xvfb-run -a -s "-screen 0 1400x1000x24" env LD_PRELOAD="$PWD/stubs/ptyshim/bin/ptyshim.so" \
+    MONO_IOMAP=all xvfb-run -a -s "-screen 0 1400x1000x24 -noreset" env LD_PRELOAD="$PWD/stubs/ptyshim/bin/ptyshim.so" \
         timeout -k 10 600 mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
         tests/bin/Debug/net48/Tests.exe -noshadow -xml tests/bin/results.xml || status=$?
     [ -s tests/bin/results.xml ] && break
     echo "The test runner ended without results (exit $status)."
-    sleep 3  # the last X server, stopped but not waited for, gives up its display number first
 done
 passed=$(grep -o 'passed="[0-9]*"' tests/bin/results.xml | head -1 | tr -dc 0-9)
 failed=$(grep -o 'failed="[0-9]*"' tests/bin/results.xml | head -1 | tr -dc 0-9)
