@@ -10,8 +10,9 @@ bash services.sh
 packages="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"
 # Mono now and then dies in its own native code (a corrupted heap, then a crash report that hangs)
 # before the runner writes its results: such a run is stopped after 10 minutes and run once more.
-# The X server keeps running as it is when a client leaves (-noreset): a reset then let the tests'
-# first window now and then find no display.
+# Mono opens the display once and closes it before the tests' first window opens it again; the X
+# server's reset after its last client had left made that window now and then find no display, so
+# it runs with -noreset.
 for attempt in 1 2; do
     rm -f tests/bin/results.xml
     status=0
