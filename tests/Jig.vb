@@ -65,8 +65,9 @@ Public Module Jig
     ' A new default instance of the program's dialog (My.Forms), as the first one after a start.
     Public Function NewDialog(name As String) As Form
         Dim forms As Object = DefaultForms()
-        forms.GetType().GetProperty(name).SetValue(forms, Nothing)
-        Return CType(forms.GetType().GetProperty(name).GetValue(forms), Form)
+        Dim dialog As PropertyInfo = forms.GetType().GetProperty(name)
+        dialog.SetValue(forms, Nothing)
+        Return CType(dialog.GetValue(forms), Form)
     End Function
 
     ' A new T/D with its incoming values, as the supplier's data puts it in the database.
