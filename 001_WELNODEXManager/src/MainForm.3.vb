@@ -66,6 +66,8 @@ Partial Public Class MainForm
                 If echoCmdMessage <> "success" Then
                     GoTo TxTimeOut
                 End If
+            Else
+                GoTo TxTimeOut
             End If
 
             ' Power goes to the device as hundredths. 0.25 becomes 25 and -0.5 becomes -50, so the
@@ -105,6 +107,8 @@ Partial Public Class MainForm
                 If echoCmdMessage <> "success" Then
                     GoTo TxTimeOut
                 End If
+            Else
+                GoTo TxTimeOut
             End If
 
             txbCartBox.Text = "SUCCESS"
@@ -316,6 +320,8 @@ exitSelection:
                 If echoCmdMessage <> "success" Then
                     GoTo TxTimeOut
                 End If
+            Else
+                GoTo TxTimeOut
             End If
 
 
@@ -352,6 +358,8 @@ exitSelection:
                 If echoCmdMessage <> "success" Then
                     GoTo TxTimeOut
                 End If
+            Else
+                GoTo TxTimeOut
             End If
 
             txbShotBox.Text = "SUCCESS"
@@ -367,7 +375,7 @@ TxTimeOut:
         txbShotBox.Text = "Timeout" & Str(errCnt)
         txbShotBox.BackColor = Color.Red
 exitSelection:
-        txbCartBox.Refresh()
+        txbShotBox.Refresh()
     End Sub
 
     Private Sub cboComPort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboComPort.SelectedIndexChanged
