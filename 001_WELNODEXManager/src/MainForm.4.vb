@@ -13,7 +13,7 @@ Partial Public Class MainForm
             ' this box's text.
             txbFactory.Text = "telranor"
         End If
-        If txbFactory.Text = "" Or nudSN.Text = "" Or nudYear.Text = "0" Or nudMonth.TextAlign = "0" Or (Not rdbDevPro.Checked And Not rdbDevLux.Checked) Or (Not rdbCT030.Checked And Not rdbCT015.Checked) Then
+        If txbFactory.Text = "" Or nudSN.Text = "" Or nudYear.Text = "0" Or nudMonth.Text = "0" Or (Not rdbDevPro.Checked And Not rdbDevLux.Checked) Or (Not rdbCT030.Checked And Not rdbCT015.Checked) Then
             MsgBox("정보가 부족합니다. 빈칸을 채워주세요.")
         Else
             txbInfoBox.Visible = True
@@ -100,6 +100,8 @@ Partial Public Class MainForm
                     If tmpResult <> "success" Then
                         GoTo STARTTEST
                     End If
+                Else
+                    GoTo STARTTEST
                 End If
 
                 'ModelType COMMAND
@@ -128,6 +130,8 @@ Partial Public Class MainForm
                     If tmpResult <> "success" Then
                         GoTo STARTTEST
                     End If
+                Else
+                    GoTo STARTTEST
                 End If
 
 
@@ -157,6 +161,8 @@ Partial Public Class MainForm
                     If tmpResult <> "success" Then
                         GoTo STARTTEST
                     End If
+                Else
+                    GoTo STARTTEST
                 End If
 
                 'SN CODE COMMAND
@@ -207,6 +213,8 @@ Partial Public Class MainForm
                     If tmpResult <> "success" Then
                         GoTo STARTTEST
                     End If
+                Else
+                    GoTo STARTTEST
                 End If
 
 
@@ -290,8 +298,7 @@ ENDOF:
                 End If
 
             Else
-                ' Unlike the write handlers, a reply whose echo or brackets don't match is treated
-                ' as a failure here.
+                ' A reply whose echo or brackets don't match is treated as a failure here.
                 GoTo NSTART
             End If
 
@@ -393,6 +400,8 @@ NEND:
                     If tmpResult <> "success" Then
                         GoTo MSTART
                     End If
+                Else
+                    GoTo MSTART
                 End If
 
                 'Rear Sensor Execute COMMAND
@@ -421,6 +430,8 @@ NEND:
                     If tmpResult <> "success" Then
                         GoTo MSTART
                     End If
+                Else
+                    GoTo MSTART
                 End If
 
                 'successful.
@@ -595,6 +606,8 @@ ENDCM:
                     If tmpResult <> "success" Then
                         GoTo CMSTART
                     End If
+                Else
+                    GoTo CMSTART
                 End If
 
                 'Agency Execute COMMAND
@@ -623,6 +636,8 @@ ENDCM:
                     If tmpResult <> "success" Then
                         GoTo CMSTART
                     End If
+                Else
+                    GoTo CMSTART
                 End If
 
                 'successful.
