@@ -50,6 +50,8 @@ Partial Public Class MainForm
                 Else
                     GoTo TimeoutProc
                 End If
+            Else
+                GoTo TimeoutProc
             End If
 
             txbAuthBox.Text = "SUCCESS"
@@ -301,6 +303,8 @@ ProcFinish:
                 Else
                     GoTo TimeoutProc
                 End If
+            Else
+                GoTo TimeoutProc
             End If
 
             txbAuthBoxDev.Text = "SUCCESS"
@@ -583,6 +587,8 @@ ProcFinish:
                 Else
                     GoTo TimeoutProc
                 End If
+            Else
+                GoTo TimeoutProc
             End If
 
             txbInfoBoxDev.Text = "SUCCESS"
