@@ -644,7 +644,7 @@ Partial Class MainForm
         Me.nudMonth.Font = New System.Drawing.Font("굴림", 14.25!, System.Drawing.FontStyle.Bold)
         Me.nudMonth.ForeColor = System.Drawing.Color.Blue
         Me.nudMonth.Location = New System.Drawing.Point(313, 163)
-        Me.nudMonth.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.nudMonth.Maximum = New Decimal(New Integer() {12, 0, 0, 0})
         Me.nudMonth.Name = "nudMonth"
         Me.nudMonth.Size = New System.Drawing.Size(57, 35)
         Me.nudMonth.TabIndex = 69
