@@ -32,6 +32,7 @@ Public Class frmModelSelect
         ' Clears any earlier choice before the timer starts, so a stale CartType cannot close the
         ' dialog on its first ticks.
         frmTD_JIG.CartType = frmTD_JIG.CART_TYPE.CART_NONE
+        CloseTIme = 0
 
         ' Unchecking fires CheckedChanged only for radios that were checked, which puts their
         ' colours back to black.
