@@ -279,7 +279,7 @@ Partial Public Class frmTD_JIG
                 txbPV_SN.Clear()
                 txbPV_SN.AppendText(Tempstr)
                 txtPVSN = Tempstr
-                LoadDB()
+                If LoadDB() Then GoTo error1
                 LoadGrade()
                 cmdDisplay("Start measurement.")
 
