@@ -432,7 +432,7 @@ Partial Public Class frmTD_JIG
             txbCartridgePD1.Refresh()
 
             Return_SN_Msg = TD_SNSearch()
-            If UCase(Mid(Return_SN_Msg, 1, 3)) <> "DIT" Or UCase(Mid(Return_SN_Msg, 1, 1)) <> "J" Then
+            If UCase(Mid(Return_SN_Msg, 1, 3)) <> "DIT" And UCase(Mid(Return_SN_Msg, 1, 1)) <> "J" Then
                 If SetAuth() Then
                     WriteFailCheck = True
                     txbCartridgePD1.BackColor = Color.OrangeRed
