@@ -75,9 +75,10 @@ Partial Public Class frmTD_JIG
 
         SendData(cmdMessage)
 
-        ' A reply that is empty or has no comma makes InStr return 0. Mid then gets a length of -1
-        ' and throws instead of this function returning True.
+        ' A reply that is empty or has no comma makes InStr return 0, and this function returns
+        ' True.
         retRecv = PollingReceiveData(5000)
+        If InStr(1, retRecv, ",") = 0 Then Return True
 
         ' Step 2. Check Scan_Data
         If UCase(Mid(retRecv, 1, InStr(1, retRecv, ",") - 1)) <> txbPV_SN.Text Then
@@ -87,7 +88,7 @@ Partial Public Class frmTD_JIG
         Else
             ' Fields are read at fixed character positions, each tried at two starts one apart. A
             ' reply whose earlier field is one character shorter still lines up.
-            If Mid(retRecv, 12, 2) = CartType.ToString Or Mid(retRecv, 11, 2) = CartType.ToString Then
+            If Not (Mid(retRecv, 12, 2) = CStr(CartType) Or Mid(retRecv, 11, 2) = CStr(CartType)) Then
                 Return True
             Else
                 ' Step 3. Check Freq
@@ -610,10 +611,8 @@ Partial Public Class frmTD_JIG
 
             End If
 
-        Catch ex2 As NullReferenceException
         Catch ex As Exception
-            ' NullReferenceException is taken by the earlier clause and dropped without a message.
-            ' Every other exception is shown here.
+            ' Every exception is shown here.
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub

@@ -110,7 +110,8 @@ Module DeviceSim
     End Function
 
     ' Commands without the "sb" prefix: the TD jig, the aging rack and the test jig. Most answer
-    ' with their value; cartinfo answers its fields with ", " between them, as the jig does.
+    ' with their value; cartinfo answers its fields with the frequency right-aligned in six
+    ' places, where the jig's caller reads the type and the frequency.
     Private Function JigCommand(command As String, value As String) As String
         Dim fields As String() = value.Split(","c)
         Select Case command
@@ -137,7 +138,7 @@ Module DeviceSim
                 Return command & " " & Store("cartinfo").Split(","c)(0)
             Case "cartinfo"
                 Store("cartinfo") = value
-                Return command & " " & String.Join(", ", fields)
+                Return command & " " & fields(0) & "," & fields(1) & "," & fields(2).PadLeft(6) & "," & String.Join(",", fields, 3, fields.Length - 3)
             Case "setsvfrq", "runbeep", "setmfreq", "rshdelay", "setctype", "setdtype", "sethertz", "setontim"
                 Return command & " " & value
         End Select
