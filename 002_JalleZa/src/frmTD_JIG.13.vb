@@ -281,8 +281,10 @@ Partial Public Class frmTD_JIG
                     End If
                 End If
             End If
-        Catch ex As Exception
+        Catch ex As TimeoutException
 
+        Catch ex As Exception
+            Trace.WriteLine(ex.ToString())
         End Try
     End Sub
 
