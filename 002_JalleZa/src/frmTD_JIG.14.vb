@@ -474,7 +474,7 @@ Partial Public Class frmTD_JIG
         txbCapacitorPD1.Refresh()
         lblCartridgePD1.Refresh()
         txbCartridgePD1.Refresh()
-        gpbCheckGrade.Refresh()
+        gpbCartType.Refresh()
     End Sub
 #End Region
 #Region "Auto Aging"
