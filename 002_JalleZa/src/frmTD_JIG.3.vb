@@ -13,18 +13,20 @@ Partial Public Class frmTD_JIG
             If printer_state(txbPrintApply.Text) = True Then
                 Dim arg_label As String = txbLabel1.Text
                 doc.Open(arg_label)
+                Try
+                    Dim i As Boolean = doc.SetPrinter(txbPrintApply.Text, True)
 
-                Dim i As Boolean = doc.SetPrinter(txbPrintApply.Text, True)
+                    ' The same text goes to both the barcode object and the text object; both object
+                    ' names come from the settings file.
+                    doc.GetObject(txbCode1.Text).Text = printtext
+                    doc.GetObject(txbText1.Text).Text = printtext
 
-                ' The same text goes to both the barcode object and the text object; both object
-                ' names come from the settings file.
-                doc.GetObject(txbCode1.Text).Text = printtext
-                doc.GetObject(txbText1.Text).Text = printtext
-
-                doc.StartPrint("", bpac.PrintOptionConstants.bpoDefault)
-                doc.PrintOut(CInt(nudPrintCount.Value), bpac.PrintOptionConstants.bpoDefault)
-                doc.EndPrint()
-                doc.Close()
+                    doc.StartPrint("", bpac.PrintOptionConstants.bpoDefault)
+                    doc.PrintOut(CInt(nudPrintCount.Value), bpac.PrintOptionConstants.bpoDefault)
+                    doc.EndPrint()
+                Finally
+                    doc.Close()
+                End Try
             Else
                 MsgBox("프린터 연결이 잘못되었습니다. 전원이나 케이블을 확인하여 주십시오.", MsgBoxStyle.Exclamation)
                 Exit Sub
