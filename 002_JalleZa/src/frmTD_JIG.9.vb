@@ -72,6 +72,8 @@ Partial Public Class frmTD_JIG
                     txbRun.Text = "통신 에러"
                     txbRun.BackColor = Color.Red
                     txbRun.Refresh()
+                    btnRunIQC.Enabled = True
+                    btnRunIQC.Refresh()
                     Exit Sub
                 Else
                 End If
@@ -289,6 +291,8 @@ Partial Public Class frmTD_JIG
                     txbCapacitor.Text = "FAIL"
                     txbGrade.Refresh()
                     txbCapacitor.Refresh()
+                    btnRunIQC.Enabled = True
+                    btnRunIQC.Refresh()
 
                     Exit Sub
                 End If
@@ -297,11 +301,11 @@ Partial Public Class frmTD_JIG
                 ' none selected.
                 RegMeasure.MeasureValue(0) = 0 ' 측정이 안되었거나 프로가공 전류 한계치 FAIL에 속할 경우 주파수 값
                 For cntVal = 1 To RelayCnt.Length - 1
-                    ' The first reading at or below ProMAX becomes the start point. The first hit
-                    ' stores the loop index cntVal, and later hits store the relay number. Example
+                    ' The first reading at or below ProMAX becomes the start point. Every hit
+                    ' stores the relay number. Example
                     ' with ProMAX 2.0 and readings 1.5, 1.9, 2.3: channel 2 is chosen.
                     If (RegMeasure.MeasureValue(RelayCnt(cntVal)) <= ProMAX And RegMeasure.MeasureValue(0) = 0) Then
-                        RegMeasure.MeasureValue(0) = cntVal ' 검색 주파수를 먼저 지정하여 목적 주파수 기준점을 확보해야 합니다.
+                        RegMeasure.MeasureValue(0) = RelayCnt(cntVal) ' 검색 주파수를 먼저 지정하여 목적 주파수 기준점을 확보해야 합니다.
                     End If
                     If RegMeasure.MeasureValue(0) <> 0 Then ' 검출주파수가 있는 경우에만 비교
                         If RegMeasure.MeasureValue(RegMeasure.MeasureValue(0)) < RegMeasure.MeasureValue(RelayCnt(cntVal)) Then ' 검출된 주파수 값이 검색 주파수 값보다 크면
