@@ -363,6 +363,7 @@ Partial Public Class AgingForm
                                 Else
                                     If Val(tmpData(2)) = 1 Then
                                         tString = vbCrLf & "START TIME,CH,SC,EXT,AMP,CT"
+                                        txbCmdWindow(Val(tmpData(1))).AppendText(tString)
                                     Else
                                         tString = vbCrLf & TimeOfDay & " AGING STOP"
                                         txbCmdWindow(Val(tmpData(1))).AppendText(tString)
