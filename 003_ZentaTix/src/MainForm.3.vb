@@ -170,6 +170,7 @@ Partial Public Class MainForm
                 SerialPort1.WriteLine(SendMessage)
             Else
                 MsgBox("통신 포트가 열리지 않았습니다.")
+                Return True
             End If
         Catch ex As Exception
             Return True
@@ -372,6 +373,8 @@ SuccessProc:
                 If Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1) <> "success" Then       'Space + "success" + "]"
                     GoTo FailProc
                 End If
+            Else
+                GoTo FailProc
             End If
 
             ' The opposite of the read scaling: 0.25 in the box is sent as 25. Assigning to an
@@ -393,6 +396,8 @@ SuccessProc:
                 If Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1) <> "success" Then       'Space + "success" + "]"
                     GoTo FailProc
                 End If
+            Else
+                GoTo FailProc
             End If
             txbCartBox.Text = "SUCCESS"
             txbCartBox.BackColor = Color.Green
