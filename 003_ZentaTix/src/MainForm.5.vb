@@ -158,6 +158,8 @@ UvDone:
                     If tmpAutoLocalMsg <> "success" Then
                         GoTo UvTimeOut
                     End If
+                Else
+                    GoTo UvTimeOut
                 End If
             End If
 
@@ -183,6 +185,8 @@ UvDone:
                     If tmpAutoLocalMsg <> "success" Then
                         GoTo UvTimeOut
                     End If
+                Else
+                    GoTo UvTimeOut
                 End If
             End If
             txbSensorBox.Text = "SUCCESS"
@@ -334,6 +338,8 @@ UvDone:
                     If tmpAutoLocalMsg <> "success" Then
                         GoTo UvTimeOut
                     End If
+                Else
+                    GoTo UvTimeOut
                 End If
             End If
             tmpCmdMessage = "ctagency"
@@ -358,6 +364,8 @@ UvDone:
                     If tmpAutoLocalMsg <> "success" Then
                         GoTo UvTimeOut
                     End If
+                Else
+                    GoTo UvTimeOut
                 End If
             End If
             txbLocalBox.Text = "SUCCESS"
@@ -416,6 +424,8 @@ UvDone:
                     If tmpAutoLocalMsg <> "success" Then
                         GoTo UvTimeOut
                     End If
+                Else
+                    GoTo UvTimeOut
                 End If
             End If
             txbAuthBox.Text = "SUCCESS"
@@ -651,6 +661,8 @@ UvDone:
                     If tmpCmdLocalMsg <> "success" Then
                         GoTo UvTimeOut
                     End If
+                Else
+                    GoTo UvTimeOut
                 End If
             End If
             txbAuthBoxDev.Text = "SUCCESS"
