@@ -28,6 +28,10 @@ Partial Public Class MainForm
         rdbDevProDev.Refresh()
         rdbDevLuxDev.Checked = False
         rdbDevLuxDev.Refresh()
+        txbAbroadDev.Text = ""
+        txbAbroadDev.Refresh()
+        txbAgencyDev.Text = ""
+        txbAgencyDev.Refresh()
         txbInfoBoxDev.Visible = True
         txbInfoBoxDev.Text = "RUNNING"
         txbInfoBoxDev.BackColor = Color.GreenYellow
