@@ -614,7 +614,7 @@ Partial Class MainForm
         Me.nudMonth.ForeColor = System.Drawing.Color.Blue
         Me.nudMonth.Location = New System.Drawing.Point(274, 130)
         Me.nudMonth.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.nudMonth.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.nudMonth.Maximum = New Decimal(New Integer() {12, 0, 0, 0})
         Me.nudMonth.Name = "nudMonth"
         Me.nudMonth.Size = New System.Drawing.Size(50, 29)
         Me.nudMonth.TabIndex = 69
