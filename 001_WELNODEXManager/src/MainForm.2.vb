@@ -339,6 +339,7 @@ Partial Public Class MainForm
 
             Else
                 MsgBox("통신 포트가 열리지 않았습니다.")
+                Return True
             End If
         Catch ex As Exception
             Return True
