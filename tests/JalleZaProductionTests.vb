@@ -134,10 +134,18 @@ Public Class JalleZaProductionTests
         Check(dialog, "rdbModelLuxWindow")
         Assert.True(Ui.WaitFor(Function() Stored("TestStep", serial) = "21", 20))
         Assert.Equal({"LUX", "EYE"}, {Stored("P1_Model", serial), Stored("P1_CartType", serial)})
+
+        ' The dialog opens again for the next unit, and a choice made before its first tick
+        ' closes it too.
+        Dim nextSerial As String = InspectedUnit()
+        Jig.Scan(nextSerial)
+        Assert.True(Ui.WaitFor(Function() Run(Function() dialog.Visible AndAlso Text(dialog, "txbModelSelectWindow") = "입력 대기"), 10))
+        Check(dialog, "rdbModelProWindow")
+        Assert.True(Ui.WaitFor(Function() Stored("TestStep", nextSerial) = "21", 20))
     End Sub
 
     <Fact>
-    Public Sub ThePerformanceTestFailsAUnitOutsideTheErrorFactor()
+    Public Sub ThePerformanceTestFailsAUnitOutsideTheErrorFactorAndOneNotInTheDatabase()
         Dim serial As String = InspectedUnit()
         Environment.SetEnvironmentVariable("VISA_READING", "1.90")
         Dim form As Form = Jig.Open(3)
@@ -146,6 +154,13 @@ Public Class JalleZaProductionTests
         Click(form, "btnRunPD2")
         Assert.Equal("NG", Text(form, "txbJudge"))
         Assert.Equal("1.9", Stored("P2_Current", serial))
+
+        ' Not judged against the current that the unit before it was measured with at IQC.
+        Environment.SetEnvironmentVariable("VISA_READING", "1.78")
+        Jig.Query("DELETE FROM jomtCartridgeTbl WHERE PV_SN = 'DIT9999999'")
+        SetText(form, "txbPV_SN", "DIT9999999")
+        Click(form, "btnRunPD2")
+        Assert.Equal("NG", Text(form, "txbJudge"))
     End Sub
 
     <Fact>
