@@ -1,6 +1,6 @@
 #!/bin/bash
 # Starts the servers JalleZa needs on this machine (see README.md): MariaDB with JalleZa's database
-# (002_JalleZa/src/schema.sql) and the user that App.config's connection string names, and the
+# (JalleZa/src/schema.sql) and the user that App.config's connection string names, and the
 # MQTT broker mosquitto, and CUPS with a PDF queue. Run as root; does what is still missing and can run again.
 set -e
 cd "$(dirname "$0")"
@@ -13,10 +13,10 @@ if ! mariadb-admin ping >/dev/null 2>&1; then
 fi
 
 # Database, user and password as the connection string in App.config gives them.
-connection=$(grep -o 'connectionString="[^"]*"' 002_JalleZa/src/App.config | head -1 | tr -d '"')
+connection=$(grep -o 'connectionString="[^"]*"' JalleZa/src/App.config | head -1 | tr -d '"')
 setting() { tr ';' '\n' <<<"${connection#connectionString=}" | sed -n "s/^$1=//p"; }
 database=$(setting Database) user=$(setting Uid) password=$(setting Pwd)
-mariadb < 002_JalleZa/src/schema.sql
+mariadb < JalleZa/src/schema.sql
 mariadb -e "CREATE USER IF NOT EXISTS '$user'@'localhost' IDENTIFIED BY '$password';
             GRANT ALL PRIVILEGES ON \`$database\`.* TO '$user'@'localhost';"
 

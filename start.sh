@@ -4,10 +4,10 @@
 set -e
 cd "$(dirname "$0")"
 case "$1" in
-    ZentaTix) project=003_ZentaTix/src/ZentaTix.vbproj ;;
-    AgingForm) project=003_ZentaTix/AgingForm/AgingForm.vbproj ;;
-    TD_JIG) project=003_ZentaTix/TD_JIG/TD_JIG.vbproj ;;
-    JalleZa) project=002_JalleZa/src/JalleZa.vbproj; bash services.sh ;;
+    ZentaTix) project=ZentaTix/src/ZentaTix.vbproj ;;
+    AgingForm) project=ZentaTix/AgingForm/AgingForm.vbproj ;;
+    TD_JIG) project=ZentaTix/TD_JIG/TD_JIG.vbproj ;;
+    JalleZa) project=JalleZa/src/JalleZa.vbproj; bash services.sh ;;
     *) echo "usage: bash start.sh ZentaTix|AgingForm|TD_JIG|JalleZa"; exit 2 ;;
 esac
 dotnet build "$project" -nologo -v q
