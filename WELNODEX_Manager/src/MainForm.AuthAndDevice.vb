@@ -6,7 +6,7 @@ Partial Public Class MainForm
     ''' This sends the cartridge authentication command and reports success only when the reply
     ''' echoes "cartauth" and carries "success".
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+    Private Sub btnAuthCart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuthCart.Click
         Dim retry As Integer
 
         txbAuthBox.Visible = True
@@ -71,7 +71,7 @@ TimeoutProc:
 ProcFinish:
         txbAuthBox.Refresh()
     End Sub
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+    Private Sub btnToday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnToday.Click
         Dim currYear As String
         Dim currMonth As String
         ' Characters 3 and 4 of the four-digit year give the two-digit year. The month is padded
@@ -265,7 +265,7 @@ ProcFinish:
     ''' This is the same flow as the cartridge authentication, but with "mainauth" and the
     ''' device-side status box.
     ''' </summary>
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub btnAuthDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuthDev.Click
         Dim retry As Integer
 
         txbAuthBoxDev.Visible = True
@@ -321,7 +321,7 @@ TimeoutProc:
 ProcFinish:
         txbAuthBoxDev.Refresh()
     End Sub
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+    Private Sub btnTodayDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTodayDev.Click
         Dim currYear As String
         Dim currMonth As String
         currYear = Year(Now)
@@ -365,7 +365,7 @@ ProcFinish:
     ''' This reads the stored configuration and fills the device fields. It reports FAIL on any
     ''' unparsable reply.
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+    Private Sub btnRdInfoDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdInfoDev.Click
         'ReadDevInfo
         Dim rxDevKind As String
         Dim cmdParamFirst As String
@@ -502,7 +502,7 @@ ProcFinish:
     ''' This writes factory, date and serial, device kind, region and agency as one comma-separated
     ''' command. It requires every field to be filled.
     ''' </summary>
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub btnWrInfoDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrInfoDev.Click
         Dim newDeviceKind As String
         Dim newDevInfo As String
         Dim newSNLen As Integer

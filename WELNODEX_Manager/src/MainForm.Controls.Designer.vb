@@ -36,8 +36,8 @@ Partial Class MainForm
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents gpbLocal As System.Windows.Forms.GroupBox
     Friend WithEvents txbLocalBox As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnRdLocal As System.Windows.Forms.Button
+    Friend WithEvents btnWrLocal As System.Windows.Forms.Button
     Friend WithEvents txbAgency As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents txbAbroad As System.Windows.Forms.TextBox
@@ -46,22 +46,22 @@ Partial Class MainForm
     Friend WithEvents txbModel As System.Windows.Forms.TextBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents txbInfoBox As System.Windows.Forms.TextBox
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents btnRdInfo As System.Windows.Forms.Button
+    Friend WithEvents btnWrInfo As System.Windows.Forms.Button
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents txbFactory As System.Windows.Forms.TextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents gpbSensor As System.Windows.Forms.GroupBox
     Friend WithEvents txbSensorBox As System.Windows.Forms.TextBox
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents btnRdSensor As System.Windows.Forms.Button
+    Friend WithEvents btnWrSensor As System.Windows.Forms.Button
     Friend WithEvents txbRear As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents txbFront As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents gpbAuth As System.Windows.Forms.GroupBox
     Friend WithEvents txbAuthBox As System.Windows.Forms.TextBox
-    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents btnAuthCart As System.Windows.Forms.Button
     Friend WithEvents gpbCartSet As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents txbAgencyDev As System.Windows.Forms.TextBox
@@ -70,8 +70,8 @@ Partial Class MainForm
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents txbInfoBoxDev As System.Windows.Forms.TextBox
-    Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents btnRdInfoDev As System.Windows.Forms.Button
+    Friend WithEvents btnWrInfoDev As System.Windows.Forms.Button
     Friend WithEvents txbFactoryDev As System.Windows.Forms.TextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents rdbDevLuxDev As System.Windows.Forms.RadioButton
@@ -80,10 +80,10 @@ Partial Class MainForm
     Friend WithEvents rdbDevPro As System.Windows.Forms.RadioButton
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents btnToday As System.Windows.Forms.Button
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents txbBarcode As System.Windows.Forms.TextBox
     Friend WithEvents nudSN As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudSNDev As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents btnTodayDev As System.Windows.Forms.Button
 End Class

@@ -2,7 +2,7 @@ Option Explicit On
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub btnWrInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrInfo.Click
 
         ' Declared outside the Try so the failure label can show it: 0 means the send failed or an
         ' exception came before any receive, 1 means a reply was awaited for the step that failed.
@@ -245,7 +245,7 @@ ENDOF:
     ''' Reads the front value, then the rear value. Both boxes are cleared first so a failed read
     ''' cannot leave an old value that the write button would accept.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub btnRdSensor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdSensor.Click
 
         txbFront.Text = ""
         txbFront.Refresh()
@@ -353,7 +353,7 @@ NEND:
         txbSensorBox.Refresh()
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub btnWrSensor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrSensor.Click
 
         Dim nRetry As Integer
         ' Both values must be present. After a partly failed read one box is empty, so the write
@@ -458,7 +458,7 @@ MEND:
     ''' Reads the region and agency codes the same way the sensor read does. Both boxes are cleared
     ''' first so a partial failure leaves an empty box, which the write button refuses.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnRdLocal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdLocal.Click
 
         txbAbroad.Text = ""
         txbAbroad.Refresh()
@@ -559,7 +559,7 @@ ENDCM:
         txbLocalBox.Refresh()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnWrLocal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrLocal.Click
 
         Dim nRetry As Integer
         ' Both codes must be present before anything is sent. The abroad code is written before

@@ -386,7 +386,7 @@ exitSelection:
     Private Sub rdbCT080_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub btnRdInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdInfo.Click
         Dim errCnt As Integer
         Dim headerChar As String
         Dim trailerChar As String

@@ -29,7 +29,7 @@ Partial Public Class MainForm
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents txbBarcodeDev As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
-    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents btnAuthDev As System.Windows.Forms.Button
     Friend WithEvents txbAuthBoxDev As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
     Friend WithEvents txbRunMode As System.Windows.Forms.TextBox
@@ -38,8 +38,8 @@ Partial Public Class MainForm
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents lblRFCnt As System.Windows.Forms.Label
     Friend WithEvents txbDevInfoBox As System.Windows.Forms.TextBox
-    Friend WithEvents Button11 As System.Windows.Forms.Button
-    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents btnRdStatDev As System.Windows.Forms.Button
+    Friend WithEvents btnWrStatDev As System.Windows.Forms.Button
     Friend WithEvents txbReadyTime As System.Windows.Forms.TextBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents txbRuntime As System.Windows.Forms.TextBox
@@ -47,8 +47,8 @@ Partial Public Class MainForm
     Friend WithEvents tbcDevice As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents Button14 As System.Windows.Forms.Button
-    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents btnFirmware As System.Windows.Forms.Button
+    Friend WithEvents btnBluetooth As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents nudYearDev As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudMonthDev As System.Windows.Forms.NumericUpDown

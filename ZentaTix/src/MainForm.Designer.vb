@@ -40,8 +40,8 @@ Partial Class MainForm
         Me.DelayTimer = New System.Windows.Forms.Timer(Me.components)
         Me.gpbLocal = New System.Windows.Forms.GroupBox()
         Me.txbLocalBox = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnRdLocal = New System.Windows.Forms.Button()
+        Me.btnWrLocal = New System.Windows.Forms.Button()
         Me.txbAgency = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.txbAbroad = New System.Windows.Forms.TextBox()
@@ -54,40 +54,40 @@ Partial Class MainForm
         Me.nudSN = New System.Windows.Forms.NumericUpDown()
         Me.Label28 = New System.Windows.Forms.Label()
         Me.txbBarcode = New System.Windows.Forms.TextBox()
-        Me.Button15 = New System.Windows.Forms.Button()
+        Me.btnToday = New System.Windows.Forms.Button()
         Me.Label27 = New System.Windows.Forms.Label()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.rdbDevLux = New System.Windows.Forms.RadioButton()
         Me.rdbDevPro = New System.Windows.Forms.RadioButton()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.txbInfoBox = New System.Windows.Forms.TextBox()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
+        Me.btnRdInfo = New System.Windows.Forms.Button()
+        Me.btnWrInfo = New System.Windows.Forms.Button()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.txbFactory = New System.Windows.Forms.TextBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.txbModel = New System.Windows.Forms.TextBox()
         Me.gpbSensor = New System.Windows.Forms.GroupBox()
         Me.txbSensorBox = New System.Windows.Forms.TextBox()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
+        Me.btnRdSensor = New System.Windows.Forms.Button()
+        Me.btnWrSensor = New System.Windows.Forms.Button()
         Me.txbRear = New System.Windows.Forms.TextBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.txbFront = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.gpbAuth = New System.Windows.Forms.GroupBox()
         Me.txbAuthBox = New System.Windows.Forms.TextBox()
-        Me.Button8 = New System.Windows.Forms.Button()
+        Me.btnAuthCart = New System.Windows.Forms.Button()
         Me.gpbCartSet = New System.Windows.Forms.GroupBox()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
-        Me.Button7 = New System.Windows.Forms.Button()
+        Me.btnAuthDev = New System.Windows.Forms.Button()
         Me.txbAuthBoxDev = New System.Windows.Forms.TextBox()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
         Me.Label23 = New System.Windows.Forms.Label()
         Me.nudMonthDev = New System.Windows.Forms.NumericUpDown()
         Me.nudYearDev = New System.Windows.Forms.NumericUpDown()
         Me.nudSNDev = New System.Windows.Forms.NumericUpDown()
-        Me.Button13 = New System.Windows.Forms.Button()
+        Me.btnTodayDev = New System.Windows.Forms.Button()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label31 = New System.Windows.Forms.Label()
@@ -101,8 +101,8 @@ Partial Class MainForm
         Me.Label20 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.txbInfoBoxDev = New System.Windows.Forms.TextBox()
-        Me.Button9 = New System.Windows.Forms.Button()
-        Me.Button10 = New System.Windows.Forms.Button()
+        Me.btnRdInfoDev = New System.Windows.Forms.Button()
+        Me.btnWrInfoDev = New System.Windows.Forms.Button()
         Me.txbFactoryDev = New System.Windows.Forms.TextBox()
         Me.Label18 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
@@ -113,8 +113,8 @@ Partial Class MainForm
         Me.Label22 = New System.Windows.Forms.Label()
         Me.lblRFCnt = New System.Windows.Forms.Label()
         Me.txbDevInfoBox = New System.Windows.Forms.TextBox()
-        Me.Button11 = New System.Windows.Forms.Button()
-        Me.Button12 = New System.Windows.Forms.Button()
+        Me.btnRdStatDev = New System.Windows.Forms.Button()
+        Me.btnWrStatDev = New System.Windows.Forms.Button()
         Me.txbReadyTime = New System.Windows.Forms.TextBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.txbRuntime = New System.Windows.Forms.TextBox()
@@ -122,8 +122,8 @@ Partial Class MainForm
         Me.tbcDevice = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
-        Me.Button14 = New System.Windows.Forms.Button()
-        Me.Button16 = New System.Windows.Forms.Button()
+        Me.btnFirmware = New System.Windows.Forms.Button()
+        Me.btnBluetooth = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.gpbCart.SuspendLayout()
         Me.gpbShot.SuspendLayout()
@@ -474,8 +474,8 @@ Partial Class MainForm
         'gpbLocal
         '
         Me.gpbLocal.Controls.Add(Me.txbLocalBox)
-        Me.gpbLocal.Controls.Add(Me.Button1)
-        Me.gpbLocal.Controls.Add(Me.Button2)
+        Me.gpbLocal.Controls.Add(Me.btnRdLocal)
+        Me.gpbLocal.Controls.Add(Me.btnWrLocal)
         Me.gpbLocal.Controls.Add(Me.txbAgency)
         Me.gpbLocal.Controls.Add(Me.Label1)
         Me.gpbLocal.Controls.Add(Me.txbAbroad)
@@ -501,25 +501,25 @@ Partial Class MainForm
         Me.txbLocalBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txbLocalBox.Visible = False
         '
-        'Button1
+        'btnRdLocal
         '
-        Me.Button1.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button1.Location = New System.Drawing.Point(166, 81)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(72, 35)
-        Me.Button1.TabIndex = 44
-        Me.Button1.Text = "읽기"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnRdLocal.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnRdLocal.Location = New System.Drawing.Point(166, 81)
+        Me.btnRdLocal.Name = "btnRdLocal"
+        Me.btnRdLocal.Size = New System.Drawing.Size(72, 35)
+        Me.btnRdLocal.TabIndex = 44
+        Me.btnRdLocal.Text = "읽기"
+        Me.btnRdLocal.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnWrLocal
         '
-        Me.Button2.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button2.Location = New System.Drawing.Point(251, 81)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(72, 35)
-        Me.Button2.TabIndex = 42
-        Me.Button2.Text = "쓰기"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnWrLocal.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnWrLocal.Location = New System.Drawing.Point(251, 81)
+        Me.btnWrLocal.Name = "btnWrLocal"
+        Me.btnWrLocal.Size = New System.Drawing.Size(72, 35)
+        Me.btnWrLocal.TabIndex = 42
+        Me.btnWrLocal.Text = "쓰기"
+        Me.btnWrLocal.UseVisualStyleBackColor = True
         '
         'txbAgency
         '
@@ -574,7 +574,7 @@ Partial Class MainForm
         Me.gpbInfo.Controls.Add(Me.nudSN)
         Me.gpbInfo.Controls.Add(Me.Label28)
         Me.gpbInfo.Controls.Add(Me.txbBarcode)
-        Me.gpbInfo.Controls.Add(Me.Button15)
+        Me.gpbInfo.Controls.Add(Me.btnToday)
         Me.gpbInfo.Controls.Add(Me.Label27)
         Me.gpbInfo.Controls.Add(Me.Label5)
         Me.gpbInfo.Controls.Add(Me.Label26)
@@ -582,8 +582,8 @@ Partial Class MainForm
         Me.gpbInfo.Controls.Add(Me.rdbDevPro)
         Me.gpbInfo.Controls.Add(Me.Label11)
         Me.gpbInfo.Controls.Add(Me.txbInfoBox)
-        Me.gpbInfo.Controls.Add(Me.Button3)
-        Me.gpbInfo.Controls.Add(Me.Button4)
+        Me.gpbInfo.Controls.Add(Me.btnRdInfo)
+        Me.gpbInfo.Controls.Add(Me.btnWrInfo)
         Me.gpbInfo.Controls.Add(Me.Label6)
         Me.gpbInfo.Controls.Add(Me.txbFactory)
         Me.gpbInfo.Controls.Add(Me.Label8)
@@ -680,15 +680,15 @@ Partial Class MainForm
         Me.txbBarcode.TabIndex = 56
         Me.txbBarcode.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Button15
+        'btnToday
         '
-        Me.Button15.Font = New System.Drawing.Font("굴림", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button15.Location = New System.Drawing.Point(98, 132)
-        Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(52, 28)
-        Me.Button15.TabIndex = 55
-        Me.Button15.Text = "금일"
-        Me.Button15.UseVisualStyleBackColor = True
+        Me.btnToday.Font = New System.Drawing.Font("굴림", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnToday.Location = New System.Drawing.Point(98, 132)
+        Me.btnToday.Name = "btnToday"
+        Me.btnToday.Size = New System.Drawing.Size(52, 28)
+        Me.btnToday.TabIndex = 55
+        Me.btnToday.Text = "금일"
+        Me.btnToday.UseVisualStyleBackColor = True
         '
         'Label27
         '
@@ -756,25 +756,25 @@ Partial Class MainForm
         Me.txbInfoBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txbInfoBox.Visible = False
         '
-        'Button3
+        'btnRdInfo
         '
-        Me.Button3.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button3.Location = New System.Drawing.Point(166, 200)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(72, 35)
-        Me.Button3.TabIndex = 44
-        Me.Button3.Text = "읽기"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.btnRdInfo.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnRdInfo.Location = New System.Drawing.Point(166, 200)
+        Me.btnRdInfo.Name = "btnRdInfo"
+        Me.btnRdInfo.Size = New System.Drawing.Size(72, 35)
+        Me.btnRdInfo.TabIndex = 44
+        Me.btnRdInfo.Text = "읽기"
+        Me.btnRdInfo.UseVisualStyleBackColor = True
         '
-        'Button4
+        'btnWrInfo
         '
-        Me.Button4.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button4.Location = New System.Drawing.Point(252, 200)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(72, 35)
-        Me.Button4.TabIndex = 42
-        Me.Button4.Text = "쓰기"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.btnWrInfo.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnWrInfo.Location = New System.Drawing.Point(252, 200)
+        Me.btnWrInfo.Name = "btnWrInfo"
+        Me.btnWrInfo.Size = New System.Drawing.Size(72, 35)
+        Me.btnWrInfo.TabIndex = 42
+        Me.btnWrInfo.Text = "쓰기"
+        Me.btnWrInfo.UseVisualStyleBackColor = True
         '
         'Label6
         '
@@ -825,8 +825,8 @@ Partial Class MainForm
         'gpbSensor
         '
         Me.gpbSensor.Controls.Add(Me.txbSensorBox)
-        Me.gpbSensor.Controls.Add(Me.Button5)
-        Me.gpbSensor.Controls.Add(Me.Button6)
+        Me.gpbSensor.Controls.Add(Me.btnRdSensor)
+        Me.gpbSensor.Controls.Add(Me.btnWrSensor)
         Me.gpbSensor.Controls.Add(Me.txbRear)
         Me.gpbSensor.Controls.Add(Me.Label12)
         Me.gpbSensor.Controls.Add(Me.txbFront)
@@ -852,25 +852,25 @@ Partial Class MainForm
         Me.txbSensorBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txbSensorBox.Visible = False
         '
-        'Button5
+        'btnRdSensor
         '
-        Me.Button5.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button5.Location = New System.Drawing.Point(164, 80)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(72, 35)
-        Me.Button5.TabIndex = 44
-        Me.Button5.Text = "읽기"
-        Me.Button5.UseVisualStyleBackColor = True
+        Me.btnRdSensor.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnRdSensor.Location = New System.Drawing.Point(164, 80)
+        Me.btnRdSensor.Name = "btnRdSensor"
+        Me.btnRdSensor.Size = New System.Drawing.Size(72, 35)
+        Me.btnRdSensor.TabIndex = 44
+        Me.btnRdSensor.Text = "읽기"
+        Me.btnRdSensor.UseVisualStyleBackColor = True
         '
-        'Button6
+        'btnWrSensor
         '
-        Me.Button6.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button6.Location = New System.Drawing.Point(250, 80)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(72, 35)
-        Me.Button6.TabIndex = 42
-        Me.Button6.Text = "쓰기"
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.btnWrSensor.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnWrSensor.Location = New System.Drawing.Point(250, 80)
+        Me.btnWrSensor.Name = "btnWrSensor"
+        Me.btnWrSensor.Size = New System.Drawing.Size(72, 35)
+        Me.btnWrSensor.TabIndex = 42
+        Me.btnWrSensor.Text = "쓰기"
+        Me.btnWrSensor.UseVisualStyleBackColor = True
         '
         'txbRear
         '
@@ -919,7 +919,7 @@ Partial Class MainForm
         'gpbAuth
         '
         Me.gpbAuth.Controls.Add(Me.txbAuthBox)
-        Me.gpbAuth.Controls.Add(Me.Button8)
+        Me.gpbAuth.Controls.Add(Me.btnAuthCart)
         Me.gpbAuth.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.gpbAuth.ForeColor = System.Drawing.Color.Black
         Me.gpbAuth.Location = New System.Drawing.Point(21, 34)
@@ -941,15 +941,15 @@ Partial Class MainForm
         Me.txbAuthBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txbAuthBox.Visible = False
         '
-        'Button8
+        'btnAuthCart
         '
-        Me.Button8.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button8.Location = New System.Drawing.Point(166, 16)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(158, 35)
-        Me.Button8.TabIndex = 42
-        Me.Button8.Text = "카트리지"
-        Me.Button8.UseVisualStyleBackColor = True
+        Me.btnAuthCart.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnAuthCart.Location = New System.Drawing.Point(166, 16)
+        Me.btnAuthCart.Name = "btnAuthCart"
+        Me.btnAuthCart.Size = New System.Drawing.Size(158, 35)
+        Me.btnAuthCart.TabIndex = 42
+        Me.btnAuthCart.Text = "카트리지"
+        Me.btnAuthCart.UseVisualStyleBackColor = True
         '
         'gpbCartSet
         '
@@ -974,7 +974,7 @@ Partial Class MainForm
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox7.Controls.Add(Me.btnAuthDev)
         Me.GroupBox7.Controls.Add(Me.txbAuthBoxDev)
         Me.GroupBox7.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.GroupBox7.ForeColor = System.Drawing.Color.Black
@@ -985,15 +985,15 @@ Partial Class MainForm
         Me.GroupBox7.TabStop = False
         Me.GroupBox7.Text = "인증코드설정"
         '
-        'Button7
+        'btnAuthDev
         '
-        Me.Button7.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button7.Location = New System.Drawing.Point(166, 22)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(158, 35)
-        Me.Button7.TabIndex = 45
-        Me.Button7.Text = "본체"
-        Me.Button7.UseVisualStyleBackColor = True
+        Me.btnAuthDev.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnAuthDev.Location = New System.Drawing.Point(166, 22)
+        Me.btnAuthDev.Name = "btnAuthDev"
+        Me.btnAuthDev.Size = New System.Drawing.Size(158, 35)
+        Me.btnAuthDev.TabIndex = 45
+        Me.btnAuthDev.Text = "본체"
+        Me.btnAuthDev.UseVisualStyleBackColor = True
         '
         'txbAuthBoxDev
         '
@@ -1013,7 +1013,7 @@ Partial Class MainForm
         Me.GroupBox5.Controls.Add(Me.nudMonthDev)
         Me.GroupBox5.Controls.Add(Me.nudYearDev)
         Me.GroupBox5.Controls.Add(Me.nudSNDev)
-        Me.GroupBox5.Controls.Add(Me.Button13)
+        Me.GroupBox5.Controls.Add(Me.btnTodayDev)
         Me.GroupBox5.Controls.Add(Me.Label16)
         Me.GroupBox5.Controls.Add(Me.Label30)
         Me.GroupBox5.Controls.Add(Me.Label31)
@@ -1027,8 +1027,8 @@ Partial Class MainForm
         Me.GroupBox5.Controls.Add(Me.Label20)
         Me.GroupBox5.Controls.Add(Me.Label15)
         Me.GroupBox5.Controls.Add(Me.txbInfoBoxDev)
-        Me.GroupBox5.Controls.Add(Me.Button9)
-        Me.GroupBox5.Controls.Add(Me.Button10)
+        Me.GroupBox5.Controls.Add(Me.btnRdInfoDev)
+        Me.GroupBox5.Controls.Add(Me.btnWrInfoDev)
         Me.GroupBox5.Controls.Add(Me.txbFactoryDev)
         Me.GroupBox5.Controls.Add(Me.Label18)
         Me.GroupBox5.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1091,15 +1091,15 @@ Partial Class MainForm
         Me.nudSNDev.TabIndex = 66
         Me.nudSNDev.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Button13
+        'btnTodayDev
         '
-        Me.Button13.Font = New System.Drawing.Font("굴림", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button13.Location = New System.Drawing.Point(96, 116)
-        Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(52, 28)
-        Me.Button13.TabIndex = 65
-        Me.Button13.Text = "금일"
-        Me.Button13.UseVisualStyleBackColor = True
+        Me.btnTodayDev.Font = New System.Drawing.Font("굴림", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnTodayDev.Location = New System.Drawing.Point(96, 116)
+        Me.btnTodayDev.Name = "btnTodayDev"
+        Me.btnTodayDev.Size = New System.Drawing.Size(52, 28)
+        Me.btnTodayDev.TabIndex = 65
+        Me.btnTodayDev.Text = "금일"
+        Me.btnTodayDev.UseVisualStyleBackColor = True
         '
         'Label16
         '
@@ -1243,25 +1243,25 @@ Partial Class MainForm
         Me.txbInfoBoxDev.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txbInfoBoxDev.Visible = False
         '
-        'Button9
+        'btnRdInfoDev
         '
-        Me.Button9.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button9.Location = New System.Drawing.Point(166, 252)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(72, 35)
-        Me.Button9.TabIndex = 44
-        Me.Button9.Text = "읽기"
-        Me.Button9.UseVisualStyleBackColor = True
+        Me.btnRdInfoDev.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnRdInfoDev.Location = New System.Drawing.Point(166, 252)
+        Me.btnRdInfoDev.Name = "btnRdInfoDev"
+        Me.btnRdInfoDev.Size = New System.Drawing.Size(72, 35)
+        Me.btnRdInfoDev.TabIndex = 44
+        Me.btnRdInfoDev.Text = "읽기"
+        Me.btnRdInfoDev.UseVisualStyleBackColor = True
         '
-        'Button10
+        'btnWrInfoDev
         '
-        Me.Button10.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button10.Location = New System.Drawing.Point(251, 252)
-        Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(72, 35)
-        Me.Button10.TabIndex = 42
-        Me.Button10.Text = "쓰기"
-        Me.Button10.UseVisualStyleBackColor = True
+        Me.btnWrInfoDev.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnWrInfoDev.Location = New System.Drawing.Point(251, 252)
+        Me.btnWrInfoDev.Name = "btnWrInfoDev"
+        Me.btnWrInfoDev.Size = New System.Drawing.Size(72, 35)
+        Me.btnWrInfoDev.TabIndex = 42
+        Me.btnWrInfoDev.Text = "쓰기"
+        Me.btnWrInfoDev.UseVisualStyleBackColor = True
         '
         'txbFactoryDev
         '
@@ -1295,8 +1295,8 @@ Partial Class MainForm
         Me.GroupBox6.Controls.Add(Me.Label22)
         Me.GroupBox6.Controls.Add(Me.lblRFCnt)
         Me.GroupBox6.Controls.Add(Me.txbDevInfoBox)
-        Me.GroupBox6.Controls.Add(Me.Button11)
-        Me.GroupBox6.Controls.Add(Me.Button12)
+        Me.GroupBox6.Controls.Add(Me.btnRdStatDev)
+        Me.GroupBox6.Controls.Add(Me.btnWrStatDev)
         Me.GroupBox6.Controls.Add(Me.txbReadyTime)
         Me.GroupBox6.Controls.Add(Me.Label24)
         Me.GroupBox6.Controls.Add(Me.txbRuntime)
@@ -1388,26 +1388,26 @@ Partial Class MainForm
         Me.txbDevInfoBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txbDevInfoBox.Visible = False
         '
-        'Button11
+        'btnRdStatDev
         '
-        Me.Button11.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button11.Location = New System.Drawing.Point(166, 208)
-        Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(72, 35)
-        Me.Button11.TabIndex = 44
-        Me.Button11.Text = "읽기"
-        Me.Button11.UseVisualStyleBackColor = True
+        Me.btnRdStatDev.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnRdStatDev.Location = New System.Drawing.Point(166, 208)
+        Me.btnRdStatDev.Name = "btnRdStatDev"
+        Me.btnRdStatDev.Size = New System.Drawing.Size(72, 35)
+        Me.btnRdStatDev.TabIndex = 44
+        Me.btnRdStatDev.Text = "읽기"
+        Me.btnRdStatDev.UseVisualStyleBackColor = True
         '
-        'Button12
+        'btnWrStatDev
         '
-        Me.Button12.Enabled = False
-        Me.Button12.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button12.Location = New System.Drawing.Point(249, 208)
-        Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(72, 35)
-        Me.Button12.TabIndex = 42
-        Me.Button12.Text = "쓰기"
-        Me.Button12.UseVisualStyleBackColor = True
+        Me.btnWrStatDev.Enabled = False
+        Me.btnWrStatDev.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnWrStatDev.Location = New System.Drawing.Point(249, 208)
+        Me.btnWrStatDev.Name = "btnWrStatDev"
+        Me.btnWrStatDev.Size = New System.Drawing.Size(72, 35)
+        Me.btnWrStatDev.TabIndex = 42
+        Me.btnWrStatDev.Text = "쓰기"
+        Me.btnWrStatDev.UseVisualStyleBackColor = True
         '
         'txbReadyTime
         '
@@ -1491,27 +1491,27 @@ Partial Class MainForm
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "사용정보"
         '
-        'Button14
+        'btnFirmware
         '
-        Me.Button14.Enabled = False
-        Me.Button14.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button14.Location = New System.Drawing.Point(734, 26)
-        Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(173, 37)
-        Me.Button14.TabIndex = 46
-        Me.Button14.Text = "펌웨어다운로드"
-        Me.Button14.UseVisualStyleBackColor = True
+        Me.btnFirmware.Enabled = False
+        Me.btnFirmware.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnFirmware.Location = New System.Drawing.Point(734, 26)
+        Me.btnFirmware.Name = "btnFirmware"
+        Me.btnFirmware.Size = New System.Drawing.Size(173, 37)
+        Me.btnFirmware.TabIndex = 46
+        Me.btnFirmware.Text = "펌웨어다운로드"
+        Me.btnFirmware.UseVisualStyleBackColor = True
         '
-        'Button16
+        'btnBluetooth
         '
-        Me.Button16.Enabled = False
-        Me.Button16.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Button16.Location = New System.Drawing.Point(921, 26)
-        Me.Button16.Name = "Button16"
-        Me.Button16.Size = New System.Drawing.Size(173, 37)
-        Me.Button16.TabIndex = 56
-        Me.Button16.Text = "블루투스다운로드"
-        Me.Button16.UseVisualStyleBackColor = True
+        Me.btnBluetooth.Enabled = False
+        Me.btnBluetooth.Font = New System.Drawing.Font("굴림", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnBluetooth.Location = New System.Drawing.Point(921, 26)
+        Me.btnBluetooth.Name = "btnBluetooth"
+        Me.btnBluetooth.Size = New System.Drawing.Size(173, 37)
+        Me.btnBluetooth.TabIndex = 56
+        Me.btnBluetooth.Text = "블루투스다운로드"
+        Me.btnBluetooth.UseVisualStyleBackColor = True
         '
         'MainForm
         '
@@ -1519,8 +1519,8 @@ Partial Class MainForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.ClientSize = New System.Drawing.Size(1107, 562)
-        Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button14)
+        Me.Controls.Add(Me.btnBluetooth)
+        Me.Controls.Add(Me.btnFirmware)
         Me.Controls.Add(Me.tbcDevice)
         Me.Controls.Add(Me.gpbCartSet)
         Me.Controls.Add(Me.GroupBox4)

@@ -10,7 +10,7 @@ Partial Public Class MainForm
     ''' Reads the device configuration with "rdstconf", fills the Dev fields and shows SUCCESS or
     ''' FAIL; the barcode is rebuilt on both outcomes.
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+    Private Sub btnRdInfoDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdInfoDev.Click
 
         ' Fields are cleared first so a failed read cannot leave the previous device's values on
         ' screen.
@@ -153,7 +153,7 @@ endCase:
     ''' <summary>
     ''' Writes the configuration with "wrstconf" after checking that every field is filled.
     ''' </summary>
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub btnWrInfoDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrInfoDev.Click
         Dim retry As Integer
         If txbFactoryDev.Text = "" Then
             ' Filling an empty factory box lets the check below pass; the frame always sends the
@@ -259,7 +259,7 @@ endCaseWr:
     End Sub
 
     ''' <summary>
-    ''' Skipped while the box is empty, e.g. right after Button9 clears it.
+    ''' Skipped while the box is empty, e.g. right after btnRdInfoDev clears it.
     ''' </summary>
     Private Sub nudYearDev_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudYearDev.ValueChanged
         If nudYearDev.Text <> "" Then
@@ -318,7 +318,7 @@ endCaseWr:
     ''' Reads runtime statistics with "rdstinfo": run time, ready time, RF count, error count and
     ''' run mode.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub btnRdStatDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdStatDev.Click
 
         txbDevInfoBox.Visible = True
 
@@ -469,7 +469,7 @@ endCaseRd:
     ''' <summary>
     ''' Only shows the status box; nothing is sent.
     ''' </summary>
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+    Private Sub btnWrStatDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrStatDev.Click
         txbDevInfoBox.Visible = True
     End Sub
 #End Region

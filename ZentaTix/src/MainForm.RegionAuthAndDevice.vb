@@ -2,7 +2,7 @@ Partial Public Class MainForm
     Inherits Form
 
 #Region "Local Table Update"
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub btnRdSensor_Click(sender As Object, e As EventArgs) Handles btnRdSensor.Click
         ' Clearing first means a failed read leaves a box empty, and the write button then refuses
         ' to run instead of sending an old value.
         txbFront.Text = ""
@@ -111,7 +111,7 @@ UvDone:
 
 
     End Sub
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+    Private Sub btnWrSensor_Click(sender As Object, e As EventArgs) Handles btnWrSensor.Click
         Dim tmpAutoLocalMsg As String
         Dim bt_front, ed_front As String
         Dim stepNo As Integer
@@ -204,7 +204,7 @@ UvDone:
         txbSensorBox.Refresh()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnRdLocal_Click(sender As Object, e As EventArgs) Handles btnRdLocal.Click
 
         Dim tmpAutoLocalMsg As String
         Dim bt_front, ed_front As String
@@ -300,7 +300,7 @@ UvDone:
         txbLocalBox.Refresh()
 
     End Sub
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub btnWrLocal_Click(sender As Object, e As EventArgs) Handles btnWrLocal.Click
         Dim tmpAutoLocalMsg As String
         Dim bt_front, ed_front As String
         Dim stepNo As Integer
@@ -387,7 +387,7 @@ UvDone:
 
 #Region "Authentication Local"
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
+    Private Sub btnAuthCart_Click(sender As Object, e As EventArgs) Handles btnAuthCart.Click
         Dim tmpAutoLocalMsg As String
         Dim bt_front, ed_front As String
         Dim stepNo As Integer
@@ -451,7 +451,7 @@ UvDone:
 
 
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
+    Private Sub btnToday_Click(sender As Object, e As EventArgs) Handles btnToday.Click
         Dim tmp As String
 
         ' Year returns four digits, and characters 3 and 4 are the two-digit year code.
@@ -628,7 +628,7 @@ UvDone:
 
 #Region "Development Device"
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+    Private Sub btnAuthDev_Click(sender As Object, e As EventArgs) Handles btnAuthDev.Click
         Dim tmpCmdLocalMsg As String
         Dim bt_front, ed_front As String
         Dim stepNo As Integer
@@ -677,7 +677,7 @@ UvTimeOut:
 UvDone:
         txbAuthBoxDev.Refresh()
     End Sub
-    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+    Private Sub btnTodayDev_Click(sender As Object, e As EventArgs) Handles btnTodayDev.Click
         Dim tmp As String
 
         tmp = Year(Now())
