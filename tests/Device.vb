@@ -1,6 +1,7 @@
 Imports System.IO
 
-' The stand-ins the tests need: the serial device on /dev/ttyUSB0 and its settings file.
+' The stand-ins the tests need: the serial device on /dev/ttyUSB0 and, for JalleZa's jig,
+' /dev/ttyUSB1, and their settings files.
 Public Module Device
     Public Const Port As String = "/dev/ttyUSB0"
     ' The second stand-in, for JalleZa's test jig, whose form stays open for the whole run.

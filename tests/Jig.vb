@@ -24,7 +24,7 @@ Public Module Jig
     End Function
 
     ' Opens the form on a station: the first time as the start does, later as a user changes the
-    ' station: 설정 and the password, then 종료, which loads the settings again.
+    ' station: 설정 and the password, then 나가기, which loads the settings again.
     Public Function Open(station As Integer, Optional tenCapacitors As Boolean = True) As Form
         Device.Start()
         Ui.Answers.Clear()
