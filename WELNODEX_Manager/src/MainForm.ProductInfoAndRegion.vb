@@ -30,7 +30,7 @@ Partial Public Class MainForm
             ElseIf rdbCT030.Checked = False And rdbCT015.Checked = True Then
                 CartType = 1
             Else
-                GoTo STARTTEST
+                GoTo FailProc
             End If
 
             Dim DevCode As String
@@ -45,7 +45,7 @@ Partial Public Class MainForm
                     '1-2. 015
                     DevCode = "12"
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
             ElseIf rdbDevLux.Checked = True Then
                 '2. Lux
@@ -56,10 +56,10 @@ Partial Public Class MainForm
                     '2-2. 015
                     DevCode = "22"
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
             Else
-                GoTo STARTTEST
+                GoTo FailProc
             End If
 
             Try
@@ -73,7 +73,7 @@ Partial Public Class MainForm
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -81,7 +81,7 @@ Partial Public Class MainForm
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 Dim sBracket1 As String
                 Dim eBracket1 As String
@@ -98,10 +98,10 @@ Partial Public Class MainForm
                     ' Any reply other than the exact lower-case word "success" counts as a
                     ' failure.
                     If tmpResult <> "success" Then
-                        GoTo STARTTEST
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
 
                 'ModelType COMMAND
@@ -111,7 +111,7 @@ Partial Public Class MainForm
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -119,7 +119,7 @@ Partial Public Class MainForm
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 sBracket1 = Mid(rxMessage, 1, 1)
                 eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -128,10 +128,10 @@ Partial Public Class MainForm
                     'Command			
                     tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpResult <> "success" Then
-                        GoTo STARTTEST
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
 
 
@@ -142,7 +142,7 @@ Partial Public Class MainForm
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -150,7 +150,7 @@ Partial Public Class MainForm
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 sBracket1 = Mid(rxMessage, 1, 1)
                 eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -159,10 +159,10 @@ Partial Public Class MainForm
                     'Command			
                     tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpResult <> "success" Then
-                        GoTo STARTTEST
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
 
                 'SN CODE COMMAND
@@ -186,7 +186,7 @@ Partial Public Class MainForm
                 ElseIf Len(nudMonth.Text) = 1 Then
                     tmpSN = nudYear.Text + "0" + nudMonth.Text + tmpSN
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 tmpCmdMessage = "cartsn"
                 cmdMessage = "[sb" + tmpCmdMessage + " " + tmpSN + "]"
@@ -194,7 +194,7 @@ Partial Public Class MainForm
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -202,7 +202,7 @@ Partial Public Class MainForm
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
                 sBracket1 = Mid(rxMessage, 1, 1)
                 eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -211,10 +211,10 @@ Partial Public Class MainForm
                     'Command			
                     tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpResult <> "success" Then
-                        GoTo STARTTEST
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo STARTTEST
+                    GoTo FailProc
                 End If
 
 
@@ -223,19 +223,19 @@ Partial Public Class MainForm
                 txbInfoBox.BackColor = Color.Green
 
             Catch ex As Exception
-                GoTo STARTTEST
+                GoTo FailProc
             End Try
 
-            GoTo ENDOF
+            GoTo EndProc
 
-STARTTEST:
+FailProc:
             ' Str adds a leading space for non-negative numbers, so the box shows e.g. "Timeout
             ' 1". The same text appears when the device answers with something other than
             ' "success".
             txbInfoBox.Text = "Timeout" & Str(nRetry)
             txbInfoBox.BackColor = Color.Red
 
-ENDOF:
+EndProc:
             txbInfoBox.Refresh()
         End If
 
@@ -266,7 +266,7 @@ ENDOF:
             Dim nRetry As Integer = 0
             If retErr = True Then
                 'COM Port Open Error
-                GoTo NSTART
+                GoTo FailProc
             End If
             'Receive
             setTimeout = 1500 '1.5 Sec
@@ -274,7 +274,7 @@ ENDOF:
             nRetry = nRetry + 1
             If retErr = True Then
                 'COM Port Open Error
-                GoTo NSTART
+                GoTo FailProc
             End If
             Dim sBracket1 As String
             Dim eBracket1 As String
@@ -289,7 +289,7 @@ ENDOF:
                 ' Only the exact reply "fail" counts as an error. Any other text is taken as the
                 ' sensor value and shown.
                 If tmpResult = "fail" Then
-                    GoTo NSTART
+                    GoTo FailProc
                 Else
 
                     ' Set as soon as the front value is read. If the rear read then fails, the
@@ -299,7 +299,7 @@ ENDOF:
 
             Else
                 ' A reply whose echo or brackets don't match is treated as a failure here.
-                GoTo NSTART
+                GoTo FailProc
             End If
 
             'RearSensor COMMAND
@@ -309,7 +309,7 @@ ENDOF:
             nRetry = 0
             If retErr = True Then
                 'COM Port Open Error
-                GoTo NSTART
+                GoTo FailProc
             End If
             'Receive
             setTimeout = 1500 '1.5 Sec
@@ -317,7 +317,7 @@ ENDOF:
             nRetry = nRetry + 1
             If retErr = True Then
                 'COM Port Open Error
-                GoTo NSTART
+                GoTo FailProc
             End If
             sBracket1 = Mid(rxMessage, 1, 1)
             eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -326,12 +326,12 @@ ENDOF:
                 'Command			
                 tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                 If tmpResult = "fail" Then
-                    GoTo NSTART
+                    GoTo FailProc
                 Else
                     txbRear.Text = tmpResult
                 End If
             Else
-                GoTo NSTART
+                GoTo FailProc
             End If
 
 
@@ -340,16 +340,16 @@ ENDOF:
             txbSensorBox.BackColor = Color.Green
 
         Catch ex As Exception
-            GoTo NSTART
+            GoTo FailProc
         End Try
 
-        GoTo NEND
+        GoTo EndProc
 
-NSTART:
+FailProc:
         txbSensorBox.Text = "FAIL"
         txbSensorBox.BackColor = Color.Red
 
-NEND:
+EndProc:
         txbSensorBox.Refresh()
     End Sub
 
@@ -375,7 +375,7 @@ NEND:
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo MSTART
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -383,7 +383,7 @@ NEND:
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo MSTART
+                    GoTo FailProc
                 End If
                 Dim sBracket1 As String
                 Dim eBracket1 As String
@@ -398,10 +398,10 @@ NEND:
                     ' The rear value is written only after the front write returns "success". A
                     ' front failure leaves the rear unchanged on the device.
                     If tmpResult <> "success" Then
-                        GoTo MSTART
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo MSTART
+                    GoTo FailProc
                 End If
 
                 'Rear Sensor Execute COMMAND
@@ -411,7 +411,7 @@ NEND:
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo MSTART
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -419,7 +419,7 @@ NEND:
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo MSTART
+                    GoTo FailProc
                 End If
                 sBracket1 = Mid(rxMessage, 1, 1)
                 eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -428,10 +428,10 @@ NEND:
                     'Command			
                     tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpResult <> "success" Then
-                        GoTo MSTART
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo MSTART
+                    GoTo FailProc
                 End If
 
                 'successful.
@@ -439,16 +439,16 @@ NEND:
                 txbSensorBox.BackColor = Color.Green
 
             Catch ex As Exception
-                GoTo MSTART
+                GoTo FailProc
             End Try
 
-            GoTo MEND
+            GoTo EndProc
 
-MSTART:
+FailProc:
             txbSensorBox.Text = "Timeout" & Str(nRetry)
             txbSensorBox.BackColor = Color.Red
 
-MEND:
+EndProc:
             txbSensorBox.Refresh()
         End If
 
@@ -477,7 +477,7 @@ MEND:
             Dim nRetry As Integer = 0
             If retErr = True Then
                 'COM Port Open Error
-                GoTo STARTCM
+                GoTo FailProc
             End If
             'Receive
             setTimeout = 1500 '1.5 Sec
@@ -485,7 +485,7 @@ MEND:
             nRetry = nRetry + 1
             If retErr = True Then
                 'COM Port Open Error
-                GoTo STARTCM
+                GoTo FailProc
             End If
             Dim sBracket1 As String
             Dim eBracket1 As String
@@ -500,12 +500,12 @@ MEND:
                 ' Only the exact reply "fail" counts as an error. Any other result text is shown
                 ' as the code.
                 If tmpResult = "fail" Then
-                    GoTo STARTCM
+                    GoTo FailProc
                 Else
                     txbAbroad.Text = tmpResult
                 End If
             Else
-                GoTo STARTCM
+                GoTo FailProc
             End If
 
             'Agency COMMAND
@@ -515,7 +515,7 @@ MEND:
             nRetry = 0
             If retErr = True Then
                 'COM Port Open Error
-                GoTo STARTCM
+                GoTo FailProc
             End If
             'Receive
             setTimeout = 1500 '1.5 Sec
@@ -523,7 +523,7 @@ MEND:
             nRetry = nRetry + 1
             If retErr = True Then
                 'COM Port Open Error
-                GoTo STARTCM
+                GoTo FailProc
             End If
             sBracket1 = Mid(rxMessage, 1, 1)
             eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -532,12 +532,12 @@ MEND:
                 'Command			
                 tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                 If tmpResult = "fail" Then
-                    GoTo STARTCM
+                    GoTo FailProc
                 Else
                     txbAgency.Text = tmpResult
                 End If
             Else
-                GoTo STARTCM
+                GoTo FailProc
             End If
             txbAgency.Text = tmpResult
 
@@ -546,16 +546,16 @@ MEND:
             txbLocalBox.BackColor = Color.Green
 
         Catch ex As Exception
-            GoTo STARTCM
+            GoTo FailProc
         End Try
 
-        GoTo ENDCM
+        GoTo EndProc
 
-STARTCM:
+FailProc:
         txbLocalBox.Text = "FAIL"
         txbLocalBox.BackColor = Color.Red
 
-ENDCM:
+EndProc:
         txbLocalBox.Refresh()
     End Sub
 
@@ -583,7 +583,7 @@ ENDCM:
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo CMSTART
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -591,7 +591,7 @@ ENDCM:
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo CMSTART
+                    GoTo FailProc
                 End If
                 Dim sBracket1 As String
                 Dim eBracket1 As String
@@ -604,10 +604,10 @@ ENDCM:
                     'Command			
                     tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpResult <> "success" Then
-                        GoTo CMSTART
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo CMSTART
+                    GoTo FailProc
                 End If
 
                 'Agency Execute COMMAND
@@ -617,7 +617,7 @@ ENDCM:
                 nRetry = 0
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo CMSTART
+                    GoTo FailProc
                 End If
                 'Receive
                 setTimeout = 1500 '1.5 Sec
@@ -625,7 +625,7 @@ ENDCM:
                 nRetry = nRetry + 1
                 If retErr = True Then
                     'COM Port Open Error
-                    GoTo CMSTART
+                    GoTo FailProc
                 End If
                 sBracket1 = Mid(rxMessage, 1, 1)
                 eBracket1 = Mid(rxMessage, InStr(rxMessage, "]"), 1)
@@ -634,10 +634,10 @@ ENDCM:
                     'Command			
                     tmpResult = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpResult <> "success" Then
-                        GoTo CMSTART
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo CMSTART
+                    GoTo FailProc
                 End If
 
                 'successful.
@@ -645,18 +645,18 @@ ENDCM:
                 txbLocalBox.BackColor = Color.Green
 
             Catch ex As Exception
-                GoTo CMSTART
+                GoTo FailProc
             End Try
 
-            GoTo CMEND
+            GoTo EndProc
 
-CMSTART:
+FailProc:
             ' nRetry is 0 when the send or an exception stopped the step before the receive, and 1
             ' when the receive failed or the reply was not "success".
             txbLocalBox.Text = "Timeout" & Str(nRetry)
             txbLocalBox.BackColor = Color.Red
 
-CMEND:
+EndProc:
             txbLocalBox.Refresh()
         End If
 

@@ -12,7 +12,7 @@ Partial Public Class MainForm
     ''' This handler runs on FormClosing. exit_Process uses End, which stops the whole process once
     ''' the port is closed.
     ''' </summary>
-    Private Sub MainForm_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         exit_Process()
     End Sub
 
@@ -402,8 +402,8 @@ Partial Public Class MainForm
 
     Private Sub btnRdCart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdCart.Click
         Dim retVal As String
-        Dim tmA As String
-        Dim tmB As String
+        Dim rxStx As String
+        Dim rxEtx As String
 
         ' The serial calls below block the UI thread, so Refresh forces the status to paint before
         ' they start.
@@ -440,17 +440,17 @@ Partial Public Class MainForm
                 GoTo ERROR_CART
             End If
 
-            tmA = Mid(rxMessage, 1, 1)
+            rxStx = Mid(rxMessage, 1, 1)
             ' If the reply has no "]", InStr gives 0 and Mid throws on a start of 0, so the Catch
             ' sends the read to ERROR_CART.
-            tmB = Mid(rxMessage, InStr(rxMessage, "]", vbBinaryCompare), 1)
+            rxEtx = Mid(rxMessage, InStr(rxMessage, "]", vbBinaryCompare), 1)
 
             retVal = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
             ' The reply must start with "[", echo the command name without the "sb" prefix, and
             ' contain a "]". The value is the text between the first space and the first "]". For
             ' example, "[cartfreq 123]" gives "123".
-            If retVal = tmpCmdMessage And tmA = "[" And tmB = "]" Then
+            If retVal = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                 'OK 상태 일 경우
                 retVal = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                 ' The device reports a failed read as the value "fail".
@@ -484,11 +484,11 @@ Partial Public Class MainForm
                 GoTo ERROR_CART
             End If
 
-            tmA = Mid(rxMessage, 1, 1)
-            tmB = Mid(rxMessage, InStr(rxMessage, "]", vbBinaryCompare), 1)
+            rxStx = Mid(rxMessage, 1, 1)
+            rxEtx = Mid(rxMessage, InStr(rxMessage, "]", vbBinaryCompare), 1)
             retVal = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
-            If retVal = tmpCmdMessage And tmA = "[" And tmB = "]" Then
+            If retVal = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                 'OK 상태 일 경우
                 retVal = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
 

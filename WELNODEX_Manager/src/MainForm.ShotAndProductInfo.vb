@@ -3,7 +3,7 @@ Partial Public Class MainForm
 
     Private Sub btnWrCart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrCart.Click
         Dim errCnt As Integer
-        Dim cdFrq As Integer
+        Dim setPwr As Integer
         Dim headerChar As String
         Dim trailerChar As String
         Dim echoCmdMessage As String
@@ -72,12 +72,12 @@ Partial Public Class MainForm
 
             ' Power goes to the device as hundredths. 0.25 becomes 25 and -0.5 becomes -50, so the
             ' check above keeps the sent value within -50..50.
-            cdFrq = CInt(Val(txbCartPower.Text) * 100)
+            setPwr = CInt(Val(txbCartPower.Text) * 100)
 
             ' The power is sent only after the frequency step passed. A frequency failure leaves
             ' the power unchanged.
             tmpCmdMessage = "ctpower"
-            cmdMessage = "[sb" & tmpCmdMessage & " " & cdFrq & "]"
+            cmdMessage = "[sb" & tmpCmdMessage & " " & setPwr & "]"
 
             retErr = SendData(cmdMessage)
 
@@ -391,7 +391,7 @@ exitSelection:
         Dim headerChar As String
         Dim trailerChar As String
         Dim echoCmdMessage As String
-        Dim carttypeId As String
+        Dim modelCode As String
 
         'Get Factory
         txbFactory.Text = ""
@@ -501,14 +501,14 @@ exitSelection:
                     GoTo catchError
                 End If
 
-                carttypeId = Mid(echoCmdMessage, 1, 2)
+                modelCode = Mid(echoCmdMessage, 1, 2)
 
                 ' Only the first two characters of the model reply are used. "11" selects Pro and
                 ' "21" selects Lux, and anything else clears both.
-                If carttypeId = "11" Then
+                If modelCode = "11" Then
                     rdbDevPro.Checked = True
                     rdbDevLux.Checked = False
-                ElseIf carttypeId = "21" Then
+                ElseIf modelCode = "21" Then
                     rdbDevPro.Checked = False
                     rdbDevLux.Checked = True
                 Else

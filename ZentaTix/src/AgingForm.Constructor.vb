@@ -6,7 +6,7 @@ Partial Public Class AgingForm
     Public RunTime(10) As Long
     Public EnableRunTime(10) As Boolean
     Public preVal(10) As Long
-    Public preCnt(10) As Long
+    Public preValTime(10) As Long
     Public FileSavePath(10) As String
     Public cmpMessage As String = "SUCCESS"
 

@@ -257,7 +257,7 @@ Partial Public Class AgingForm
     End Function
 
     Private Function ReceiveData() As Boolean
-        Dim chNum As String
+        Dim rxCommand As String
         Dim tmpData(5) As String
         Dim tString As String = ""
         Dim k As Integer
@@ -278,11 +278,10 @@ Partial Public Class AgingForm
                 If (Mid(rxMessage, 1, 1) = "[") Then
 
                     cmdMessage = Mid(rxMessage, 2, Len(rxMessage))
-                    ' chNum receives the command word, not a channel. For "[avalue 3,120,455,380]"
-                    ' the first space is at position 8, so the length is 6 and chNum is "avalue".
-                    ' A line with no space gives a negative length, Mid throws, and the Catch
-                    ' drops the line.
-                    chNum = Mid(cmdMessage, 1, InStr(rxMessage, " ") - 2)
+                    ' For "[avalue 3,120,455,380]" the first space is at position 8, so the length
+                    ' is 6 and rxCommand is "avalue". A line with no space gives a negative length,
+                    ' Mid throws, and the Catch drops the line.
+                    rxCommand = Mid(cmdMessage, 1, InStr(rxMessage, " ") - 2)
                     cmdMessage = Mid(rxMessage, InStr(rxMessage, " ") + 1, Len(cmdMessage))
 
                     ' The fields after the command word fill tmpData(1) to tmpData(5) in order,
@@ -302,7 +301,7 @@ Partial Public Class AgingForm
                     Next k
 
                     '[sendtemp 0    ,300,250,0125    ]
-                    Select Case chNum
+                    Select Case rxCommand
                         Case "sendtemp"
                             ' Temperatures arrive in tenths of a degree: 455 shows as "45.5" and
                             ' 50 as "05.0".
@@ -426,11 +425,11 @@ Partial Public Class AgingForm
                         tmpString = Format(TimeOfDay, "HH:mm:ss") & ",ERROR"
                         Call Save_CSV(i, tmpString)
                     End If
-                    ' preVal holds the last shot count seen, and preCnt holds the RunTime when
+                    ' preVal holds the last shot count seen, and preValTime holds the RunTime when
                     ' that count changed. A count that stays the same for 15 ticks stops the
                     ' channel as an error.
                     If (preVal(i) = Val(txbShotCnt(i).Text)) Then
-                        If (RunTime(i) - preCnt(i)) >= 15 Then
+                        If (RunTime(i) - preValTime(i)) >= 15 Then
                             Call cmdRunButton(i)
                             txbInfoBox(i).Text = "에러"
                             txbInfoBox(i).BackColor = Color.DarkOrange
@@ -440,7 +439,7 @@ Partial Public Class AgingForm
                         End If
                     Else
                         preVal(i) = Val(txbShotCnt(i).Text)
-                        preCnt(i) = RunTime(i)
+                        preValTime(i) = RunTime(i)
                     End If
                 End If
             Next

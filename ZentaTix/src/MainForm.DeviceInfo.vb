@@ -174,21 +174,21 @@ endCase:
                 Dim i, j As Integer
                 j = Len(nudSNDev.Text)
 
-                Dim fs As String
+                Dim paddedSN As String
                 Dim m As String
-                fs = nudSNDev.Text
+                paddedSN = nudSNDev.Text
                 ' Prepends 6 - j zeros when the serial has up to 5 digits, e.g. "123" runs i =
                 ' 3..5 and becomes "000123"; 6 or more digits are left unchanged.
                 For i = j To Len("00000")
-                    fs = "0" + fs
+                    paddedSN = "0" + paddedSN
                 Next i
 
 
-                Dim ts As String
+                Dim devCode As String
                 If (rdbDevProDev.Checked = True) And (rdbDevLuxDev.Checked = False) Then
-                    ts = "10"
+                    devCode = "10"
                 ElseIf (rdbDevProDev.Checked = False) And (rdbDevLuxDev.Checked = True) Then
-                    ts = "20"
+                    devCode = "20"
                 Else
                     GoTo erCaseDevWr
                 End If
@@ -198,15 +198,15 @@ endCase:
                 ' Only the month is padded to two digits. The read side accepts a ysn of only 9 or
                 ' 10 characters, so a year of more than two digits cannot be read back.
                 If (Len(nudMonthDev.Text) = 2) Then
-                    ysn = nudYearDev.Text + nudMonthDev.Text + fs
+                    ysn = nudYearDev.Text + nudMonthDev.Text + paddedSN
                 ElseIf (Len(nudMonthDev.Text) = 1) Then
-                    ysn = nudYearDev.Text + "0" + nudMonthDev.Text + fs
+                    ysn = nudYearDev.Text + "0" + nudMonthDev.Text + paddedSN
                 Else
                     GoTo erCaseDevWr
                 End If
 
                 tmpCmdMessage = "wrstconf"
-                cmdMessage = "[sb" + tmpCmdMessage + " jomt" + "," + ysn + "," + ts + "," + txbAbroadDev.Text + "," + txbAgencyDev.Text + "]"
+                cmdMessage = "[sb" + tmpCmdMessage + " jomt" + "," + ysn + "," + devCode + "," + txbAbroadDev.Text + "," + txbAgencyDev.Text + "]"
                 retErr = SendData(cmdMessage)
                 retry = 0
 
@@ -371,18 +371,18 @@ endCaseWr:
                         If m = "fail" Then
                             GoTo erCaseDevRd
                         Else
-                            Dim DayVal As ULong
+                            Dim totalSec As ULong
                             Dim Day, Hour, Minute, Second As String
 
                             ' The field is in milliseconds; the Double quotient is rounded to
                             ' whole seconds on assignment to ULong. Val turns a non-numeric field
                             ' into 0 instead of failing.
-                            DayVal = CULng(Val(Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1))) / 1000
+                            totalSec = CULng(Val(Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1))) / 1000
                             ' 90061000 ms gives 90061 s, shown as "1Day 01:01:01".
-                            Day = CStr(DayVal \ 86400)
-                            Hour = CStr((DayVal Mod 86400) \ 3600)
-                            Minute = CStr((DayVal Mod 3600) \ 60)
-                            Second = CStr(DayVal Mod 60)
+                            Day = CStr(totalSec \ 86400)
+                            Hour = CStr((totalSec Mod 86400) \ 3600)
+                            Minute = CStr((totalSec Mod 3600) \ 60)
+                            Second = CStr(totalSec Mod 60)
 
                             txbRuntime.Text = Day + "Day "
                             ' The string parts are compared as numbers so that single digits get a
@@ -408,11 +408,11 @@ endCaseWr:
                             m = tm
                             ' CULng throws on a non-numeric or negative field, which ends in FAIL,
                             ' unlike the Val used for run time.
-                            DayVal = CULng(Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)) / 1000
-                            Day = CStr(DayVal \ 86400)
-                            Hour = CStr((DayVal Mod 86400) \ 3600)
-                            Minute = CStr((DayVal Mod 3600) \ 60)
-                            Second = CStr(DayVal Mod 60)
+                            totalSec = CULng(Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)) / 1000
+                            Day = CStr(totalSec \ 86400)
+                            Hour = CStr((totalSec Mod 86400) \ 3600)
+                            Minute = CStr((totalSec Mod 3600) \ 60)
+                            Second = CStr(totalSec Mod 60)
 
                             txbReadyTime.Text = Day + "Day "
                             If Hour < 10 Then

@@ -10,10 +10,9 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles FormClosing rather than Deactivate, so exit_Process runs each
-    ''' time the form starts to close.
+    ''' exit_Process runs each time the form starts to close.
     ''' </summary>
-    Private Sub MainForm_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         exit_Process()
     End Sub
 

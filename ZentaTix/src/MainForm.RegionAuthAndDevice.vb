@@ -13,7 +13,7 @@ Partial Public Class MainForm
         txbRear.Refresh()
 
         Dim tmpAutoLocalMsg As String
-        Dim bt_front, ed_front As String
+        Dim rxStx, rxEtx As String
         Dim stepNo As Integer
 
         txbSensorBox.Visible = True
@@ -29,37 +29,37 @@ Partial Public Class MainForm
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
+                rxStx = Mid(rxMessage, 1, 1)
                 ' Without a "]" InStr returns 0 and Mid throws, so a reply with no closing bracket
                 ' ends in the Catch and shows FAIL.
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
 
                 ' The device echoes the command name without the "sb" prefix, so characters 2
                 ' onward must match tmpCmdMessage, as in "[frontsen 123]".
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
 
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     ' The value is the text between the first space and the first "]"; for
                     ' "[frontsen 123]" that is "123".
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     ' A "fail" reply is not shown as a value; it ends the run with the FAIL
                     ' status.
                     If tmpAutoLocalMsg = "fail" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                     txbFront.Text = tmpAutoLocalMsg
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
 
@@ -70,50 +70,50 @@ Partial Public Class MainForm
             retErr = SendData(cmdMessage) 'Send Command for device
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
 
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
 
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg = "fail" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                     txbRear.Text = tmpAutoLocalMsg
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             txbSensorBox.Text = "SUCCESS"
             txbSensorBox.BackColor = Color.Green
         Catch ex As Exception
             ' Any exception, from the port or from parsing the reply, ends in the FAIL status.
-            GoTo UvTimeOut
+            GoTo FailProc
 
         End Try
-        GoTo UvDone
-UvTimeOut:
+        GoTo EndProc
+FailProc:
         txbSensorBox.Text = "FAIL"
         txbSensorBox.BackColor = Color.Red
-UvDone:
+EndProc:
         txbSensorBox.Refresh()
 
 
     End Sub
     Private Sub btnWrSensor_Click(sender As Object, e As EventArgs) Handles btnWrSensor.Click
         Dim tmpAutoLocalMsg As String
-        Dim bt_front, ed_front As String
+        Dim rxStx, rxEtx As String
         Dim stepNo As Integer
 
         ' Both values go out in one run, so both must be present; their text is sent exactly as
@@ -139,27 +139,27 @@ UvDone:
             ' not say which command failed.
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     ' Only a literal "success" passes here; "fail" or any other value goes to the
                     ' timeout status.
                     If tmpAutoLocalMsg <> "success" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
 
@@ -168,46 +168,46 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command for device
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg <> "success" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             txbSensorBox.Text = "SUCCESS"
             txbSensorBox.BackColor = Color.Green
         Catch ex As Exception
-            GoTo UvTimeOut
+            GoTo FailProc
         End Try
-        GoTo UvDone
-UvTimeOut:
+        GoTo EndProc
+FailProc:
         ' Str puts a leading space before non-negative numbers, so this reads "Timeout 0" or
         ' "Timeout 1".
         txbSensorBox.Text = "Timeout" & Str(stepNo)
         txbSensorBox.BackColor = Color.Red
-UvDone:
+EndProc:
         txbSensorBox.Refresh()
     End Sub
 
     Private Sub btnRdLocal_Click(sender As Object, e As EventArgs) Handles btnRdLocal.Click
 
         Dim tmpAutoLocalMsg As String
-        Dim bt_front, ed_front As String
+        Dim rxStx, rxEtx As String
         Dim stepNo As Integer
 
         ' As with the sensor values, clearing first stops an old code from being written back
@@ -229,29 +229,29 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
 
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
 
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg = "fail" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                     txbAbroad.Text = tmpAutoLocalMsg
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
 
@@ -260,49 +260,49 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
 
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
 
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg = "fail" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                     txbAgency.Text = tmpAutoLocalMsg
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             txbAgency.Text = tmpAutoLocalMsg
             txbLocalBox.Text = "SUCCESS"
             txbLocalBox.BackColor = Color.Green
         Catch ex As Exception
-            GoTo UvTimeOut
+            GoTo FailProc
 
         End Try
-        GoTo UvDone
-UvTimeOut:
+        GoTo EndProc
+FailProc:
         txbLocalBox.Text = "FAIL"
         txbLocalBox.BackColor = Color.Red
-UvDone:
+EndProc:
         txbLocalBox.Refresh()
 
     End Sub
     Private Sub btnWrLocal_Click(sender As Object, e As EventArgs) Handles btnWrLocal.Click
         Dim tmpAutoLocalMsg As String
-        Dim bt_front, ed_front As String
+        Dim rxStx, rxEtx As String
         Dim stepNo As Integer
 
         If txbAbroad.Text = "" Or txbAgency.Text = "" Then
@@ -321,25 +321,25 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg <> "success" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             tmpCmdMessage = "ctagency"
@@ -347,37 +347,37 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 1500
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg <> "success" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             txbLocalBox.Text = "SUCCESS"
             txbLocalBox.BackColor = Color.Green
         Catch ex As Exception
-            GoTo UvTimeOut
+            GoTo FailProc
         End Try
-        GoTo UvDone
-UvTimeOut:
+        GoTo EndProc
+FailProc:
         txbLocalBox.Text = "Timeout" & Str(stepNo)
         txbLocalBox.BackColor = Color.Red
-UvDone:
+EndProc:
         txbLocalBox.Refresh()
     End Sub
 
@@ -389,7 +389,7 @@ UvDone:
 
     Private Sub btnAuthCart_Click(sender As Object, e As EventArgs) Handles btnAuthCart.Click
         Dim tmpAutoLocalMsg As String
-        Dim bt_front, ed_front As String
+        Dim rxStx, rxEtx As String
         Dim stepNo As Integer
 
         txbAuthBox.Visible = True
@@ -404,7 +404,7 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 ' Authentication gets 10000 here, against 1500 for the sensor and code commands.
                 setTimeout = 10000 '10 detik
@@ -412,34 +412,34 @@ UvDone:
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
 
                 tmpAutoLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
-                If tmpAutoLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpAutoLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpAutoLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpAutoLocalMsg <> "success" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             txbAuthBox.Text = "SUCCESS"
             txbAuthBox.BackColor = Color.Green
 
         Catch ex As Exception
-            GoTo UvTimeOut
+            GoTo FailProc
 
         End Try
-        GoTo UvDone
-UvTimeOut:
+        GoTo EndProc
+FailProc:
         txbAuthBox.Text = "Timeout" & Str(stepNo)
         txbAuthBox.BackColor = Color.Red
-UvDone:
+EndProc:
         txbAuthBox.Refresh()
     End Sub
 
@@ -630,7 +630,7 @@ UvDone:
 
     Private Sub btnAuthDev_Click(sender As Object, e As EventArgs) Handles btnAuthDev.Click
         Dim tmpCmdLocalMsg As String
-        Dim bt_front, ed_front As String
+        Dim rxStx, rxEtx As String
         Dim stepNo As Integer
         txbAuthBoxDev.Visible = True
         txbAuthBoxDev.Text = "RUNNING"
@@ -642,39 +642,39 @@ UvDone:
             retErr = SendData(cmdMessage) 'Send Command
             stepNo = 0
             If retErr = True Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
                 setTimeout = 10000 '10 detik
                 retErr = ReceiveData()
             End If
             stepNo = stepNo + 1
             If (retErr = True) Then
-                GoTo UvTimeOut
+                GoTo FailProc
             Else
-                bt_front = Mid(rxMessage, 1, 1)
-                ed_front = Mid(rxMessage, InStr(rxMessage, "]"), 1)
+                rxStx = Mid(rxMessage, 1, 1)
+                rxEtx = Mid(rxMessage, InStr(rxMessage, "]"), 1)
 
                 tmpCmdLocalMsg = Mid(rxMessage, 2, Len(tmpCmdMessage))
 
-                If tmpCmdLocalMsg = tmpCmdMessage And bt_front = "[" And ed_front = "]" Then
+                If tmpCmdLocalMsg = tmpCmdMessage And rxStx = "[" And rxEtx = "]" Then
                     tmpCmdLocalMsg = Mid(rxMessage, InStr(rxMessage, " ") + 1, InStr(rxMessage, "]") - InStr(rxMessage, " ") - 1)
                     If tmpCmdLocalMsg <> "success" Then
-                        GoTo UvTimeOut
+                        GoTo FailProc
                     End If
                 Else
-                    GoTo UvTimeOut
+                    GoTo FailProc
                 End If
             End If
             txbAuthBoxDev.Text = "SUCCESS"
             txbAuthBoxDev.BackColor = Color.Green
         Catch ex As Exception
-            GoTo UvTimeOut
+            GoTo FailProc
         End Try
-        GoTo UvDone
-UvTimeOut:
+        GoTo EndProc
+FailProc:
         txbAuthBoxDev.Text = "Timeout" & Str(stepNo)
         txbAuthBoxDev.BackColor = Color.Red
-UvDone:
+EndProc:
         txbAuthBoxDev.Refresh()
     End Sub
     Private Sub btnTodayDev_Click(sender As Object, e As EventArgs) Handles btnTodayDev.Click

@@ -128,15 +128,15 @@ Partial Public Class MainForm
         End With
     End Sub
     Public Sub Delay(ByVal Delaytime As Integer)
-        Dim Decl_StartTime As Integer = 0
-        Dim Decl_CurrentTime As Integer = 0
+        Dim startTime As Integer = 0
+        Dim nowTime As Integer = 0
 
-        Decl_StartTime = GetTickCount
-        Decl_CurrentTime = GetTickCount
+        startTime = GetTickCount
+        nowTime = GetTickCount
         ' GetTickCount counts milliseconds. DoEvents keeps the window painting during the wait,
         ' and clicks are also processed.
-        Do While (Decl_CurrentTime - Decl_StartTime) < Delaytime
-            Decl_CurrentTime = GetTickCount
+        Do While (nowTime - startTime) < Delaytime
+            nowTime = GetTickCount
             Application.DoEvents()
         Loop
     End Sub
@@ -311,7 +311,7 @@ Partial Public Class MainForm
         Catch ex As Exception
             GoTo FailProc
         End Try
-        GoTo SuccessProc
+        GoTo EndProc
 
 FailProc:
         txbCartBox.Text = "FAIL"
@@ -319,7 +319,7 @@ FailProc:
         txbCartFrq.Refresh()
         txbCartPower.Refresh()
 ' Both paths end here, so the buttons are enabled again whatever the outcome.
-SuccessProc:
+EndProc:
         btnRdCart.Enabled = True
         btnWrCart.Enabled = True
         txbCartBox.Refresh()
@@ -404,7 +404,7 @@ SuccessProc:
         Catch ex As Exception
             GoTo FailProc
         End Try
-        GoTo SuccessProc
+        GoTo EndProc
 
 FailProc:
         ' readCnt tells where the write stopped. "Timeout 0" means the send failed, and "Timeout
@@ -412,7 +412,7 @@ FailProc:
         ' leading space.
         txbCartBox.Text = "Timeout" & Str(readCnt)
         txbCartBox.BackColor = Color.Red
-SuccessProc:
+EndProc:
         txbCartBox.Refresh()
     End Sub
 
@@ -493,12 +493,12 @@ SuccessProc:
         Catch ex As Exception
             GoTo FailProc
         End Try
-        GoTo SuccessProc
+        GoTo EndProc
 
 FailProc:
         txbShotBox.Text = "FAIL"
         txbShotBox.BackColor = Color.Red
-SuccessProc:
+EndProc:
         txbShotBox.Refresh()
     End Sub
 End Class

@@ -28,7 +28,7 @@ Public Class TD_JIG
     Public RDNoUseCart As Boolean = False
     Public btnPad(10) As Button
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub TD_JIG_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim portNames() As String
         Dim i As Integer
 
@@ -65,7 +65,7 @@ Public Class TD_JIG
 
 
         ' Resets the bench instrument while the form loads.
-        Main()
+        OpenInstrument()
 
 
         Return
@@ -76,7 +76,7 @@ Public Class TD_JIG
     Private myMgr As ResourceManager
     Private myScope As FormattedIO488
 
-    Public Sub Main()
+    Public Sub OpenInstrument()
         ' Any failure opening or initializing the instrument shows the error, and End stops the
         ' whole application.
         On Error GoTo ErrorHandler

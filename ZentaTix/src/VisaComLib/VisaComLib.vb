@@ -19,8 +19,8 @@ End Class
 Friend Class ResourceManager
     Sub New()
     End Sub
-    Friend Function Open(v As String) As Object
-        Return New Session(v)
+    Friend Function Open(resourceName As String) As Object
+        Return New Session(resourceName)
     End Function
 End Class
 
