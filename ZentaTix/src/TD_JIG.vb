@@ -72,7 +72,7 @@ Public Class TD_JIG
 
     End Sub
 
-    ' Visa.com 사용
+    ' VISA COM 사용
     Private myMgr As ResourceManager
     Private myScope As FormattedIO488
 
@@ -83,7 +83,7 @@ Public Class TD_JIG
 
         myMgr = New ResourceManager
         myScope = New FormattedIO488
-        ' Open the default Visa.com resource
+        ' Open the default VISA COM resource
         myMgr.Open("USB0::0x2A8D::0x1797::CN56526457::0::INSTR")
 
         myScope.IO = _
