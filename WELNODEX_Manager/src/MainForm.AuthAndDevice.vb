@@ -434,8 +434,7 @@ ProcFinish:
                     ' Any field that lacks its following comma makes InStr return 0. Mid then gets
                     ' a length of -1 and throws, which shows FAIL.
                     txbFactoryDev.Text = Mid(cmdParamFirst, 1, InStr(cmdParamFirst, ",") - 1)
-                    rxDevKind = Mid(cmdParamFirst, InStr(cmdParamFirst, ",") + 1, Len(cmdParamFirst))
-                    cmdParamFirst = rxDevKind
+                    cmdParamFirst = Mid(cmdParamFirst, InStr(cmdParamFirst, ",") + 1, Len(cmdParamFirst))
                     rxDevKind = Mid(cmdParamFirst, 1, InStr(cmdParamFirst, ",") - 1)
 
                     If Len(rxDevKind) = 10 Then 'year(2)+month(2)+Serial_Number(6)
@@ -453,8 +452,7 @@ ProcFinish:
                         GoTo TimeoutProc
                     End If
 
-                    rxDevKind = Mid(cmdParamFirst, InStr(cmdParamFirst, ",") + 1, Len(cmdParamFirst))
-                    cmdParamFirst = rxDevKind
+                    cmdParamFirst = Mid(cmdParamFirst, InStr(cmdParamFirst, ",") + 1, Len(cmdParamFirst))
 
                     cmdParamSecond = Mid(cmdParamFirst, 1, InStr(cmdParamFirst, ",") - 1)
                     If cmdParamSecond = "10" Then 'develop device type
@@ -468,8 +466,7 @@ ProcFinish:
                         rdbDevLuxDev.Checked = False
                     End If
 
-                    rxDevKind = Mid(cmdParamFirst, InStr(cmdParamFirst, ",") + 1, Len(cmdParamFirst))
-                    cmdParamFirst = rxDevKind
+                    cmdParamFirst = Mid(cmdParamFirst, InStr(cmdParamFirst, ",") + 1, Len(cmdParamFirst))
 
                     txbAbroadDev.Text = Mid(cmdParamFirst, 1, InStr(cmdParamFirst, ",") - 1)
                     ' Agency is the final field, so it takes everything after the last comma that

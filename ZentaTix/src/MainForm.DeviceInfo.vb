@@ -82,8 +82,7 @@ Partial Public Class MainForm
                             ' filled stay on screen.
                             txbFactoryDev.Text = Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)
                             Dim tm As String
-                            tm = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
-                            m = tm
+                            m = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
                             tm = Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)
                             ' ysn is year, two-digit month and six-digit serial: "2403000123"
                             ' gives 24, 03, 000123; a 9-character value has a one-digit year.
@@ -98,8 +97,7 @@ Partial Public Class MainForm
                             Else
                                 GoTo erCaseDev
                             End If
-                            tm = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
-                            m = tm
+                            m = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
                             Dim dev As String
                             dev = Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)
                             ' Model code 10 selects Pro and 20 selects Lux; any other code leaves
@@ -115,8 +113,7 @@ Partial Public Class MainForm
                                 rdbDevLuxDev.Checked = False
                             End If
 
-                            tm = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
-                            m = tm
+                            m = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
                             txbAbroadDev.Text = Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)
                             ' Agency is everything after the fourth comma, so it may itself
                             ' contain commas.
@@ -403,9 +400,7 @@ endCaseWr:
                                 txbRuntime.Text = txbRuntime.Text + Second
                             End If
 
-                            Dim tm As String
-                            tm = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
-                            m = tm
+                            m = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
                             ' CULng throws on a non-numeric or negative field, which ends in FAIL,
                             ' unlike the Val used for run time.
                             totalSec = CULng(Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)) / 1000
@@ -431,14 +426,12 @@ endCaseWr:
                                 txbReadyTime.Text = txbReadyTime.Text + Second
                             End If
 
-                            tm = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
-                            m = tm
+                            m = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
                             ' RF count and error count are the third and fourth fields; a missing
                             ' comma throws and ends in FAIL.
                             txbRFCnt.Text = Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)
 
-                            tm = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
-                            m = tm
+                            m = Mid(m, (InStr(m, ",", CompareMethod.Binary) + 1), Len(m))
                             txbErrCnt.Text = Mid(m, 1, InStr(m, ",", CompareMethod.Binary) - 1)
 
                             ' Run mode is everything after the fourth comma.

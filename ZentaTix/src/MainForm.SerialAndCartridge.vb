@@ -229,9 +229,6 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub btnRdCart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdCart.Click
-        Dim lenCart As Integer
-        Dim tempCheSum() As Byte
-
         Dim rxStr As String
         Dim rxStx As String
         Dim rxEtx As String
@@ -327,7 +324,6 @@ EndProc:
 
     Private Sub btnWrCart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrCart.Click
         Dim readCnt As Integer
-        Dim tempCheSum() As Byte
 
         Dim rxStr As String
         Dim rxStx As String
@@ -417,9 +413,6 @@ EndProc:
     End Sub
 
     Private Sub btnRdShot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdShot.Click
-        Dim lenCart As Integer
-        Dim tempCheSum() As Byte
-
         Dim rxStr As String
         Dim rxStx As String
         Dim rxEtx As String

@@ -225,7 +225,6 @@ ErrorHandler:
         Dim tmprxMessage As String
         Dim querydata(5) As String
         Dim i As Integer
-        Dim tmpCmdMessage As String = ""
 
         Try
             If SerialPort1.IsOpen Then
