@@ -333,7 +333,7 @@ Partial Public Class MainForm
                 SerialPort1.DiscardOutBuffer()
                 ' With an infinite timeout the write blocks until the whole line is handed to the
                 ' port.
-                SerialPort1.WriteTimeout = System.Threading.Timeout.Infinite
+                SerialPort1.WriteTimeout = SerialPort.InfiniteTimeout
 
                 SerialPort1.WriteLine(SendMessage)
 

@@ -100,7 +100,7 @@ Partial Public Class MainForm
     ''' Upper bound 1028 gives 1029 bytes, five more than one PackSize block of 1024, so a full
     ''' block fits with room to spare.
     ''' </summary>
-    Public FWDownBuf(1028) As Byte
+    Public FWDownBuf(PackSize + 4) As Byte
     Public FWDownStop As Boolean
 
     ''' <summary>

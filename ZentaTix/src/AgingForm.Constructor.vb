@@ -3,11 +3,11 @@ Partial Public Class AgingForm
 
     ' 디자이너가 필요로 합니다.
 
-    Public RunTime(10) As Long
-    Public EnableRunTime(10) As Boolean
-    Public preVal(10) As Long
-    Public preValTime(10) As Long
-    Public FileSavePath(10) As String
+    Public RunTime(CNT_CH) As Long
+    Public EnableRunTime(CNT_CH) As Boolean
+    Public preVal(CNT_CH) As Long
+    Public preValTime(CNT_CH) As Long
+    Public FileSavePath(CNT_CH) As String
     Public cmpMessage As String = "SUCCESS"
 
     ''' <summary>

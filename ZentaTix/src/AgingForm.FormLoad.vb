@@ -33,9 +33,7 @@ Partial Public Class AgingForm
         gpbInfo(7) = gpbInfo7
         gpbInfo(8) = gpbInfo8
         gpbInfo(9) = gpbInfo9
-        ' Channel 10 is stored at CNT_CH in every array below, so these lines line up only while
-        ' CNT_CH is 10.
-        gpbInfo(CNT_CH) = gpbInfo10
+        gpbInfo(10) = gpbInfo10
 
         btnRun(1) = btnRun1
         btnRun(2) = btnRun2
@@ -46,7 +44,7 @@ Partial Public Class AgingForm
         btnRun(7) = btnRun7
         btnRun(8) = btnRun8
         btnRun(9) = btnRun9
-        btnRun(CNT_CH) = btnRun10
+        btnRun(10) = btnRun10
 
         txbMainSN(1) = txbMainSN1
         txbMainSN(2) = txbMainSN2
@@ -57,7 +55,7 @@ Partial Public Class AgingForm
         txbMainSN(7) = txbMainSN7
         txbMainSN(8) = txbMainSN8
         txbMainSN(9) = txbMainSN9
-        txbMainSN(CNT_CH) = txbMainSN10
+        txbMainSN(10) = txbMainSN10
 
         txbCartSN(1) = txbCartSN1
         txbCartSN(2) = txbCartSN2
@@ -68,7 +66,7 @@ Partial Public Class AgingForm
         txbCartSN(7) = txbCartSN7
         txbCartSN(8) = txbCartSN8
         txbCartSN(9) = txbCartSN9
-        txbCartSN(CNT_CH) = txbCartSN10
+        txbCartSN(10) = txbCartSN10
 
         txbStartTime(1) = txbStartTime1
         txbStartTime(2) = txbStartTime2
@@ -79,7 +77,7 @@ Partial Public Class AgingForm
         txbStartTime(7) = txbStartTime7
         txbStartTime(8) = txbStartTime8
         txbStartTime(9) = txbStartTime9
-        txbStartTime(CNT_CH) = txbStartTime10
+        txbStartTime(10) = txbStartTime10
 
         txbEndTime(1) = txbEndTime1
         txbEndTime(2) = txbEndTime2
@@ -90,7 +88,7 @@ Partial Public Class AgingForm
         txbEndTime(7) = txbEndTime7
         txbEndTime(8) = txbEndTime8
         txbEndTime(9) = txbEndTime9
-        txbEndTime(CNT_CH) = txbEndTime10
+        txbEndTime(10) = txbEndTime10
 
         txbShotCnt(1) = txbShotCnt1
         txbShotCnt(2) = txbShotCnt2
@@ -101,7 +99,7 @@ Partial Public Class AgingForm
         txbShotCnt(7) = txbShotCnt7
         txbShotCnt(8) = txbShotCnt8
         txbShotCnt(9) = txbShotCnt9
-        txbShotCnt(CNT_CH) = txbShotCnt10
+        txbShotCnt(10) = txbShotCnt10
 
         txtMainStartTemp(1) = txtMainStartTemp1
         txtMainStartTemp(2) = txtMainStartTemp2
@@ -112,7 +110,7 @@ Partial Public Class AgingForm
         txtMainStartTemp(7) = txtMainStartTemp7
         txtMainStartTemp(8) = txtMainStartTemp8
         txtMainStartTemp(9) = txtMainStartTemp9
-        txtMainStartTemp(CNT_CH) = txtMainStartTemp10
+        txtMainStartTemp(10) = txtMainStartTemp10
 
         txtCartStartTemp(1) = txtCartStartTemp1
         txtCartStartTemp(2) = txtCartStartTemp2
@@ -123,7 +121,7 @@ Partial Public Class AgingForm
         txtCartStartTemp(7) = txtCartStartTemp7
         txtCartStartTemp(8) = txtCartStartTemp8
         txtCartStartTemp(9) = txtCartStartTemp9
-        txtCartStartTemp(CNT_CH) = txtCartStartTemp10
+        txtCartStartTemp(10) = txtCartStartTemp10
 
         txtMainEndTemp(1) = txtMainEndTemp1
         txtMainEndTemp(2) = txtMainEndTemp2
@@ -134,7 +132,7 @@ Partial Public Class AgingForm
         txtMainEndTemp(7) = txtMainEndTemp7
         txtMainEndTemp(8) = txtMainEndTemp8
         txtMainEndTemp(9) = txtMainEndTemp9
-        txtMainEndTemp(CNT_CH) = txtMainEndTemp10
+        txtMainEndTemp(10) = txtMainEndTemp10
 
         txtCartEndTemp(1) = txtCartEndTemp1
         txtCartEndTemp(2) = txtCartEndTemp2
@@ -145,7 +143,7 @@ Partial Public Class AgingForm
         txtCartEndTemp(7) = txtCartEndTemp7
         txtCartEndTemp(8) = txtCartEndTemp8
         txtCartEndTemp(9) = txtCartEndTemp9
-        txtCartEndTemp(CNT_CH) = txtCartEndTemp10
+        txtCartEndTemp(10) = txtCartEndTemp10
 
         txbCmdWindow(1) = txbCmdWindow1
         txbCmdWindow(2) = txbCmdWindow2
@@ -156,7 +154,7 @@ Partial Public Class AgingForm
         txbCmdWindow(7) = txbCmdWindow7
         txbCmdWindow(8) = txbCmdWindow8
         txbCmdWindow(9) = txbCmdWindow9
-        txbCmdWindow(CNT_CH) = txbCmdWindow10
+        txbCmdWindow(10) = txbCmdWindow10
 
         txbInfoBox(1) = txbInfoBox1
         txbInfoBox(2) = txbInfoBox2
@@ -167,7 +165,7 @@ Partial Public Class AgingForm
         txbInfoBox(7) = txbInfoBox7
         txbInfoBox(8) = txbInfoBox8
         txbInfoBox(9) = txbInfoBox9
-        txbInfoBox(CNT_CH) = txbInfoBox10
+        txbInfoBox(10) = txbInfoBox10
 
         lblEndRuntime(1) = lblEndRuntime1
         lblEndRuntime(2) = lblEndRuntime2
@@ -178,7 +176,7 @@ Partial Public Class AgingForm
         lblEndRuntime(7) = lblEndRuntime7
         lblEndRuntime(8) = lblEndRuntime8
         lblEndRuntime(9) = lblEndRuntime9
-        lblEndRuntime(CNT_CH) = lblEndRuntime10
+        lblEndRuntime(10) = lblEndRuntime10
 
         ' Called only after every per-channel array is filled, so those arrays are already set if
         ' the settings code writes through them.

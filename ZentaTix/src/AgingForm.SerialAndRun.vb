@@ -493,7 +493,7 @@ Partial Public Class AgingForm
         Call cmdRunButton(9)
     End Sub
     Private Sub btnRun10_Click(sender As Object, e As EventArgs) Handles btnRun10.Click
-        Call cmdRunButton(CNT_CH)
+        Call cmdRunButton(10)
     End Sub
 
 

@@ -176,7 +176,7 @@ endCase:
                 paddedSN = nudSNDev.Text
                 ' Prepends 6 - j zeros when the serial has up to 5 digits, e.g. "123" runs i =
                 ' 3..5 and becomes "000123"; 6 or more digits are left unchanged.
-                For i = j To Len("00000")
+                For i = j To 5
                     paddedSN = "0" + paddedSN
                 Next i
 

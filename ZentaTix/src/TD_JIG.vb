@@ -203,7 +203,7 @@ ErrorHandler:
                 SerialPort1.DiscardInBuffer()
                 SerialPort1.DiscardOutBuffer()
 
-                SerialPort1.WriteTimeout = -1
+                SerialPort1.WriteTimeout = SerialPort.InfiniteTimeout
                 ' WriteLine appends NewLine after the vbCrLf already in the message.
                 SerialPort1.WriteLine(SendMessage)
 
@@ -280,14 +280,14 @@ ErrorHandler:
                                     ' setsvfrq back. cmdTimer clears the flag after this call
                                     ' returns.
                                     RDNoUseCart = True
-                                    rdbCartNoUse.Checked = Me.Enabled
+                                    rdbCartNoUse.Checked = True
                                     EnableRunTime = False
                                     txbFreq.Text = "OK"
                                     btnFrqRd.Visible = True
 
                                 ElseIf querydata(1) = 1 Then
                                     RDUseCart = True
-                                    rdbCartUse.Checked = Me.Enabled
+                                    rdbCartUse.Checked = True
                                     EnableRunTime = False
                                     txbFreq.Text = "OK"
 
@@ -363,8 +363,8 @@ ErrorHandler:
             .DataBits = 8
             ' 8 data bits, no parity, one stop bit and no handshake at 230400 baud, matching the
             ' designer setting.
-            .Parity = 0
-            .StopBits = 1
+            .Parity = Parity.None
+            .StopBits = StopBits.One
             .Handshake = System.IO.Ports.Handshake.None
 
         End With
