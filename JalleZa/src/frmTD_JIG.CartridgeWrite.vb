@@ -79,9 +79,9 @@ Partial Public Class frmTD_JIG
                             If RegMeasure.MeasureOkNg <> "NG" Then
                                 txbCapacitorPD1.BackColor = Color.Green
                                 txbCapacitorPD1.Text = RegMeasure.MeasureCapacitor
-                                ' On success the grade shown is SettingMeasure, not the QC_Grade
+                                ' On success the grade shown is ForcedGrade, not the QC_Grade
                                 ' read from the table.
-                                RegMeasure.MeasureGrade = SettingMeasure
+                                RegMeasure.MeasureGrade = ForcedGrade
                                 txbGradePD1.BackColor = Color.Green
                                 txbGradePD1.Text = RegMeasure.MeasureGrade
                             End If
@@ -252,7 +252,7 @@ Partial Public Class frmTD_JIG
         ReDim RegMeasure.MeasureValue(10)
         RegMeasure.MeasureValue(0) = 0
 
-        If Mid(txtPVSN, 1, 3) = "DIT" Then
+        If Mid(currentSN, 1, 3) = "DIT" Then
             Call IQCValueStandard(True)
         Else
             Call IQCValueStandard(False)

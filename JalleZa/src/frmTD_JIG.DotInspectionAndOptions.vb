@@ -115,7 +115,7 @@ Partial Public Class frmTD_JIG
 
                 ' The in-memory counters are increased before SavePD4, so the stored totals
                 ' already include this cartridge.
-                CountPD3IQC()
+                CountPD4()
                 saveValue = SavePD4()
                 If saveValue = False Then
                     MsgBox("수량 DB 저장 중 오류가 발생했습니다.")
@@ -221,7 +221,7 @@ Partial Public Class frmTD_JIG
     Private Sub rdbFace_CheckedChanged(sender As Object, e As EventArgs) Handles rdbFace.CheckedChanged
         lblMode.Text = "모드"
         ' Changing rdbMode1.Checked raises rdbMode1_CheckedChanged right away, and that handler
-        ' clears CkbNoRun before the check below reads it.
+        ' clears SkipJigCommand before the check below reads it.
         rdbMode1.Checked = True
         rdbMode1.Text = "3.0"
         rdbMode1.Refresh()
@@ -231,9 +231,10 @@ Partial Public Class frmTD_JIG
         rdbMode3.Checked = False
         rdbMode3.Text = "Dual"
         rdbMode3.Refresh()
-        ' CkbNoRun skips the cartridge call once and blanks dot_mes instead. The flag is cleared
-        ' afterwards, so it only affects the next change. SetCartType returns True on failure.
-        If Not CkbNoRun Then
+        ' SkipJigCommand skips the cartridge call once and blanks dot_mes instead. The flag is
+        ' cleared afterwards, so it only affects the next change. SetCartType returns True on
+        ' failure.
+        If Not SkipJigCommand Then
             If SetCartType(2) Then MsgBox("카트리지 정보 설정 실패.")
         Else
             With dot_mes
@@ -242,7 +243,7 @@ Partial Public Class frmTD_JIG
                 .depth = ""
             End With
         End If
-        CkbNoRun = False
+        SkipJigCommand = False
         If chbUseBarcode.Checked Then txbPV_SN.Focus()
     End Sub
 
@@ -259,7 +260,7 @@ Partial Public Class frmTD_JIG
         rdbMode3.Checked = True
         rdbMode3.Text = "3Hz"
         rdbMode3.Refresh()
-        If Not CkbNoRun Then
+        If Not SkipJigCommand Then
             If SetCartType(1) Then MsgBox("카트리지 정보 설정 실패.")
         Else
             With dot_mes
@@ -268,7 +269,7 @@ Partial Public Class frmTD_JIG
                 .depth = ""
             End With
         End If
-        CkbNoRun = False
+        SkipJigCommand = False
         If chbUseBarcode.Checked Then txbPV_SN.Focus()
     End Sub
 
@@ -281,7 +282,7 @@ Partial Public Class frmTD_JIG
     ''' modes map to hertz 1, 2 and 3 in order.
     ''' </summary>
     Private Sub rdbMode1_CheckedChanged(sender As Object, e As EventArgs) Handles rdbMode1.CheckedChanged
-        If Not CkbNoRun Then
+        If Not SkipJigCommand Then
             If rdbFace.Checked Then
                 If SetDepthType(2) Then MsgBox("카트리지 정보 설정 실패.")
             ElseIf rdbEye.Checked Then
@@ -291,12 +292,12 @@ Partial Public Class frmTD_JIG
             dot_mes.depth = ""
             dot_mes.power = ""
         End If
-        CkbNoRun = False
+        SkipJigCommand = False
         txbPV_SN.Focus()
     End Sub
 
     Private Sub rdbMode2_CheckedChanged(sender As Object, e As EventArgs) Handles rdbMode2.CheckedChanged
-        If Not CkbNoRun Then
+        If Not SkipJigCommand Then
             If rdbFace.Checked Then
                 If SetDepthType(3) Then MsgBox("카트리지 정보 설정 실패.")
             ElseIf rdbEye.Checked Then
@@ -306,12 +307,12 @@ Partial Public Class frmTD_JIG
             dot_mes.depth = ""
             dot_mes.power = ""
         End If
-        CkbNoRun = False
+        SkipJigCommand = False
         txbPV_SN.Focus()
     End Sub
 
     Private Sub rdbMode3_CheckedChanged(sender As Object, e As EventArgs) Handles rdbMode3.CheckedChanged
-        If Not CkbNoRun Then
+        If Not SkipJigCommand Then
             If rdbFace.Checked Then
                 If SetDepthType(1) Then MsgBox("카트리지 정보 설정 실패.")
             ElseIf rdbEye.Checked Then
@@ -321,7 +322,7 @@ Partial Public Class frmTD_JIG
             dot_mes.depth = ""
             dot_mes.power = ""
         End If
-        CkbNoRun = False
+        SkipJigCommand = False
         txbPV_SN.Focus()
     End Sub
 
@@ -492,7 +493,7 @@ Partial Public Class frmTD_JIG
 
     ''' <summary>
     ''' Five-capacitor mode turns serial off and keeps the grade button disabled. It also resets
-    ''' GradeStop and SettingMeasure so the grade cycle starts from PRO.
+    ''' GradeStop and ForcedGrade so the grade cycle starts from PRO.
     ''' </summary>
     Private Sub rdbCmat_5_CheckedChanged(sender As Object, e As EventArgs) Handles rdbCmat_5.CheckedChanged
         If rdbCmat_5.Checked Then
@@ -506,7 +507,7 @@ Partial Public Class frmTD_JIG
             btnGradeStop.Enabled = False
             gbDSMode.Enabled = False
             GradeStop = 3
-            SettingMeasure = String.Empty
+            ForcedGrade = String.Empty
         End If
     End Sub
 
@@ -544,14 +545,14 @@ Partial Public Class frmTD_JIG
     End Sub
 
     Private Sub gradeChange(typeName As String)
-        SettingMeasure = typeName
+        ForcedGrade = typeName
         txbGradePD1.BackColor = Color.Green
-        txbGradePD1.Text = SettingMeasure
+        txbGradePD1.Text = ForcedGrade
         txbGradePD1.Refresh()
     End Sub
 
     Private Sub gradeReset()
-        SettingMeasure = String.Empty
+        ForcedGrade = String.Empty
         txbGradePD1.BackColor = Control.DefaultBackColor
         txbGradePD1.Text = "대기"
         txbGradePD1.Refresh()
@@ -602,7 +603,7 @@ Partial Public Class frmTD_JIG
     ''' <summary>
     ''' Choosing pass disables the reason box, so validation no longer asks for a reason.
     ''' </summary>
-    Private Sub dot_RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles rdbDotSuccess.CheckedChanged
+    Private Sub rdbDotSuccess_CheckedChanged(sender As Object, e As EventArgs) Handles rdbDotSuccess.CheckedChanged
         If rdbDotSuccess.Checked Then
             dot_mes.result = "양품"
             RegMeasure.MeasureOkNg = "OK"
@@ -614,7 +615,7 @@ Partial Public Class frmTD_JIG
         End If
     End Sub
 
-    Private Sub dot_RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles rdbDotFail.CheckedChanged
+    Private Sub rdbDotFail_CheckedChanged(sender As Object, e As EventArgs) Handles rdbDotFail.CheckedChanged
         If rdbDotFail.Checked Then
             dot_mes.result = "불량"
             RegMeasure.MeasureOkNg = "NG"
@@ -635,7 +636,7 @@ Partial Public Class frmTD_JIG
     ''' Every call adds one to the total and one to either OK or NG, so total equals OK plus NG for
     ''' the counts made here.
     ''' </summary>
-    Private Sub CountPD3IQC()
+    Private Sub CountPD4()
         Dim gradeValue, relayNum As Object
         CntRegMesPD4.PD4_TotalCnt += 1
         If RegMeasure.MeasureOkNg = "OK" Then

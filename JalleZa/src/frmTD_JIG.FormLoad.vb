@@ -15,7 +15,7 @@ Partial Public Class frmTD_JIG
             MkDir(IniFilePath)
         End If
         Dim strFile As String
-        Dim W8 As System.IO.StreamWriter 'streamwriter
+        Dim writer As System.IO.StreamWriter 'streamwriter
         If SaveType = True Then
             strFile = IniFilePath & "\TD_Select_Printer_Config.ini"
             ' Printer settings line. Values must not contain commas. The checkbox state is written
@@ -80,10 +80,10 @@ Partial Public Class frmTD_JIG
         System.IO.File.Delete(strFile)
         ' The file was deleted just above, so append mode still leaves exactly one line: this
         ' rewrites the whole config.
-        W8 = New System.IO.StreamWriter(strFile, True) 'defined strameriter
-        W8.Flush()
-        W8.WriteLine(Msg)
-        W8.Close()
+        writer = New System.IO.StreamWriter(strFile, True) 'defined strameriter
+        writer.Flush()
+        writer.WriteLine(Msg)
+        writer.Close()
         Exit Sub
 exit_sub_error:  'if error then go to..
         MsgBox("Config Save Fail!") 'msgbox error

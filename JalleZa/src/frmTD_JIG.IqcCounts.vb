@@ -30,8 +30,8 @@ Partial Public Class frmTD_JIG
         Dim preCap As String
         Dim mesQC_Date As String
         Dim intResponse As Integer
-        Dim QC_Cap As Integer
-        Dim k As Integer
+        Dim gradeIdx As Integer
+        Dim preGradeIdx As Integer
         Dim i As Integer
 
         Try
@@ -46,12 +46,12 @@ Partial Public Class frmTD_JIG
                 CntRegMesIQC.IQC_TotalCnt += 1
                 If RegMeasure.MeasureOkNg = "OK" Then
                     CntRegMesIQC.IQC_OKCnt += 1
-                    QC_Cap = GradeToValue(RegMeasure.MeasureGrade)
-                    If QC_Cap <> 0 Then CntRegMesIQC.IQC_GradeCnt(QC_Cap) += 1
+                    gradeIdx = GradeToValue(RegMeasure.MeasureGrade)
+                    If gradeIdx <> 0 Then CntRegMesIQC.IQC_GradeCnt(gradeIdx) += 1
                     ' MeasureValue(0) holds the relay number used as the capacitor column. For
                     ' example, 3 adds one to IQC_GdCapCnt(grade, 3). A grade value of 0 still
                     ' counts in row 0 of this table, though not in the grade table.
-                    If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(QC_Cap, CInt(RegMeasure.MeasureValue(0))) += 1
+                    If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
                     RegMeasure.MeasureTestStep = 11
                 ElseIf RegMeasure.MeasureOkNg = "NG" Then
                     RegMeasure.MeasureTestStep = 12
@@ -75,26 +75,26 @@ Partial Public Class frmTD_JIG
                             If RegMeasure.PreTestStep = 12 Or RegMeasure.PreTestStep = 14 Then
                                 CntRegMesIQC.IQC_OKCnt += 1
                                 CntRegMesIQC.IQC_NGCnt -= 1
-                                QC_Cap = GradeToValue(RegMeasure.MeasureGrade)
-                                If QC_Cap <> 0 Then CntRegMesIQC.IQC_GradeCnt(QC_Cap) += 1
-                                If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(QC_Cap, CInt(RegMeasure.MeasureValue(0))) += 1
+                                gradeIdx = GradeToValue(RegMeasure.MeasureGrade)
+                                If gradeIdx <> 0 Then CntRegMesIQC.IQC_GradeCnt(gradeIdx) += 1
+                                If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
                             ElseIf RegMeasure.PreTestStep = 11 Or RegMeasure.PreTestStep = 13 Then
-                                QC_Cap = GradeToValue(RegMeasure.MeasureGrade)
-                                k = GradeToValue(preGrade)
+                                gradeIdx = GradeToValue(RegMeasure.MeasureGrade)
+                                preGradeIdx = GradeToValue(preGrade)
                                 ' OK after OK leaves OK and NG as they are. Grade and capacitor
                                 ' counts move only when the value changed.
                                 If RegMeasure.MeasureGrade <> preGrade Then
-                                    If QC_Cap <> 0 Then CntRegMesIQC.IQC_GradeCnt(QC_Cap) += 1
-                                    If k <> 0 Then CntRegMesIQC.IQC_GradeCnt(k) -= 1
+                                    If gradeIdx <> 0 Then CntRegMesIQC.IQC_GradeCnt(gradeIdx) += 1
+                                    If preGradeIdx <> 0 Then CntRegMesIQC.IQC_GradeCnt(preGradeIdx) -= 1
                                 End If
                                 If RegMeasure.MeasureCapacitor <> preCap Then
-                                    If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(QC_Cap, CInt(RegMeasure.MeasureValue(0))) += 1
+                                    If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
                                     ' The earlier capacitor is found by matching preCap against
                                     ' RELAY_C(1..InputCntVal). If nothing matches, no count is
                                     ' taken away.
                                     For i = 1 To InputCntVal
                                         If preCap = RELAY_C(i) Then
-                                            CntRegMesIQC.IQC_GdCapCnt(k, i) -= 1
+                                            CntRegMesIQC.IQC_GdCapCnt(preGradeIdx, i) -= 1
                                             Exit For
                                         End If
                                     Next
@@ -108,11 +108,11 @@ Partial Public Class frmTD_JIG
                             If RegMeasure.PreTestStep = 11 Or RegMeasure.PreTestStep = 13 Then
                                 CntRegMesIQC.IQC_OKCnt -= 1
                                 CntRegMesIQC.IQC_NGCnt += 1
-                                k = GradeToValue(preGrade)
-                                If k <> 0 Then CntRegMesIQC.IQC_GradeCnt(k) -= 1
+                                preGradeIdx = GradeToValue(preGrade)
+                                If preGradeIdx <> 0 Then CntRegMesIQC.IQC_GradeCnt(preGradeIdx) -= 1
                                 For i = 1 To InputCntVal
                                     If preCap = RELAY_C(i) Then
-                                        CntRegMesIQC.IQC_GdCapCnt(k, i) -= 1
+                                        CntRegMesIQC.IQC_GdCapCnt(preGradeIdx, i) -= 1
                                         Exit For
                                     End If
                                 Next
@@ -134,21 +134,21 @@ Partial Public Class frmTD_JIG
                             If RegMeasure.PreTestStep = 12 Or RegMeasure.PreTestStep = 14 Then
                                 CntRegMesIQC.IQC_ReOkCnt += 1
                                 CntRegMesIQC.IQC_ReNgCnt -= 1
-                                QC_Cap = GradeToValue(RegMeasure.MeasureGrade)
-                                If QC_Cap <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(QC_Cap) += 1
-                                If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_ReGdCapCnt(QC_Cap, CInt(RegMeasure.MeasureValue(0))) += 1
+                                gradeIdx = GradeToValue(RegMeasure.MeasureGrade)
+                                If gradeIdx <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(gradeIdx) += 1
+                                If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_ReGdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
                             ElseIf RegMeasure.PreTestStep = 11 Or RegMeasure.PreTestStep = 13 Then
-                                QC_Cap = GradeToValue(RegMeasure.MeasureGrade)
-                                k = GradeToValue(preGrade)
+                                gradeIdx = GradeToValue(RegMeasure.MeasureGrade)
+                                preGradeIdx = GradeToValue(preGrade)
                                 If RegMeasure.MeasureGrade <> preGrade Then
-                                    If QC_Cap <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(QC_Cap) += 1
-                                    If k <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(k) -= 1
+                                    If gradeIdx <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(gradeIdx) += 1
+                                    If preGradeIdx <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(preGradeIdx) -= 1
                                 End If
                                 If RegMeasure.MeasureCapacitor <> preCap Then
-                                    If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_ReGdCapCnt(QC_Cap, CInt(RegMeasure.MeasureValue(0))) += 1
+                                    If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_ReGdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
                                     For i = 1 To InputCntVal
                                         If preCap = RELAY_C(i) Then
-                                            CntRegMesIQC.IQC_ReGdCapCnt(k, i) -= 1
+                                            CntRegMesIQC.IQC_ReGdCapCnt(preGradeIdx, i) -= 1
                                             Exit For
                                         End If
                                     Next
@@ -159,11 +159,11 @@ Partial Public Class frmTD_JIG
                             If RegMeasure.PreTestStep = 11 Or RegMeasure.PreTestStep = 13 Then
                                 CntRegMesIQC.IQC_ReOkCnt -= 1
                                 CntRegMesIQC.IQC_ReNgCnt += 1
-                                k = GradeToValue(preGrade)
-                                If k <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(k) -= 1
+                                preGradeIdx = GradeToValue(preGrade)
+                                If preGradeIdx <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(preGradeIdx) -= 1
                                 For i = 1 To InputCntVal
                                     If preCap = RELAY_C(i) Then
-                                        CntRegMesIQC.IQC_ReGdCapCnt(k, i) -= 1
+                                        CntRegMesIQC.IQC_ReGdCapCnt(preGradeIdx, i) -= 1
                                         Exit For
                                     End If
                                 Next
@@ -342,11 +342,11 @@ Partial Public Class frmTD_JIG
     ''' Writes this IQC result into the cartridge's row. Returns True on failure.
     ''' </summary>
     Private Function UploadDB_IQC() As Boolean
-        Dim str_pdSelect As String
+        Dim setClause As String
         Dim str_update As String
         Dim testStep = RegMeasure.MeasureTestStep
 
-        str_pdSelect = "TestStep='" & testStep & "'," &
+        setClause = "TestStep='" & testStep & "'," &
                        "QC_DateTime='" & getNowDateTime() & "'," &
                        "QC_Frequency='" & EscapeSqlValue(txbPV_Freq.Text) & "'," &
                        "QC_Current='" & RegMeasure.MeasureValue(CInt(RegMeasure.MeasureValue(0))) & "'," &
@@ -366,7 +366,7 @@ Partial Public Class frmTD_JIG
 
         ' The row is the measured serial's: after a "[START]" scan the serial box holds that text.
         ' An UPDATE changes no rows when the serial is absent, and that still counts as success.
-        str_update = "update telranorCartridgeTbl set " & str_pdSelect & " where PV_SN ='" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';"
+        str_update = "update telranorCartridgeTbl set " & setClause & " where PV_SN ='" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';"
         cmd = str_update
         Return DBCommand(cmd)
     End Function

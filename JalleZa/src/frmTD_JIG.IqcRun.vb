@@ -27,13 +27,13 @@ Partial Public Class frmTD_JIG
         Try
             Dim ErrFlag As Boolean = False
 
-            Dim strPass As Boolean
+            Dim passed As Boolean
             Dim strMes, strData As String
             Dim tmpData As String
             Dim tmpVal As String
             Dim tmpTimer As Double
             Dim tmpDelay As Double 'ms
-            Dim MeasureData As Double
+            Dim dummyReading As Double
 
             ' Runs only for a serial of length InputCntVal starting with "DIT" or "J", or in
             ' manual mode, or in calibration mode with a frequency entered.
@@ -101,13 +101,13 @@ Partial Public Class frmTD_JIG
 
                     ' Zero means no reference reading yet, so the first dummy reading is accepted
                     ' however far it is from 0.
-                    IQCValueError = 0 'IQC 
+                    IQCRefCurrent = 0 'IQC 
 
                     SetRelay(1, 1) 'All On
                     ' Val gives 0 for empty or non-numeric text, so For 1 To 0 runs no dummy shot.
-                    Dim tmpDoubleVal As Double = Val(txbIQC_DummyShotCnt.Text)
+                    Dim dummyShotCount As Double = Val(txbIQC_DummyShotCnt.Text)
 
-                    For cntVal = 1 To tmpDoubleVal
+                    For cntVal = 1 To dummyShotCount
                         If ShowDetailLog = True Then cmdDisplay("Run dummy measure sequence[" & cntVal & "]")
 
                         tmpData = DoCommand(":Single")
@@ -151,14 +151,14 @@ Partial Public Class frmTD_JIG
 
                         Else
 
-                            MeasureData = Val(tmpVal)
+                            dummyReading = Val(tmpVal)
 
                             ' Each reading must reach the minimum current and stay within
                             ' txbValueError of the previous reading, which then becomes the
                             ' reference. Example with tolerance 0.05: previous 1.20, reading 1.23
                             ' passes and becomes the reference, reading 1.30 is a connection
                             ' fault.
-                            If MeasureData < Val(txbMinValue.Text) Then
+                            If dummyReading < Val(txbMinValue.Text) Then
 
                                 ErrFlag = True
                                 txbRun.Text = "최소전류미달"
@@ -166,13 +166,13 @@ Partial Public Class frmTD_JIG
                                 txbRun.Refresh()
                                 Exit For
 
-                            ElseIf Math.Abs(MeasureData - IQCValueError) < Val(txbValueError.Text) Then
+                            ElseIf Math.Abs(dummyReading - IQCRefCurrent) < Val(txbValueError.Text) Then
                                 '정상대역 조건을 성립한다면...
-                                IQCValueError = MeasureData
+                                IQCRefCurrent = dummyReading
 
                             Else
-                                If IQCValueError = 0 Then '첫 측정 상수
-                                    IQCValueError = MeasureData
+                                If IQCRefCurrent = 0 Then '첫 측정 상수
+                                    IQCRefCurrent = dummyReading
                                 Else '연속측정간 이상상수
                                     ErrFlag = True
                                     txbRun.Text = "연결불량"
@@ -182,7 +182,7 @@ Partial Public Class frmTD_JIG
                                 End If
                             End If
 
-                            cmdDisplay("Measurement[D" & cntVal & "] : " & Format(MeasureData, "0.000") & " A")
+                            cmdDisplay("Measurement[D" & cntVal & "] : " & Format(dummyReading, "0.000") & " A")
 
                             tmpDelay = Val(txbMeasureDelay.Text)
 
@@ -195,12 +195,12 @@ Partial Public Class frmTD_JIG
                     ' 데이터 전체 초기화
                     ResetRegMeasureValue()
 
-                    ' Index 0 of RelayCnt is skipped. Each reading is stored under its relay
-                    ' number RelayCnt(cntVal), not under cntVal.
-                    For cntVal = 1 To RelayCnt.Length - 1
+                    ' Index 0 of MeasureRelays is skipped. Each reading is stored under its relay
+                    ' number MeasureRelays(cntVal), not under cntVal.
+                    For cntVal = 1 To MeasureRelays.Length - 1
                         If ShowDetailLog = True Then cmdDisplay("Run measure sequence[" & cntVal & "]")
 
-                        SetRelay(RelayCnt(cntVal), 1)
+                        SetRelay(MeasureRelays(cntVal), 1)
                         If ShowDetailLog = True Then cmdDisplay("Turn on relay[" & cntVal & "]")
 
                         tmpData = DoCommand(":Single")
@@ -240,9 +240,9 @@ Partial Public Class frmTD_JIG
 
                         Else
 
-                            RegMeasure.MeasureValue(RelayCnt(cntVal)) = Val(tmpVal)
+                            RegMeasure.MeasureValue(MeasureRelays(cntVal)) = Val(tmpVal)
 
-                            If RegMeasure.MeasureValue(RelayCnt(cntVal)) < Val(txbMinValue.Text) Then
+                            If RegMeasure.MeasureValue(MeasureRelays(cntVal)) < Val(txbMinValue.Text) Then
 
                                 ErrFlag = True
                                 txbRun.Text = "최소전류미달"
@@ -250,9 +250,9 @@ Partial Public Class frmTD_JIG
                                 txbRun.Refresh()
                                 Exit For
 
-                            ElseIf Math.Abs(RegMeasure.MeasureValue(RelayCnt(cntVal)) - IQCValueError) < Val(txbValueError.Text) Then
+                            ElseIf Math.Abs(RegMeasure.MeasureValue(MeasureRelays(cntVal)) - IQCRefCurrent) < Val(txbValueError.Text) Then
                                 ' IQC 값에 비해 Error 미세 
-                                IQCValueError = RegMeasure.MeasureValue(RelayCnt(cntVal))
+                                IQCRefCurrent = RegMeasure.MeasureValue(MeasureRelays(cntVal))
 
                             Else
                                 ErrFlag = True
@@ -261,7 +261,7 @@ Partial Public Class frmTD_JIG
                                 txbRun.Refresh()
                                 Exit For
                             End If
-                            cmdDisplay("Measurement[R" & cntVal & "] : " & Format(RegMeasure.MeasureValue(RelayCnt(cntVal)), "0.000") & " A")
+                            cmdDisplay("Measurement[R" & cntVal & "] : " & Format(RegMeasure.MeasureValue(MeasureRelays(cntVal)), "0.000") & " A")
 
                             tmpDelay = Val(txbMeasureDelay.Text)
                             DelayMs(tmpDelay)
@@ -300,17 +300,17 @@ Partial Public Class frmTD_JIG
                 ' MeasureValue(0) is reused as the index of the selected channel, with 0 meaning
                 ' none selected.
                 RegMeasure.MeasureValue(0) = 0 ' 측정이 안되었거나 프로가공 전류 한계치 FAIL에 속할 경우 주파수 값
-                For cntVal = 1 To RelayCnt.Length - 1
+                For cntVal = 1 To MeasureRelays.Length - 1
                     ' The first reading at or below ProMAX becomes the start point. Every hit
                     ' stores the relay number. Example
                     ' with ProMAX 2.0 and readings 1.5, 1.9, 2.3: channel 2 is chosen.
-                    If (RegMeasure.MeasureValue(RelayCnt(cntVal)) <= ProMAX And RegMeasure.MeasureValue(0) = 0) Then
-                        RegMeasure.MeasureValue(0) = RelayCnt(cntVal) ' 검색 주파수를 먼저 지정하여 목적 주파수 기준점을 확보해야 합니다.
+                    If (RegMeasure.MeasureValue(MeasureRelays(cntVal)) <= ProMAX And RegMeasure.MeasureValue(0) = 0) Then
+                        RegMeasure.MeasureValue(0) = MeasureRelays(cntVal) ' 검색 주파수를 먼저 지정하여 목적 주파수 기준점을 확보해야 합니다.
                     End If
                     If RegMeasure.MeasureValue(0) <> 0 Then ' 검출주파수가 있는 경우에만 비교
-                        If RegMeasure.MeasureValue(RegMeasure.MeasureValue(0)) < RegMeasure.MeasureValue(RelayCnt(cntVal)) Then ' 검출된 주파수 값이 검색 주파수 값보다 크면
-                            If RegMeasure.MeasureValue(RelayCnt(cntVal)) <= ProMAX Then ' 해당 검색 주파수값이 프로가공 전류 범위(상한치 이하)이면 검색 주파수를 목적 주파수로 변경
-                                RegMeasure.MeasureValue(0) = RelayCnt(cntVal)
+                        If RegMeasure.MeasureValue(RegMeasure.MeasureValue(0)) < RegMeasure.MeasureValue(MeasureRelays(cntVal)) Then ' 검출된 주파수 값이 검색 주파수 값보다 크면
+                            If RegMeasure.MeasureValue(MeasureRelays(cntVal)) <= ProMAX Then ' 해당 검색 주파수값이 프로가공 전류 범위(상한치 이하)이면 검색 주파수를 목적 주파수로 변경
+                                RegMeasure.MeasureValue(0) = MeasureRelays(cntVal)
                             End If
                         End If
                     End If
@@ -430,15 +430,15 @@ Partial Public Class frmTD_JIG
                     Save_CSV(strMes)
 
                     If RegMeasure.MeasureOkNg = "OK" Then
-                        strPass = True
+                        passed = True
                     Else
-                        strPass = False
+                        passed = False
                     End If
 
                     ' This is an array of single-key objects, and every value is a quoted string.
                     ' test_result becomes "True" or "False", and it stays "False" unless the grade
                     ' is OK.
-                    strData = "[{""testdate"":" & """" & getNowDate() & """" & "},{""testtime"":" & """" & getNowTime() & """}," & "{""td_serial"":" & """" & RegMeasure.MeasurePV_SN & """" & "},{""td_freq"":" & """" & RegTD_VALUE.PV_Frequency & """" & "},{""td_imp"":" & """" & RegTD_VALUE.PV_Impedance & """" & "},{""td_grade"":" & """" & RegMeasure.MeasureGrade & """" & "},{""test_result"":" & """" & strPass & """" & "},{""td_c"":" & """" & RegMeasure.MeasureCapacitor & """" & "}]"
+                    strData = "[{""testdate"":" & """" & getNowDate() & """" & "},{""testtime"":" & """" & getNowTime() & """}," & "{""td_serial"":" & """" & RegMeasure.MeasurePV_SN & """" & "},{""td_freq"":" & """" & RegTD_VALUE.PV_Frequency & """" & "},{""td_imp"":" & """" & RegTD_VALUE.PV_Impedance & """" & "},{""td_grade"":" & """" & RegMeasure.MeasureGrade & """" & "},{""test_result"":" & """" & passed & """" & "},{""td_c"":" & """" & RegMeasure.MeasureCapacitor & """" & "}]"
 
                     Mqtt_DataSend(strData)
 

@@ -534,10 +534,10 @@ Partial Public Class frmTD_JIG
     Private Sub TransDB_PD2()
         ' TestStep is set to 31 and the P2 date, time, frequency and current are written into the
         ' cartridge row of the scanned serial.
-        Dim NowData = "TestStep='" & 31 & "'" & "," & "P2_Date='" & getNowDate() & "'" & ","
-        NowData = NowData & "P2_Time='" & getNowTime() & "'" & "," & "P2_Frequency='" &
+        Dim setClause = "TestStep='" & 31 & "'" & "," & "P2_Date='" & getNowDate() & "'" & ","
+        setClause = setClause & "P2_Time='" & getNowTime() & "'" & "," & "P2_Frequency='" &
                             MySqlHelper.EscapeString(txbPV_Freq.Text) & "'" & "," & "P2_Current='" & PD2_Current & "'"
-        cmd = "update jomtCartridgeTbl set " + NowData + " where PV_SN ='" + MySqlHelper.EscapeString(txbPV_SN.Text) + "';"
+        cmd = "update jomtCartridgeTbl set " + setClause + " where PV_SN ='" + MySqlHelper.EscapeString(txbPV_SN.Text) + "';"
         DBCommand(cmd)
         cmdDisplay("Save Measure DB complete!")
     End Sub

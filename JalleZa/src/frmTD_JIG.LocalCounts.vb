@@ -13,7 +13,7 @@ Partial Public Class frmTD_JIG
     Private Sub UploadCntDB_PD1()
         ' Every count is sent as a quoted string. Grade and rank arrays are read from index 1, and
         ' InputCntVal (10) is the index of the tenth rank.
-        Dim Val As String = "PD1_TotalCnt='" & RegMesPD1.PD1_TotalCnt & "',PD1_OkCnt='" & RegMesPD1.PD1_OKCnt & "',PD1_NgCnt='" & RegMesPD1.PD1_NGCnt & _
+        Dim setClause As String = "PD1_TotalCnt='" & RegMesPD1.PD1_TotalCnt & "',PD1_OkCnt='" & RegMesPD1.PD1_OKCnt & "',PD1_NgCnt='" & RegMesPD1.PD1_NGCnt & _
                             "',PD1_ProCnt='" & RegMesPD1.PD1_GradeCnt(1) & "',PD1_LuxCnt='" & RegMesPD1.PD1_GradeCnt(2) & "',PD1_EyeCnt='" & RegMesPD1.PD1_GradeCnt(3) & "',PD1_MAXCnt='" & RegMesPD1.PD1_GradeCnt(4) & _
                             "',PD1_R1Cnt='" & RegMesPD1.PD1_CapCnt(1) & "',PD1_R2Cnt='" & RegMesPD1.PD1_CapCnt(2) & "',PD1_R3Cnt='" & RegMesPD1.PD1_CapCnt(3) & "',PD1_R4Cnt='" & RegMesPD1.PD1_CapCnt(4) & "',PD1_R5Cnt='" & RegMesPD1.PD1_CapCnt(5) & "',PD1_R6Cnt='" & RegMesPD1.PD1_CapCnt(6) & "',PD1_R7Cnt='" & RegMesPD1.PD1_CapCnt(7) & "',PD1_R8Cnt='" & RegMesPD1.PD1_CapCnt(8) & "',PD1_R9Cnt='" & RegMesPD1.PD1_CapCnt(9) & "',PD1_R10Cnt='" & RegMesPD1.PD1_CapCnt(InputCntVal) & "'"
 
@@ -21,7 +21,7 @@ Partial Public Class frmTD_JIG
 
         Dim WorkDate As String = getNowDate()
 
-        cmd = "update telranorMES_PD1Tbl set " & Val & " where PD1_Date = '" & WorkDate & "';"
+        cmd = "update telranorMES_PD1Tbl set " & setClause & " where PD1_Date = '" & WorkDate & "';"
         DBCommand(cmd)
 
     End Sub
@@ -86,37 +86,37 @@ Partial Public Class frmTD_JIG
                                         RegLocalPD1.PD1_CapCnt(9) & "," & _
                                         RegLocalPD1.PD1_CapCnt(InputCntVal)
 
-            Dim SameSearch As String = String.Empty
+            Dim fileText As String = String.Empty
 
             If System.IO.File.Exists(Save_Path) = True Then
-                SameSearch = System.IO.File.ReadAllText(Save_Path, System.Text.Encoding.UTF8)
+                fileText = System.IO.File.ReadAllText(Save_Path, System.Text.Encoding.UTF8)
                 ' A file holding only a line break or nothing counts as empty and gets the title
                 ' row again.
-                If SameSearch = vbCrLf Or SameSearch = "" Or SameSearch = Nothing Or SameSearch = String.Empty Then
+                If fileText = vbCrLf Or fileText = "" Or fileText = Nothing Or fileText = String.Empty Then
                     'If there is a file but no real data, the title is entered along with the data.
-                    SameSearch = TableTitle & vbCrLf & tDataVal & vbCrLf
+                    fileText = TableTitle & vbCrLf & tDataVal & vbCrLf
 
                 Else
                     ' Split gives more than one piece only when today's date appears somewhere in
                     ' the file text.
-                    If UBound(Split(SameSearch, WorkDate)) > 0 Then
+                    If UBound(Split(fileText, WorkDate)) > 0 Then
                         'If the date already exists, delete the existing data and enter the latest data.
-                        SameSearch = Mid(SameSearch, 1, InStr(SameSearch, WorkDate) - 1)
-                        SameSearch = SameSearch & tDataVal & vbCrLf
+                        fileText = Mid(fileText, 1, InStr(fileText, WorkDate) - 1)
+                        fileText = fileText & tDataVal & vbCrLf
                     Else
                         'If there is no relevant date yet, just add the data without deleting it.
-                        SameSearch = SameSearch & tDataVal & vbCrLf
+                        fileText = fileText & tDataVal & vbCrLf
                     End If
                 End If
 
             Else
                 'If there is no file to store data, the title is first written and the data is being entered.
-                SameSearch = TableTitle & vbCrLf & tDataVal & vbCrLf
+                fileText = TableTitle & vbCrLf & tDataVal & vbCrLf
 
             End If
             ' The whole file is rewritten on every save, not appended to, so that today's row can
             ' be replaced.
-            System.IO.File.WriteAllText(Save_Path, SameSearch, System.Text.Encoding.UTF8)
+            System.IO.File.WriteAllText(Save_Path, fileText, System.Text.Encoding.UTF8)
             Return False
         Catch ex As Exception
             MsgBox("수량을 저장하는 과정에서 오류가 발생하였습니다!" & vbCrLf & ex.Message, vbCritical)
@@ -140,12 +140,12 @@ Partial Public Class frmTD_JIG
             Dim Save_Path As String = Base_Path & "\" & nowMonth & ".csv"
 
             If System.IO.File.Exists(Save_Path) = True Then
-                Dim SameSearch As String = System.IO.File.ReadAllText(Save_Path, System.Text.Encoding.UTF8)
+                Dim fileText As String = System.IO.File.ReadAllText(Save_Path, System.Text.Encoding.UTF8)
                 ' Today's row is found by the first text match of the date string.
-                If UBound(Split(SameSearch, WorkDate)) > 0 Then
+                If UBound(Split(fileText, WorkDate)) > 0 Then
                     'Load the last data that have the date.
-                    SameSearch = Mid(SameSearch, InStr(SameSearch, WorkDate), InStr(InStr(SameSearch, WorkDate), SameSearch, vbCrLf) - InStr(SameSearch, WorkDate))
-                    ViewCountSet(SameSearch)
+                    fileText = Mid(fileText, InStr(fileText, WorkDate), InStr(InStr(fileText, WorkDate), fileText, vbCrLf) - InStr(fileText, WorkDate))
+                    ViewCountSet(fileText)
                 Else
                     'If there is no data with this date, the data information is 0.
                     CountReset()

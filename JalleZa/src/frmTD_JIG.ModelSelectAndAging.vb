@@ -89,7 +89,7 @@ Partial Public Class frmTD_JIG
         End If
     End Sub
 
-    Private Sub txbIQCOffsetValue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txbValueError.TextChanged
+    Private Sub txbValueError_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txbValueError.TextChanged
         ' Any change paints the error value red, and nothing here sets it back.
         txbValueError.ForeColor = Color.Red
     End Sub

@@ -241,16 +241,16 @@ Partial Public Class frmTD_JIG
             ' In 5 mode, slots 1-5 take the relay numbers chosen in nudmat_1..5. In 10 mode, slot
             ' i is simply i. Slot 0 is never filled in either mode.
             If rdbCmat_5.Checked = True Then
-                ReDim RelayCnt(5)
-                RelayCnt(1) = nudmat_1.Value
-                RelayCnt(2) = nudmat_2.Value
-                RelayCnt(3) = nudmat_3.Value
-                RelayCnt(4) = nudmat_4.Value
-                RelayCnt(5) = nudmat_5.Value
+                ReDim MeasureRelays(5)
+                MeasureRelays(1) = nudmat_1.Value
+                MeasureRelays(2) = nudmat_2.Value
+                MeasureRelays(3) = nudmat_3.Value
+                MeasureRelays(4) = nudmat_4.Value
+                MeasureRelays(5) = nudmat_5.Value
             Else
-                ReDim RelayCnt(10)
+                ReDim MeasureRelays(10)
                 For i As Integer = 1 To InputCntVal
-                    RelayCnt(i) = i
+                    MeasureRelays(i) = i
                 Next
             End If
 

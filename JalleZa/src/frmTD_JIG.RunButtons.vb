@@ -194,7 +194,7 @@ Partial Public Class frmTD_JIG
     Private Sub btnRunPD1_Click(sender As Object, e As EventArgs) Handles btnRunPD1.Click
         RunProcess()
     End Sub
-    Private Sub btnRunP2_Click(sender As Object, e As EventArgs) Handles btnRunPD2.Click
+    Private Sub btnRunPD2_Click(sender As Object, e As EventArgs) Handles btnRunPD2.Click
         RunProcessPD2()
     End Sub
 
@@ -236,14 +236,14 @@ Partial Public Class frmTD_JIG
                                 ' ignored.
                                 If Mid(rxMessage, 2, 8) = "setctype" Then
                                     If Mid(rxMessage, 11, 1) = "1" Then
-                                        ' CkbNoRun is set before Checked changes because setting
-                                        ' Checked raises the radio button's CheckedChanged event
-                                        ' at once, so the flag is already in place when that
-                                        ' handler runs.
-                                        CkbNoRun = True
+                                        ' SkipJigCommand is set before Checked changes because
+                                        ' setting Checked raises the radio button's
+                                        ' CheckedChanged event at once, so the flag is already in
+                                        ' place when that handler runs.
+                                        SkipJigCommand = True
                                         rdbEye.Checked = True
                                     ElseIf Mid(rxMessage, 11, 1) = "2" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbFace.Checked = True
                                     End If
                                 ElseIf Mid(rxMessage, 2, 8) = "setdtype" Then
@@ -251,25 +251,25 @@ Partial Public Class frmTD_JIG
                                     ' modes: here 1, 2 and 3 pick Mode3, Mode1 and Mode2, while
                                     ' sethertz picks Mode1, Mode2 and Mode3.
                                     If Mid(rxMessage, 11, 1) = "1" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbMode3.Checked = True
                                     ElseIf Mid(rxMessage, 11, 1) = "2" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbMode1.Checked = True
                                     ElseIf Mid(rxMessage, 11, 1) = "3" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbMode2.Checked = True
                                     End If
 
                                 ElseIf Mid(rxMessage, 2, 8) = "sethertz" Then
                                     If Mid(rxMessage, 11, 1) = "1" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbMode1.Checked = True
                                     ElseIf Mid(rxMessage, 11, 1) = "2" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbMode2.Checked = True
                                     ElseIf Mid(rxMessage, 11, 1) = "3" Then
-                                        CkbNoRun = True
+                                        SkipJigCommand = True
                                         rdbMode3.Checked = True
                                     End If
 
@@ -305,7 +305,7 @@ Partial Public Class frmTD_JIG
     End Sub
 
     Private Sub btnRunIQCDB_Click(sender As Object, e As EventArgs) Handles btnRunIQCDB.Click
-        txtPVSN = txbPV_SN.Text
+        currentSN = txbPV_SN.Text
         LoadDB()
     End Sub
 

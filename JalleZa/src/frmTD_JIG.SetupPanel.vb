@@ -11,27 +11,27 @@ Partial Public Class frmTD_JIG
         Dim retRecv As String
         ' Always sent as 0 in the tmp_value slot of the frame.
         Dim TmpValue As String = 0
-        Dim TM1, TM2 As String
+        Dim motorOnTime, replyTimeout As String
         ' A serial starting with DITH or J2 selects the body types. Every other serial falls to
         ' the face and eye types below.
         If Mid(txbPV_SN.Text, 1, 4) = "DITH" Or Mid(txbPV_SN.Text, 1, 2) = "J2" Then
             If rdb20mm.Checked = True Then
                 If txbGradePD1.Text = "PRO" Then
                     CartType = CART_TYPE.PRO_BODY
-                    ' TM1 goes into the motorontime slot and TM2 into the timeout slot of the
-                    ' frame. Every branch sets the two to the same number.
-                    TM1 = 30000
-                    TM2 = 30000
+                    ' motorOnTime goes into the motorontime slot and replyTimeout into the timeout
+                    ' slot of the frame. Every branch sets the two to the same number.
+                    motorOnTime = 30000
+                    replyTimeout = 30000
                 Else
-                    TM1 = 20000
-                    TM2 = 20000
+                    motorOnTime = 20000
+                    replyTimeout = 20000
                 End If
 
             Else
                 If txbGradePD1.Text = "PRO" Then
                     CartType = CART_TYPE.ALPHA_BODY
-                    TM1 = 50000
-                    TM2 = 50000
+                    motorOnTime = 50000
+                    replyTimeout = 50000
                 Else
                     ' A non-PRO grade with 20mm unchecked has no body type. It fails here, before
                     ' anything is sent to the jig.
@@ -42,22 +42,22 @@ Partial Public Class frmTD_JIG
             If rdb20mm.Checked = True Then
                 If txbGradePD1.Text = "PRO" Then
                     CartType = CART_TYPE.PRO_FACE
-                    TM1 = 6000
-                    TM2 = 6000
+                    motorOnTime = 6000
+                    replyTimeout = 6000
                 Else
                     CartType = CART_TYPE.PRO_EYE
-                    TM1 = 60000
-                    TM2 = 60000
+                    motorOnTime = 60000
+                    replyTimeout = 60000
                 End If
             Else
                 If txbGradePD1.Text = "PRO" Then
                     CartType = CART_TYPE.ALPHA_FACE
-                    TM1 = 20000
-                    TM2 = 20000
+                    motorOnTime = 20000
+                    replyTimeout = 20000
                 Else
                     CartType = CART_TYPE.ALPHA_EYE
-                    TM1 = 90000
-                    TM2 = 90000
+                    motorOnTime = 90000
+                    replyTimeout = 90000
                 End If
             End If
         End If
@@ -70,8 +70,8 @@ Partial Public Class frmTD_JIG
             CartType & "," &
             txbPV_Freq.Text & "," &
             TmpValue & "," &
-            TM1 & "," &
-            TM2 & "]" & vbCrLf
+            motorOnTime & "," &
+            replyTimeout & "]" & vbCrLf
 
         SendData(cmdMessage)
 
@@ -152,7 +152,7 @@ Partial Public Class frmTD_JIG
         Try
             Call ResetRegMeasure()
 
-            RegMeasure.MeasurePV_SN = txtPVSN
+            RegMeasure.MeasurePV_SN = currentSN
 
             If LoadRegTD(RegMeasure.MeasurePV_SN) = True Then
                 txbPV_Date.Text = "N/A"
@@ -170,7 +170,7 @@ Partial Public Class frmTD_JIG
                 txbPV_R.Text = "N/A"
                 txbPV_R.ForeColor = Color.Red
 
-                cmdDisplay("T/D(SN:" & txtPVSN & ") Database loading failed.")
+                cmdDisplay("T/D(SN:" & currentSN & ") Database loading failed.")
 
                 ' Refresh repaints now rather than after the handler returns, so the operator sees
                 ' the result while later steps still run.
@@ -524,7 +524,7 @@ Partial Public Class frmTD_JIG
                         ' In auto mode with scanning enabled, a "[START]" scan (any case) starts
                         ' measurement of the serial loaded earlier. Any other scan is taken as a
                         ' serial, and the code only loads it.
-                        If txtPVSN.ToUpper = "[START]" Then
+                        If currentSN.ToUpper = "[START]" Then
                             If RegMeasure.MeasurePV_SN = Nothing Then
                                 MsgBox("측정하려는 TD의 데이터가 존재하지 않습니다. TD 시리얼 번호를 스캔하여 주십시오", vbExclamation, "WELNODEX_TD_IQC_JIG")
                                 Exit Sub
@@ -539,9 +539,9 @@ Partial Public Class frmTD_JIG
                             If Mid(txbPV_SN.Text, 1, 1).ToLower = "i" Or Mid(txbPV_SN.Text, 1, 1).ToLower = "h" Or Mid(txbPV_SN.Text, 1, 1).ToLower = "s" Then
                                 ' A leading i, h or s (any case) keeps that letter, e.g. "H1234"
                                 ' becomes "DITH1234".
-                                txtPVSN = "DIT" & txbPV_SN.Text
+                                currentSN = "DIT" & txbPV_SN.Text
                             Else
-                                txtPVSN = txbPV_SN.Text
+                                currentSN = txbPV_SN.Text
                             End If
 
                             If LoadDB() = True Then
@@ -567,9 +567,9 @@ Partial Public Class frmTD_JIG
                         If Mid(txbPV_SN.Text, 1, 1).ToLower = "i" Then
                             ' Here the leading i is replaced rather than kept, e.g. "i1234"
                             ' becomes "DIT1234".
-                            txtPVSN = "DIT" & Mid(txbPV_SN.Text, 2, txbPV_SN.Text.Length)
+                            currentSN = "DIT" & Mid(txbPV_SN.Text, 2, txbPV_SN.Text.Length)
                         Else
-                            txtPVSN = txbPV_SN.Text
+                            currentSN = txbPV_SN.Text
                         End If
 
                         If LoadDB() = True Then
@@ -581,7 +581,7 @@ Partial Public Class frmTD_JIG
                     End If
                 End If
                 ' Reached after a successful load in auto mode, or directly when auto mode is off
-                ' or CalModeOn is set. In the latter case it uses the existing txtPVSN.
+                ' or CalModeOn is set. In the latter case it uses the existing currentSN.
                 RunProcessIQC()
 
             ElseIf DevNum = 2 Then ' jig2
@@ -591,7 +591,7 @@ Partial Public Class frmTD_JIG
 
                 ' Set TD Select
 
-                txtPVSN = txbPV_SN.Text
+                currentSN = txbPV_SN.Text
                 Call SetDefaultText()
                 RunProcessPD1()
             ElseIf DevNum = 3 Then ' jig3
@@ -626,8 +626,8 @@ Partial Public Class frmTD_JIG
 
             If chbAutoMeasure.Checked = True Then
                 PD1_STATUS = PD1_ENUM.STANDBY
-                txtPVSN = Nothing
-                txtPVSN = txbPV_SN.Text
+                currentSN = Nothing
+                currentSN = txbPV_SN.Text
 
                 ' In auto mode, a finished scan starts the run directly. Otherwise focus moves to
                 ' the run button for the operator.

@@ -278,7 +278,7 @@ Partial Public Class frmTD_JIG
                 txbPV_SN.BackColor = Control.DefaultBackColor
                 txbPV_SN.Clear()
                 txbPV_SN.AppendText(Tempstr)
-                txtPVSN = Tempstr
+                currentSN = Tempstr
                 If LoadDB() Then GoTo error1
                 LoadGrade()
                 cmdDisplay("Start measurement.")

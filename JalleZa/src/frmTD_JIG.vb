@@ -86,12 +86,13 @@ Partial Public Class frmTD_JIG
     Public AutoAgingCnt As Long
 
     ''' <summary>
-    ''' This defaults to False until assigned.
+    ''' One-shot flag set by cmdRunTimer_Tick before it checks a radio button to mirror the jig.
+    ''' The CheckedChanged handler then skips sending the jig command and clears the flag.
     ''' </summary>
-    Public CkbNoRun As Boolean
+    Public SkipJigCommand As Boolean
 
-    Private txtPVSN As String
-    Private SettingMeasure As String
+    Private currentSN As String
+    Private ForcedGrade As String
 
     ''' <summary>
     ''' This field is a CART_TYPE value and holds that type's default until set.
@@ -111,10 +112,10 @@ Partial Public Class frmTD_JIG
     ''' </summary>
     Public RELAY_C() As String
     ''' <summary>
-    ''' Short tops out at 32767. With integer overflow checks on, which is the VB default,
-    ''' incrementing past that throws OverflowException instead of wrapping.
+    ''' The relay numbers measured, in order, from index 1 (index 0 is unused). Read_ini fills it
+    ''' with the five relays chosen in nudmat_1..nudmat_5, or with 1 to 10.
     ''' </summary>
-    Private RelayCnt() As Short
+    Private MeasureRelays() As Short
     Public QC_Current As Double
     Public PD2_Current As Double
     ''' <summary>
@@ -132,10 +133,10 @@ Partial Public Class frmTD_JIG
     Public Const InputCntVal As Integer = 10
 
     ''' <summary>
-    ''' This is Private, so other classes cannot read it. It is separate from the txbValueError text
-    ''' box, and the two must be kept in step by code that writes both.
+    ''' The last accepted IQC reading (A), the reference the next reading is checked against: it
+    ''' must differ from it by less than txbValueError. 0 means no reference yet.
     ''' </summary>
-    Private IQCValueError As Double
+    Private IQCRefCurrent As Double
 
     ''' <summary>
     ''' These are IVI VISA COM objects and stay Nothing until created. FormattedIO488 needs an open
