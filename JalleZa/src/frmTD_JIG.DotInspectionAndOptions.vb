@@ -1,4 +1,4 @@
-Imports M2Mqtt
+Imports uPLibrary.Networking.M2Mqtt
 
 
 Imports System.Drawing.Printing
