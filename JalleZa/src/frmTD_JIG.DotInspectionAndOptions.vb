@@ -637,7 +637,7 @@ Partial Public Class frmTD_JIG
     ''' the counts made here.
     ''' </summary>
     Private Sub CountPD4()
-        Dim gradeValue, relayNum As Object
+        Dim gradeValue, relayNum As Integer
         CntRegMesPD4.PD4_TotalCnt += 1
         If RegMeasure.MeasureOkNg = "OK" Then
             CntRegMesPD4.PD4_OKCnt += 1
@@ -646,13 +646,13 @@ Partial Public Class frmTD_JIG
         End If
 
         gradeValue = GradeToValue(RegMeasure.MeasureGrade)
-        CntRegMesPD4.PD4_GradeCnt(CInt(gradeValue)) += 1
+        CntRegMesPD4.PD4_GradeCnt(gradeValue) += 1
 
         ' Only the first relay whose capacitor value matches is counted. A capacitor that matches
         ' no relay adds nothing to the capacitor counts.
         For relayNum = RELAY_NUM.RL1 To RELAY_NUM.RL10
-            If RegMeasure.MeasureCapacitor = RELAY_C(CInt(relayNum)) Then
-                CntRegMesPD4.PD4_CapCnt(CInt(relayNum)) += 1
+            If RegMeasure.MeasureCapacitor = RELAY_C(relayNum) Then
+                CntRegMesPD4.PD4_CapCnt(relayNum) += 1
                 Exit For
             End If
         Next

@@ -181,10 +181,9 @@ exit_sub_error:  'if error then go to..
     Private Sub FormLoadInfo()
         Dim inputWidth As Integer
         Dim inputHeight As Integer
-        Dim Msg As String
         Me.Hide()
-        inputWidth = Val(Me.Width)
-        inputHeight = Val(Me.Height)
+        inputWidth = Me.Width
+        inputHeight = Me.Height
         ' The current size is kept only when both width and height are below 1100x800. Otherwise
         ' it is forced to 1040x784.
         If inputWidth < 1100 And inputHeight < 800 Then
@@ -216,8 +215,7 @@ exit_sub_error:  'if error then go to..
         lblPV_C.Refresh()
         txbPV_R.Refresh()
         lblPV_R.Refresh()
-        Msg = "WELNODEX T/D Select JIG Start!"
-        cmdDisplay(Msg)
+        cmdDisplay("WELNODEX T/D Select JIG Start!")
     End Sub
 
     Private Sub loadSetupWindows()
@@ -423,10 +421,7 @@ exit_sub_error:  'if error then go to..
     ''' and the scope. A count-load failure returns early and skips the later steps.
     ''' </summary>
     Private Sub initDevice()
-        Dim Msg As String
-        Msg = "Load Tester Parameter Complete!"
-
-        cmdDisplay(Msg)
+        cmdDisplay("Load Tester Parameter Complete!")
         lblTime.Text = Now
         If DevNum = 1 Then
             ckbPlay.Text = "신규측정방식"
@@ -436,14 +431,12 @@ exit_sub_error:  'if error then go to..
             ' LoadRegIQC returns True on failure.
             If LoadRegIQC() Then
                 cmdDisplay(Err.Description)
-                Msg = "Today's measure count data check fail!"
-                cmdDisplay(Msg)
+                cmdDisplay("Today's measure count data check fail!")
                 Exit Sub
             End If
             LoadTextIQC()
             SetDefaultText()
-            Msg = "Today's measure count data check complete!"
-            cmdDisplay(Msg)
+            cmdDisplay("Today's measure count data check complete!")
             OpenSerial()
             initScope()
         ElseIf DevNum = 2 Then
@@ -478,8 +471,7 @@ exit_sub_error:  'if error then go to..
                 LoadTextPD4()
             End If
         End If
-        Msg = "Load Windows Form Complete!"
-        cmdDisplay(Msg)
+        cmdDisplay("Load Windows Form Complete!")
     End Sub
 
     Private Sub frmTD_JIG_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
@@ -517,8 +509,7 @@ exit_sub_error:  'if error then go to..
             End If
 
         Catch ex As Exception
-            Dim msg As String = "Form Load Error!"
-            cmdDisplay(msg)
+            cmdDisplay("Form Load Error!")
         End Try
 
     End Sub

@@ -63,9 +63,9 @@ Partial Public Class frmTD_JIG
                 ' step is left as it was.
                 intResponse = DBQueryReader("select QC_Date, QC_Grade, QC_Capacitor From telranorCartridgeTbl Where PV_SN = '" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';")
                 If intResponse <> 0 Then
-                    preDate = CStr(sqlDataQuery(0))
-                    preGrade = CStr(sqlDataQuery(1))
-                    preCap = CStr(sqlDataQuery(2))
+                    preDate = sqlDataQuery(0)
+                    preGrade = sqlDataQuery(1)
+                    preCap = sqlDataQuery(2)
                     ' A second test on the same day must not raise the total again. The earlier
                     ' result is taken back and the new one is applied in its place.
                     If preDate = mesQC_Date Then
@@ -124,7 +124,7 @@ Partial Public Class frmTD_JIG
                         ' The stored record is from an earlier day, so this result goes into the
                         ' retest counters instead.
                         intResponse = DBQueryReader("select QC_LastDate From telranorCartridgeTbl Where PV_SN = '" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';")
-                        If intResponse <> 0 Then RegMeasure.QC_LastDate = CStr(sqlDataQuery(0)) Else RegMeasure.QC_LastDate = "NULL"
+                        If intResponse <> 0 Then RegMeasure.QC_LastDate = sqlDataQuery(0) Else RegMeasure.QC_LastDate = "NULL"
 
                         ' A retest adds to the total only once per day. With no stored row,
                         ' QC_LastDate is "NULL", which never equals a date, so the retest is
@@ -343,10 +343,8 @@ Partial Public Class frmTD_JIG
     ''' </summary>
     Private Function UploadDB_IQC() As Boolean
         Dim setClause As String
-        Dim str_update As String
-        Dim testStep = RegMeasure.MeasureTestStep
 
-        setClause = "TestStep='" & testStep & "'," &
+        setClause = "TestStep='" & RegMeasure.MeasureTestStep & "'," &
                        "QC_DateTime='" & getNowDateTime() & "'," &
                        "QC_Frequency='" & EscapeSqlValue(txbPV_Freq.Text) & "'," &
                        "QC_Current='" & RegMeasure.MeasureValue(CInt(RegMeasure.MeasureValue(0))) & "'," &
@@ -366,8 +364,7 @@ Partial Public Class frmTD_JIG
 
         ' The row is the measured serial's: after a "[START]" scan the serial box holds that text.
         ' An UPDATE changes no rows when the serial is absent, and that still counts as success.
-        str_update = "update telranorCartridgeTbl set " & setClause & " where PV_SN ='" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';"
-        cmd = str_update
+        cmd = "update telranorCartridgeTbl set " & setClause & " where PV_SN ='" & EscapeSqlValue(RegMeasure.MeasurePV_SN) & "';"
         Return DBCommand(cmd)
     End Function
 

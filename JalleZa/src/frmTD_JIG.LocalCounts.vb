@@ -19,9 +19,7 @@ Partial Public Class frmTD_JIG
 
         If ShowDetailLog = True Then cmdDisplay("Enter the 'UploadCntDB_PD1' processor")
 
-        Dim WorkDate As String = getNowDate()
-
-        cmd = "update telranorMES_PD1Tbl set " & setClause & " where PD1_Date = '" & WorkDate & "';"
+        cmd = "update telranorMES_PD1Tbl set " & setClause & " where PD1_Date = '" & getNowDate() & "';"
         DBCommand(cmd)
 
     End Sub

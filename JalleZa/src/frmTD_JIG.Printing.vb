@@ -11,10 +11,9 @@ Partial Public Class frmTD_JIG
             ' An offline printer or one missing from the Windows printer list shows a message and
             ' prints nothing.
             If printer_state(txbPrintApply.Text) = True Then
-                Dim arg_label As String = txbLabel1.Text
-                doc.Open(arg_label)
+                doc.Open(txbLabel1.Text)
                 Try
-                    Dim i As Boolean = doc.SetPrinter(txbPrintApply.Text, True)
+                    doc.SetPrinter(txbPrintApply.Text, True)
 
                     ' The same text goes to both the barcode object and the text object; both object
                     ' names come from the settings file.
