@@ -236,7 +236,7 @@ Partial Public Class frmTD_JIG
             End If
         Catch ex As Exception
             MsgBox(ex, vbCritical)
-            SetBeep("2")
+            SetBeep(SoundError)
             Return True
         End Try
     End Function
@@ -268,7 +268,7 @@ Partial Public Class frmTD_JIG
 
             ' Example: selected positions 2, 5 and 7 read 4.8, 5.6 and 6.3 with ProMAX 6.0.
             ' Position 7 is over the limit, so position 5 is chosen.
-            For i As Integer = 1 To InputCntVal
+            For i As Integer = 1 To RELAY_NUM.RL10
                 If i = nudmat_1.Value Or i = nudmat_2.Value Or i = nudmat_3.Value Or
                     i = nudmat_4.Value Or i = nudmat_5.Value Then
                     ' The first selected position within ProMAX seeds the choice. Later positions
@@ -301,8 +301,8 @@ Partial Public Class frmTD_JIG
             End If
 
             If RegMeasure.MeasureValue(0) <> 0 Then
-                ' RelayTxb must have an entry for every position up to InputCntVal, because the
-                ' chosen index points straight into it.
+                ' RelayTxb must have an entry for every position up to RELAY_NUM.RL10, because
+                ' the chosen index points straight into it.
                 RegMeasure.MeasureCapacitor = RelayTxb(RegMeasure.MeasureValue(0)).Text
                 Return True
             Else
@@ -371,7 +371,7 @@ Partial Public Class frmTD_JIG
 
         Catch ex As Exception
             ' Unlike PD1, an exception here only beeps and reports failure without a message box.
-            SetBeep("2")
+            SetBeep(SoundError)
             Return True
         End Try
     End Function
@@ -499,7 +499,7 @@ Partial Public Class frmTD_JIG
             btnRunPD1.Focus()
             btnRunPD1.Refresh()
             PD1_STATUS = PD1_ENUM.WAIT
-            SetBeep("2")
+            SetBeep(SoundError)
         End Try
 
     End Sub

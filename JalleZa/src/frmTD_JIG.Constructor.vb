@@ -19,7 +19,7 @@ Partial Public Class frmTD_JIG
     Public DispToggle As Boolean = False
     Dim IQCStart As Boolean = False
     Dim CalModeOn As Boolean = False
-    Public CartTypeName(44) As String
+    Public CartTypeName(CART_TYPE.MAX_CART_TYPE) As String
     Public GradeStop As Integer = 0
     ''' <summary>
     ''' Index 0 is the "N/A" placeholder, so grades 1 to 3 map to Pro, Lux and Eye.
@@ -47,7 +47,7 @@ Partial Public Class frmTD_JIG
     Public EyeTYP As Double = 1.56
     Public EyeMIN As Double = 1.51
 
-    Private RelayTxb(10) As TextBox
+    Private RelayTxb(RELAY_NUM.RL10) As TextBox
     Public EnableCmdTime As Boolean = False
 
     Dim DSOX1102_DEV1 As String = "USB0::0x2A8D::0x1797::CN56526457::0::INSTR"  'PWR SUPPLY

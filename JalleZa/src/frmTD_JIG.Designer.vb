@@ -758,7 +758,7 @@ Partial Class frmTD_JIG
         'cmdRunTimer
         '
         Me.cmdRunTimer.Enabled = True
-        Me.cmdRunTimer.Interval = InputCntVal
+        Me.cmdRunTimer.Interval = 10
         '
         'cmdSerialPort
         '

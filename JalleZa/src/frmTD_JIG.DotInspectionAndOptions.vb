@@ -126,8 +126,8 @@ Partial Public Class frmTD_JIG
 
                 ' CSV 저장 
                 Dim resultValue As String
-                ' Columns are date, time, total, OK, NG, grade counts 1 to 3, capacitor counts 1
-                ' to 9, then the count at InputCntVal. Reordering them changes the file layout.
+                ' Columns are date, time, total, OK, NG, grade counts 1 to 3, then capacitor counts
+                ' 1 to 10. Reordering them changes the file layout.
                 resultValue = getNowDate() & "," & getNowTime() _
                 & "," & CntRegMesPD4.PD4_TotalCnt _
                 & "," & CntRegMesPD4.PD4_OKCnt _
@@ -144,7 +144,7 @@ Partial Public Class frmTD_JIG
                 & "," & CntRegMesPD4.PD4_CapCnt(7) _
                 & "," & CntRegMesPD4.PD4_CapCnt(8) _
                 & "," & CntRegMesPD4.PD4_CapCnt(9) _
-                & "," & CntRegMesPD4.PD4_CapCnt(InputCntVal)
+                & "," & CntRegMesPD4.PD4_CapCnt(RELAY_NUM.RL10)
 
                 Save_CSV(resultValue)
 
@@ -337,7 +337,7 @@ Partial Public Class frmTD_JIG
         Dim i As Integer = 0
         Do
             i += 1
-        Loop While i <= InputCntVal
+        Loop While i <= RELAY_NUM.RL10
         RegMeasure.MeasureValue(0) = 0
         RegMeasure.MeasureValue(1) = CDbl(TextBox2.Text)
         RegMeasure.MeasureValue(2) = CDbl(TextBox27.Text)
@@ -348,7 +348,7 @@ Partial Public Class frmTD_JIG
         RegMeasure.MeasureValue(7) = CDbl(TextBox22.Text)
         RegMeasure.MeasureValue(8) = CDbl(TextBox21.Text)
         RegMeasure.MeasureValue(9) = CDbl(TextBox20.Text)
-        RegMeasure.MeasureValue(InputCntVal) = CDbl(TextBox19.Text)
+        RegMeasure.MeasureValue(RELAY_NUM.RL10) = CDbl(TextBox19.Text)
 
         If RegMeasure.MeasureValue(0) = 0 Then
             RegMeasure.MeasureOkNg = "NG"

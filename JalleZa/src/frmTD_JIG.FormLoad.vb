@@ -91,10 +91,10 @@ exit_sub_error:  'if error then go to..
 
     Private Sub PrintSaveData()
         ' Blank-only fields count as empty. Nothing is saved until all four printer fields hold
-        ' text. 48 is the exclamation icon.
+        ' text.
         If txbLabel1.Text.Replace(" ", "") = "" Or txbCode1.Text.Replace(" ", "") = "" Or
             txbPrintApply.Text.Replace(" ", "") = "" Or txbText1.Text.Replace(" ", "") = "" Then
-            MsgBox("바코드 인쇄 프린터 설정란에 빈 칸이 존재합니다. 빈 칸을 채워주십시오.", 48)
+            MsgBox("바코드 인쇄 프린터 설정란에 빈 칸이 존재합니다. 빈 칸을 채워주십시오.", MsgBoxStyle.Exclamation)
         Else
             Save_ini(True)
         End If

@@ -90,9 +90,9 @@ Partial Public Class frmTD_JIG
                                 If RegMeasure.MeasureCapacitor <> preCap Then
                                     If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_GdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
                                     ' The earlier capacitor is found by matching preCap against
-                                    ' RELAY_C(1..InputCntVal). If nothing matches, no count is
-                                    ' taken away.
-                                    For i = 1 To InputCntVal
+                                    ' RELAY_C(1..RELAY_NUM.RL10). If nothing matches, no count
+                                    ' is taken away.
+                                    For i = 1 To RELAY_NUM.RL10
                                         If preCap = RELAY_C(i) Then
                                             CntRegMesIQC.IQC_GdCapCnt(preGradeIdx, i) -= 1
                                             Exit For
@@ -110,7 +110,7 @@ Partial Public Class frmTD_JIG
                                 CntRegMesIQC.IQC_NGCnt += 1
                                 preGradeIdx = GradeToValue(preGrade)
                                 If preGradeIdx <> 0 Then CntRegMesIQC.IQC_GradeCnt(preGradeIdx) -= 1
-                                For i = 1 To InputCntVal
+                                For i = 1 To RELAY_NUM.RL10
                                     If preCap = RELAY_C(i) Then
                                         CntRegMesIQC.IQC_GdCapCnt(preGradeIdx, i) -= 1
                                         Exit For
@@ -146,7 +146,7 @@ Partial Public Class frmTD_JIG
                                 End If
                                 If RegMeasure.MeasureCapacitor <> preCap Then
                                     If RegMeasure.MeasureValue(0) <> 0 Then CntRegMesIQC.IQC_ReGdCapCnt(gradeIdx, CInt(RegMeasure.MeasureValue(0))) += 1
-                                    For i = 1 To InputCntVal
+                                    For i = 1 To RELAY_NUM.RL10
                                         If preCap = RELAY_C(i) Then
                                             CntRegMesIQC.IQC_ReGdCapCnt(preGradeIdx, i) -= 1
                                             Exit For
@@ -161,7 +161,7 @@ Partial Public Class frmTD_JIG
                                 CntRegMesIQC.IQC_ReNgCnt += 1
                                 preGradeIdx = GradeToValue(preGrade)
                                 If preGradeIdx <> 0 Then CntRegMesIQC.IQC_ReGradeCnt(preGradeIdx) -= 1
-                                For i = 1 To InputCntVal
+                                For i = 1 To RELAY_NUM.RL10
                                     If preCap = RELAY_C(i) Then
                                         CntRegMesIQC.IQC_ReGdCapCnt(preGradeIdx, i) -= 1
                                         Exit For
@@ -189,13 +189,13 @@ Partial Public Class frmTD_JIG
         RegMesIQC.IQC_TotalCnt += CntRegMesIQC.IQC_TotalCnt
         RegMesIQC.IQC_OKCnt += CntRegMesIQC.IQC_OKCnt
         RegMesIQC.IQC_NGCnt += CntRegMesIQC.IQC_NGCnt
-        For i As MODEL_NAME = MODEL_NAME.PRO To 3
+        For i As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.EYE
             RegMesIQC.IQC_GradeCnt(i) += CntRegMesIQC.IQC_GradeCnt(i)
         Next
         ' Each capacitor count adds up its column over the grade rows, so it does not depend on
         ' grade.
-        For i As RELAY_NUM = RELAY_NUM.RL1 To InputCntVal
-            For j As MODEL_NAME = MODEL_NAME.PRO To 3
+        For i As RELAY_NUM = RELAY_NUM.RL1 To RELAY_NUM.RL10
+            For j As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.EYE
                 RegMesIQC.IQC_CapCnt(i) += CntRegMesIQC.IQC_GdCapCnt(j, i)
             Next
         Next
@@ -231,12 +231,12 @@ Partial Public Class frmTD_JIG
         RegMesProduct.PV_TDCnt -= CntRegMesIQC.IQC_TotalCnt
         RegMesProduct.IQC_OkCnt += (CntRegMesIQC.IQC_OKCnt + CntRegMesIQC.IQC_ReOkCnt)
         RegMesProduct.IQC_NgCnt += (CntRegMesIQC.IQC_NGCnt + CntRegMesIQC.IQC_ReNgCnt)
-        For i As MODEL_NAME = MODEL_NAME.PRO To 3
+        For i As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.EYE
             RegMesProduct.IQC_GradeCnt(i) += (CntRegMesIQC.IQC_GradeCnt(i) + CntRegMesIQC.IQC_ReGradeCnt(i))
         Next
-        For i As MODEL_NAME = MODEL_NAME.PRO To 3
+        For i As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.EYE
             ' The capacitor columns are fixed at 1 to 5 here, while the other loops run to
-            ' InputCntVal.
+            ' RELAY_NUM.RL10.
             For j As RELAY_NUM = RELAY_NUM.RL1 To 5
                 RegMesProduct.IQC_GdCapCnt(i, j) += CntRegMesIQC.IQC_GdCapCnt(i, j) + CntRegMesIQC.IQC_ReGdCapCnt(i, j)
             Next
@@ -255,11 +255,11 @@ Partial Public Class frmTD_JIG
             txbOKCnt.Refresh()
             txbNGCnt.Text = CStr(RegMesIQC.IQC_NGCnt)
             txbNGCnt.Refresh()
-            For h As MODEL_NAME = MODEL_NAME.PRO To 3
+            For h As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.EYE
                 txbIQC_GCnt(h).Text = CStr(RegMesIQC.IQC_GradeCnt(h))
                 txbIQC_GCnt(h).Refresh()
             Next
-            For i As Integer = 1 To InputCntVal
+            For i As Integer = 1 To RELAY_NUM.RL10
                 txbIQC_RCnt(i).Text = CStr(RegMesIQC.IQC_CapCnt(i))
                 txbIQC_RCnt(i).Refresh()
             Next
@@ -284,12 +284,12 @@ Partial Public Class frmTD_JIG
         RegLocalPD1.PD1_TotalCnt = Val(txbTotalCntPD1.Text)
         RegLocalPD1.PD1_OKCnt = Val(txbOkCntPD1.Text)
         RegLocalPD1.PD1_NGCnt = Val(txbNgCntPD1.Text)
-        ' The grade rows here run to 4, while the IQC loops stop at 3.
-        For h As MODEL_NAME = MODEL_NAME.PRO To 4
+        ' The grade rows here run to MODEL_NAME.MAX, while the IQC loops stop at MODEL_NAME.EYE.
+        For h As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.MAX
             RegLocalPD1.PD1_GradeCnt(h) = txbPD1_GCnt(h).Text
         Next
 
-        For i As Integer = 1 To InputCntVal
+        For i As Integer = 1 To RELAY_NUM.RL10
             RegLocalPD1.PD1_CapCnt(i) = txbPD1_RCnt(i).Text
         Next
     End Sub
@@ -302,12 +302,12 @@ Partial Public Class frmTD_JIG
             txbNgCntPD1.Text = CStr(RegMesPD1.PD1_NGCnt)
             txbNgCntPD1.Refresh()
 
-            For h As MODEL_NAME = MODEL_NAME.PRO To 4
+            For h As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.MAX
                 txbPD1_GCnt(h).Text = CStr(RegMesPD1.PD1_GradeCnt(h))
                 txbPD1_GCnt(h).Refresh()
             Next
 
-            For i As Integer = 1 To InputCntVal
+            For i As Integer = 1 To RELAY_NUM.RL10
                 txbPD1_RCnt(i).Text = CStr(RegMesPD1.PD1_CapCnt(i))
                 txbPD1_RCnt(i).Refresh()
             Next
@@ -327,10 +327,10 @@ Partial Public Class frmTD_JIG
             TextBox12.Text = CStr(CntRegMesPD4.PD4_NGCnt)
             TextBox12.Refresh()
 
-            For h As MODEL_NAME = MODEL_NAME.PRO To 3
+            For h As MODEL_NAME = MODEL_NAME.PRO To MODEL_NAME.EYE
                 txbPD3_GCnt(h).Text = CStr(CntRegMesPD4.PD4_GradeCnt(h))
             Next
-            For i As RELAY_NUM = RELAY_NUM.RL1 To InputCntVal
+            For i As RELAY_NUM = RELAY_NUM.RL1 To RELAY_NUM.RL10
                 txbPD3_RCnt(i).Text = CStr(CntRegMesPD4.PD4_CapCnt(i))
             Next
 
@@ -359,7 +359,7 @@ Partial Public Class frmTD_JIG
                        "QC_R7Value='" & RegMeasure.MeasureValue(7) & "'," &
                        "QC_R8Value='" & RegMeasure.MeasureValue(8) & "'," &
                        "QC_R9Value='" & RegMeasure.MeasureValue(9) & "'," &
-                       "QC_R10Value='" & RegMeasure.MeasureValue(InputCntVal) & "'"
+                       "QC_R10Value='" & RegMeasure.MeasureValue(RELAY_NUM.RL10) & "'"
 
 
         ' The row is the measured serial's: after a "[START]" scan the serial box holds that text.

@@ -946,7 +946,7 @@ Partial Class frmTD_JIG
         '
         Me.Label33.AutoSize = True
         Me.Label33.Font = New System.Drawing.Font("함초롬바탕", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label33.Location = New System.Drawing.Point(377, InputCntVal)
+        Me.Label33.Location = New System.Drawing.Point(377, 10)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(67, 35)
         Me.Label33.TabIndex = 106
@@ -956,7 +956,7 @@ Partial Class frmTD_JIG
         '
         Me.Label42.AutoSize = True
         Me.Label42.Font = New System.Drawing.Font("함초롬바탕", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label42.Location = New System.Drawing.Point(203, InputCntVal)
+        Me.Label42.Location = New System.Drawing.Point(203, 10)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(67, 35)
         Me.Label42.TabIndex = 104
@@ -1070,7 +1070,7 @@ Partial Class frmTD_JIG
         '
         Me.Label67.AutoSize = True
         Me.Label67.Font = New System.Drawing.Font("함초롬바탕", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label67.Location = New System.Drawing.Point(13, InputCntVal)
+        Me.Label67.Location = New System.Drawing.Point(13, 10)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(93, 35)
         Me.Label67.TabIndex = 81

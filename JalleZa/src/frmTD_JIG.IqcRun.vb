@@ -58,11 +58,11 @@ Partial Public Class frmTD_JIG
                 btnRunIQC.Enabled = False
                 btnRunIQC.Refresh()
 
-                MeasureTime(True) 'Start Set
+                MeasureTime(MeasSTART) 'Start Set
 
                 ' SetBeep returns True on a communication error, and this exits before any scope
                 ' command is sent.
-                If SetBeep("1") Then  ' Error
+                If SetBeep(SoundStart) Then  ' Error
                     txbGrade.BackColor = DefaultBackColor
                     txbGrade.Text = "대기"
                     txbGrade.Refresh()
@@ -269,13 +269,13 @@ Partial Public Class frmTD_JIG
                     Next
 
                 End If
-                ' Puts the scope back into run mode and sends beep "0" even when a step failed,
-                ' before judgment.
+                ' Puts the scope back into run mode and sends beep SoundEnd even when a step
+                ' failed, before judgment.
                 DoCommand(":Run")
 
-                SetBeep("0")
+                SetBeep(SoundEnd)
 
-                tmpTimer = MeasureTime(False)
+                tmpTimer = MeasureTime(MeasEND)
                 cmdDisplay("End measurement(Run Times : " & Str(tmpTimer) & " ms).")
 
                 If ShowDetailLog = True Then cmdDisplay("Judgment start")
@@ -415,16 +415,16 @@ Partial Public Class frmTD_JIG
                     Else
                     End If
                     ' The column order is fixed: selected-channel current first, then channels 1
-                    ' to 9 and InputCntVal, then the cartridge values, then the counters. With no
-                    ' channel selected, the first value is MeasureValue(0), which is 0.
+                    ' to 10, then the cartridge values, then the counters. With no channel
+                    ' selected, the first value is MeasureValue(0), which is 0.
                     strMes = getNowDate() & "," & getNowTime() & "," & RegMeasure.MeasurePV_SN & "," & RegMeasure.MeasureTestStep & "," &
                         RegMeasure.MeasureOkNg & "," & RegMeasure.MeasureGrade & "," & RegMeasure.MeasureCapacitor & "," &
                         RegMeasure.MeasureValue(RegMeasure.MeasureValue(0)) & "," & RegMeasure.MeasureValue(1) & "," & RegMeasure.MeasureValue(2) & "," &
                         RegMeasure.MeasureValue(3) & "," & RegMeasure.MeasureValue(4) & "," & RegMeasure.MeasureValue(5) & "," &
-                        RegMeasure.MeasureValue(6) & "," & RegMeasure.MeasureValue(7) & "," & RegMeasure.MeasureValue(8) & "," & RegMeasure.MeasureValue(9) & "," & RegMeasure.MeasureValue(InputCntVal) & "," &
+                        RegMeasure.MeasureValue(6) & "," & RegMeasure.MeasureValue(7) & "," & RegMeasure.MeasureValue(8) & "," & RegMeasure.MeasureValue(9) & "," & RegMeasure.MeasureValue(RELAY_NUM.RL10) & "," &
                         RegTD_VALUE.PV_Date & "," & RegTD_VALUE.PV_Frequency & "," & RegTD_VALUE.PV_Impedance & "," & RegTD_VALUE.PV_Capacitance & "," & RegTD_VALUE.PV_Resistance & "," &
                         RegMesIQC.IQC_TotalCnt & "," & RegMesIQC.IQC_OKCnt & "," & RegMesIQC.IQC_NGCnt & "," & RegMesIQC.IQC_GradeCnt(1) & "," & RegMesIQC.IQC_GradeCnt(2) & "," & RegMesIQC.IQC_GradeCnt(3) & "," &
-                        RegMesIQC.IQC_CapCnt(1) & "," & RegMesIQC.IQC_CapCnt(2) & "," & RegMesIQC.IQC_CapCnt(3) & "," & RegMesIQC.IQC_CapCnt(4) & "," & RegMesIQC.IQC_CapCnt(5) & "," & RegMesIQC.IQC_CapCnt(6) & "," & RegMesIQC.IQC_CapCnt(7) & "," & RegMesIQC.IQC_CapCnt(8) & "," & RegMesIQC.IQC_CapCnt(9) & "," & RegMesIQC.IQC_CapCnt(InputCntVal) & "," &
+                        RegMesIQC.IQC_CapCnt(1) & "," & RegMesIQC.IQC_CapCnt(2) & "," & RegMesIQC.IQC_CapCnt(3) & "," & RegMesIQC.IQC_CapCnt(4) & "," & RegMesIQC.IQC_CapCnt(5) & "," & RegMesIQC.IQC_CapCnt(6) & "," & RegMesIQC.IQC_CapCnt(7) & "," & RegMesIQC.IQC_CapCnt(8) & "," & RegMesIQC.IQC_CapCnt(9) & "," & RegMesIQC.IQC_CapCnt(RELAY_NUM.RL10) & "," &
                               RegMesIQC.IQC_ReTotalCnt & "," & RegMesIQC.IQC_ReOkCnt & "," & RegMesIQC.IQC_ReNgCnt
 
                     Save_CSV(strMes)
@@ -469,7 +469,7 @@ Partial Public Class frmTD_JIG
             btnRunIQC.Enabled = True
             btnRunIQC.Refresh()
             MsgBox("Mea ERR:" & Err.Description)
-            SetBeep("2")
+            SetBeep(SoundError)
         End Try
     End Sub
 

@@ -52,11 +52,11 @@ Partial Public Class frmTD_JIG
 
         cmdDisplay("Waiting for stabilization measurement.")
         WaitTime = Val(txbWaitDelay.Text)
-        ' The wait is split into 500 ms ticks plus a remainder. For 1750 ms this gives 3 ticks and
-        ' 250 ms. The total matches the entered time only if TimeLine is 500. Below 500, only the
-        ' remainder is waited, and a non-numeric entry gives 0, so there is no wait.
-        Res_500ms = WaitTime Mod 500         ' 500ms에서 나머지 구하기
-        If WaitTime >= 500 Then Cnt_500ms = (WaitTime - Res_500ms) / 500
+        ' The wait is split into TimeLine (500 ms) ticks plus a remainder. For 1750 ms this gives
+        ' 3 ticks and 250 ms. Below one tick, only the remainder is waited, and a non-numeric
+        ' entry gives 0, so there is no wait.
+        Res_500ms = WaitTime Mod TimeLine         ' 500ms에서 나머지 구하기
+        If WaitTime >= TimeLine Then Cnt_500ms = (WaitTime - Res_500ms) / TimeLine
         Dim mesg As String
         mesg = Today & " " & TimeOfDay & " Start waiting time."
         txbCmdWindowP2.AppendText(mesg)
@@ -543,8 +543,7 @@ Partial Public Class frmTD_JIG
     End Sub
     Private Sub UploadCntDB_IQC()
         Dim NowData As String
-        ' Grade counts use slots 1 to 3 and capacitor counts slots 1 to 9. The R10 column takes
-        ' the slot at InputCntVal, not slot 10.
+        ' Grade counts use slots 1 to 3 and capacitor counts slots 1 to 10.
         Dim cmdQuery As String = "IQC_TotalCnt='" & RegMesIQC.IQC_TotalCnt & "'" & "," &
               "IQC_OkCnt='" & RegMesIQC.IQC_OKCnt & "'" & "," &
               "IQC_NgCnt='" & RegMesIQC.IQC_NGCnt & "'" & "," &
@@ -560,7 +559,7 @@ Partial Public Class frmTD_JIG
               "IQC_R7Cnt='" & RegMesIQC.IQC_CapCnt(7) & "'" & "," &
               "IQC_R8Cnt='" & RegMesIQC.IQC_CapCnt(8) & "'" & "," &
               "IQC_R9Cnt='" & RegMesIQC.IQC_CapCnt(9) & "'" & "," &
-              "IQC_R10Cnt='" & RegMesIQC.IQC_CapCnt(InputCntVal) & "'" & "," &
+              "IQC_R10Cnt='" & RegMesIQC.IQC_CapCnt(RELAY_NUM.RL10) & "'" & "," &
               "IQC_ReTotalCnt='" & RegMesIQC.IQC_ReTotalCnt & "'" & "," &
               "IQC_ReOkCnt='" & RegMesIQC.IQC_ReOkCnt & "'" & "," &
               "IQC_ReNgCnt='" & RegMesIQC.IQC_ReNgCnt & "'"

@@ -629,7 +629,7 @@ Partial Class frmTD_JIG
         '
         Me.Label89.AutoSize = True
         Me.Label89.Font = New System.Drawing.Font("함초롬바탕", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label89.Location = New System.Drawing.Point(377, InputCntVal)
+        Me.Label89.Location = New System.Drawing.Point(377, 10)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(67, 35)
         Me.Label89.TabIndex = 106
@@ -639,7 +639,7 @@ Partial Class frmTD_JIG
         '
         Me.Label90.AutoSize = True
         Me.Label90.Font = New System.Drawing.Font("함초롬바탕", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label90.Location = New System.Drawing.Point(203, InputCntVal)
+        Me.Label90.Location = New System.Drawing.Point(203, 10)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(67, 35)
         Me.Label90.TabIndex = 104
@@ -764,7 +764,7 @@ Partial Class frmTD_JIG
         '
         Me.Label97.AutoSize = True
         Me.Label97.Font = New System.Drawing.Font("함초롬바탕", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label97.Location = New System.Drawing.Point(13, InputCntVal)
+        Me.Label97.Location = New System.Drawing.Point(13, 10)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(93, 35)
         Me.Label97.TabIndex = 81

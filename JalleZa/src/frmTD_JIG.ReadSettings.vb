@@ -99,9 +99,8 @@ Partial Public Class frmTD_JIG
             Me.txbEyeMin.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
 
-            ' Indices 0 to 10 exist, and slot 0 holds "N/A". InputCntVal must be within 0..10 when
-            ' used as an index below, or the assignment errors into the handler.
-            ReDim RELAY_C(10)
+            ' Indices 0 to RELAY_NUM.RL10 exist, and slot 0 holds "N/A".
+            ReDim RELAY_C(RELAY_NUM.RL10)
             RELAY_C(0) = "N/A"
             Me.txbRelay1.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
             RELAY_C(1) = txbRelay1.Text
@@ -131,7 +130,7 @@ Partial Public Class frmTD_JIG
             RELAY_C(9) = txbRelay9.Text
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
             Me.txbRelay10.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
-            RELAY_C(InputCntVal) = txbRelay10.Text
+            RELAY_C(RELAY_NUM.RL10) = txbRelay10.Text
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
 
             Me.txbHSCALE.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
@@ -248,8 +247,8 @@ Partial Public Class frmTD_JIG
                 MeasureRelays(4) = nudmat_4.Value
                 MeasureRelays(5) = nudmat_5.Value
             Else
-                ReDim MeasureRelays(10)
-                For i As Integer = 1 To InputCntVal
+                ReDim MeasureRelays(RELAY_NUM.RL10)
+                For i As Integer = 1 To RELAY_NUM.RL10
                     MeasureRelays(i) = i
                 Next
             End If
@@ -321,7 +320,7 @@ Partial Public Class frmTD_JIG
             txbIQC_RCnt(7) = txbR7CntIQC
             txbIQC_RCnt(8) = txbR8CntIQC
             txbIQC_RCnt(9) = txbR9CntIQC
-            txbIQC_RCnt(InputCntVal) = txbR10CntIQC
+            txbIQC_RCnt(RELAY_NUM.RL10) = txbR10CntIQC
 
 
             txbPD1_GCnt(1) = txbProCntPD1
@@ -338,7 +337,7 @@ Partial Public Class frmTD_JIG
             txbPD1_RCnt(7) = txbR7CntPD1
             txbPD1_RCnt(8) = txbR8CntPD1
             txbPD1_RCnt(9) = txbR9CntPD1
-            txbPD1_RCnt(InputCntVal) = txbR10CntPD1
+            txbPD1_RCnt(RELAY_NUM.RL10) = txbR10CntPD1
 
             txbPD3_GCnt(1) = TextBox14
             txbPD3_GCnt(2) = TextBox16
@@ -353,7 +352,7 @@ Partial Public Class frmTD_JIG
             txbPD3_RCnt(7) = TextBox7
             txbPD3_RCnt(8) = TextBox6
             txbPD3_RCnt(9) = TextBox5
-            txbPD3_RCnt(InputCntVal) = TextBox4
+            txbPD3_RCnt(RELAY_NUM.RL10) = TextBox4
 
             ' Items are appended without clearing, so each successful call adds another copy of
             ' every entry.

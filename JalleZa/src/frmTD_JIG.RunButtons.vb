@@ -90,7 +90,7 @@ Partial Public Class frmTD_JIG
                         btnRunPD3.Enabled = True
                     End If
                 Else
-                    lblGradePD3.Location = New Size(InputCntVal, 40)
+                    lblGradePD3.Location = New Size(10, 40)
                     lblGradePD3.Size = New Size(204, 77)
                     lblGradePD3.Text = "주파수"
                     lblGradePD3.Refresh()
@@ -219,7 +219,7 @@ Partial Public Class frmTD_JIG
 
                             ' PD1 is started only while PD1_STATUS is WAIT or WRITE, so a line
                             ' arriving during any other state does not start a second run.
-                            If (Mid(rxMessage, 2, InputCntVal) <> "cartconn 0") And ((PD1_STATUS = PD1_ENUM.WAIT) Or (PD1_STATUS = PD1_ENUM.WRITE)) Then
+                            If (Mid(rxMessage, 2, 10) <> "cartconn 0") And ((PD1_STATUS = PD1_ENUM.WAIT) Or (PD1_STATUS = PD1_ENUM.WRITE)) Then
                                 RunProcessPD1()
                             End If
                         ElseIf (DevNum = 3) And (chbAutoMeasure.Checked = True) Then
@@ -434,7 +434,7 @@ Partial Public Class frmTD_JIG
         RelayTxb(7) = txbRelay7
         RelayTxb(8) = txbRelay8
         RelayTxb(9) = txbRelay9
-        RelayTxb(InputCntVal) = txbRelay10
+        RelayTxb(RELAY_NUM.RL10) = txbRelay10
     End Sub
 
 

@@ -193,7 +193,7 @@ Partial Class frmTD_JIG
         '
         Me.rdbIQC.AutoSize = True
         Me.rdbIQC.Font = New System.Drawing.Font("함초롬바탕", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.rdbIQC.Location = New System.Drawing.Point(InputCntVal, 41)
+        Me.rdbIQC.Location = New System.Drawing.Point(10, 41)
         Me.rdbIQC.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.rdbIQC.Name = "rdbIQC"
         Me.rdbIQC.Size = New System.Drawing.Size(81, 36)
@@ -296,7 +296,7 @@ Partial Class frmTD_JIG
         Me.Label111.Location = New System.Drawing.Point(8, 152)
         Me.Label111.Name = "Label111"
         Me.Label111.Size = New System.Drawing.Size(48, 26)
-        Me.Label111.TabIndex = InputCntVal
+        Me.Label111.TabIndex = 10
         Me.Label111.Text = "Min"
         '
         'txbKEyeTyp
@@ -387,7 +387,7 @@ Partial Class frmTD_JIG
         Me.Label114.Location = New System.Drawing.Point(8, 152)
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(48, 26)
-        Me.Label114.TabIndex = InputCntVal
+        Me.Label114.TabIndex = 10
         Me.Label114.Text = "Min"
         '
         'txbKLuxMax
@@ -445,7 +445,7 @@ Partial Class frmTD_JIG
         Me.Label117.Location = New System.Drawing.Point(8, 152)
         Me.Label117.Name = "Label117"
         Me.Label117.Size = New System.Drawing.Size(48, 26)
-        Me.Label117.TabIndex = InputCntVal
+        Me.Label117.TabIndex = 10
         Me.Label117.Text = "Min"
         '
         'txbKProMin
@@ -551,7 +551,7 @@ Partial Class frmTD_JIG
         Me.Label32.Location = New System.Drawing.Point(8, 152)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(48, 26)
-        Me.Label32.TabIndex = InputCntVal
+        Me.Label32.TabIndex = 10
         Me.Label32.Text = "Min"
         '
         'txbEyeTyp
@@ -642,7 +642,7 @@ Partial Class frmTD_JIG
         Me.Label12.Location = New System.Drawing.Point(8, 152)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(48, 26)
-        Me.Label12.TabIndex = InputCntVal
+        Me.Label12.TabIndex = 10
         Me.Label12.Text = "Min"
         '
         'txbLuxMax
@@ -700,7 +700,7 @@ Partial Class frmTD_JIG
         Me.Label8.Location = New System.Drawing.Point(8, 152)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(48, 26)
-        Me.Label8.TabIndex = InputCntVal
+        Me.Label8.TabIndex = 10
         Me.Label8.Text = "Min"
         '
         'txbProMin

@@ -140,7 +140,7 @@ Partial Public Class frmTD_JIG
     ''' the field.
     ''' </summary>
     Sub SetInputCnt()
-        InputCnt = 10
+        InputCnt = InputCntVal
         InputTimer.Enabled = True
 
     End Sub

@@ -22,7 +22,7 @@ Partial Public Class frmTD_JIG
                 CntRegMesPD1.PD1_GradeCnt(i) += 1
                 ' Only the first matching relay slot is counted. A capacitor with no match in
                 ' RELAY_C leaves every capacitor count unchanged.
-                For i = 1 To InputCntVal
+                For i = 1 To RELAY_NUM.RL10
                     If RegMeasure.MeasureCapacitor = RELAY_C(i) Then
                         CntRegMesPD1.PD1_CapCnt(i) += 1
 
@@ -50,7 +50,7 @@ Partial Public Class frmTD_JIG
                     CntRegMesPD1.PD1_NGCnt -= 1
                     Dim i As Integer = GradeToValue(RegMeasure.MeasureGrade)
                     CntRegMesPD1.PD1_GradeCnt(i) += 1
-                    For i = 1 To InputCntVal
+                    For i = 1 To RELAY_NUM.RL10
                         If RegMeasure.MeasureCapacitor = RELAY_C(i) Then
                             CntRegMesPD1.PD1_CapCnt(i) += 1
 
@@ -70,7 +70,7 @@ Partial Public Class frmTD_JIG
                     CntRegMesPD1.PD1_NGCnt += 1
                     Dim i As Integer = GradeToValue(RegMeasure.MeasureGrade)
                     CntRegMesPD1.PD1_GradeCnt(i) -= 1
-                    For i = 1 To InputCntVal
+                    For i = 1 To RELAY_NUM.RL10
                         If RegMeasure.MeasureCapacitor = RELAY_C(i) Then
                             CntRegMesPD1.PD1_CapCnt(i) -= 1
 
@@ -94,14 +94,14 @@ Partial Public Class frmTD_JIG
         RegLocalPD1.PD1_NGCnt += CntRegMesPD1.PD1_NGCnt
 
         Dim GradeNum1 As MODEL_NAME
-        ' Only grade slots MODEL_NAME.PRO through 4 are carried into the totals. A grade index
-        ' outside that range never reaches them.
-        For GradeNum1 = MODEL_NAME.PRO To 4
+        ' Only grade slots MODEL_NAME.PRO through MODEL_NAME.MAX are carried into the totals. A
+        ' grade index outside that range never reaches them.
+        For GradeNum1 = MODEL_NAME.PRO To MODEL_NAME.MAX
             RegMesPD1.PD1_GradeCnt(GradeNum1) += CntRegMesPD1.PD1_GradeCnt(GradeNum1)
             RegLocalPD1.PD1_GradeCnt(GradeNum1) += CntRegMesPD1.PD1_GradeCnt(GradeNum1)
         Next
         Dim CapNum1 As Integer
-        For CapNum1 = 1 To InputCntVal
+        For CapNum1 = 1 To RELAY_NUM.RL10
             RegMesPD1.PD1_CapCnt(CapNum1) += CntRegMesPD1.PD1_CapCnt(CapNum1)
             RegLocalPD1.PD1_CapCnt(CapNum1) += CntRegMesPD1.PD1_CapCnt(CapNum1)
         Next
@@ -291,7 +291,7 @@ Partial Public Class frmTD_JIG
                 txbWriteInfo.Refresh()
 
 
-                MeasureTime(True)
+                MeasureTime(MeasSTART)
 
                 myScope.IO.Clear()
                 ' Val returns 0 for non-numeric text, and that 0 becomes the timeout.
@@ -420,7 +420,7 @@ error1:
             Dim Index As Integer
             ' There is no Exit For, so every slot whose value equals the capacitor text gets its
             ' relay set. If nothing matches, no relay is set and no error is shown.
-            For Index = 1 To InputCntVal
+            For Index = 1 To RELAY_NUM.RL10
                 If RELAY_C(Index) = txbCapacitorPD3.Text Then
                     If SetRelay(Index, 1) Then
                         GoTo error1

@@ -123,7 +123,8 @@ Partial Public Class frmTD_JIG
     ''' </summary>
     Public CmdTime As Long
     ''' <summary>
-    ''' This defaults to 0 and counts toward InputCntVal (10).
+    ''' This defaults to 0. SetInputCnt starts it at InputCntVal (10), and InputTimer counts it down
+    ''' to 0.
     ''' </summary>
     Public InputCnt As Long
     ''' <summary>
