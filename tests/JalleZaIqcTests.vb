@@ -79,7 +79,7 @@ Public Class JalleZaIqcTests
     <Fact>
     Public Sub TheStartScanPrintsTheLabelWhenPrintingIsOn()
         Dim serial As String = Jig.NewUnit()
-        Dim printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim pdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since As DateTime = DateTime.Now
         Run(Sub() CType(Ctl(form, "ckbWarPnt"), CheckBox).Checked = True)
         Jig.Scan(serial)
@@ -89,7 +89,7 @@ Public Class JalleZaIqcTests
         Run(Sub() CType(Ctl(form, "ckbWarPnt"), CheckBox).Checked = False)
         Dim label As String = ""
         For i As Integer = 1 To 60
-            Dim pdf As FileInfo = If(Directory.Exists(printed), New DirectoryInfo(printed).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= since).FirstOrDefault(), Nothing)
+            Dim pdf As FileInfo = If(Directory.Exists(pdfFolder), New DirectoryInfo(pdfFolder).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= since).FirstOrDefault(), Nothing)
             If pdf IsNot Nothing Then
                 Dim reader As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 label = reader.StandardOutput.ReadToEnd()

@@ -11,7 +11,7 @@ Public Module Jig
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Private ReadOnly program As Assembly = GetType(JalleZa.frmTD_JIG).Assembly
     Public ReadOnly SettingsFile As String = Path.Combine(Folder, "Config", "TD_Select_Config.ini")
-    Public ReadOnly Label As String = Path.Combine(Folder, "label.lbx")
+    Public ReadOnly LabelFile As String = Path.Combine(Folder, "label.lbx")
     Public Const Topic As String = "welnodex/iqc"
 
     ' A station's settings line, in Read_ini's order: station, port, scope, delays and on-time, the
@@ -30,9 +30,9 @@ Public Module Jig
         Ui.Answers.Clear()
         Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile))
         File.WriteAllText(SettingsFile, Settings(station, tenCapacitors) & vbCrLf)
-        File.WriteAllText(Path.Combine(Folder, "Config", "TD_Select_Printer_Config.ini"), "PDF," & Label & ",Code,Text,1,False" & vbCrLf)
+        File.WriteAllText(Path.Combine(Folder, "Config", "TD_Select_Printer_Config.ini"), "PDF," & LabelFile & ",Code,Text,1,False" & vbCrLf)
         File.WriteAllText(Path.Combine(Folder, "Config", "TD_Mqtt_Config.ini"), "localhost," & Topic & vbCrLf)
-        File.WriteAllText(Label, "")
+        File.WriteAllText(LabelFile, "")
         If form Is Nothing Then
             form = Run(Function()
                            Dim start As Object = Activator.CreateInstance(program.GetType("JalleZa.My.MyApplication"), True)
