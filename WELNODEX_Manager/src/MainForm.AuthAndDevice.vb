@@ -396,6 +396,12 @@ ProcFinish:
         rdbDevLuxDev.Checked = False
         rdbDevLuxDev.Refresh()
 
+        txbAbroadDev.Text = ""
+        txbAbroadDev.Refresh()
+
+        txbAgencyDev.Text = ""
+        txbAgencyDev.Refresh()
+
         txbInfoBoxDev.Visible = True
         txbInfoBoxDev.Text = "RUNNING"
         txbInfoBoxDev.BackColor = Color.GreenYellow
