@@ -144,7 +144,7 @@ Partial Public Class frmTD_JIG
                 & "," & CntRegMesPD4.PD4_CapCnt(7) _
                 & "," & CntRegMesPD4.PD4_CapCnt(8) _
                 & "," & CntRegMesPD4.PD4_CapCnt(9) _
-                & "," & CntRegMesPD4.PD4_CapCnt(RELAY_NUM.RL10)
+                & "," & CntRegMesPD4.PD4_CapCnt(10)
 
                 Save_CSV(resultValue)
 
@@ -348,7 +348,7 @@ Partial Public Class frmTD_JIG
         RegMeasure.MeasureValue(7) = CDbl(TextBox22.Text)
         RegMeasure.MeasureValue(8) = CDbl(TextBox21.Text)
         RegMeasure.MeasureValue(9) = CDbl(TextBox20.Text)
-        RegMeasure.MeasureValue(RELAY_NUM.RL10) = CDbl(TextBox19.Text)
+        RegMeasure.MeasureValue(10) = CDbl(TextBox19.Text)
 
         If RegMeasure.MeasureValue(0) = 0 Then
             RegMeasure.MeasureOkNg = "NG"

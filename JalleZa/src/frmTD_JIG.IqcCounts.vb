@@ -359,7 +359,7 @@ Partial Public Class frmTD_JIG
                        "QC_R7Value='" & RegMeasure.MeasureValue(7) & "'," &
                        "QC_R8Value='" & RegMeasure.MeasureValue(8) & "'," &
                        "QC_R9Value='" & RegMeasure.MeasureValue(9) & "'," &
-                       "QC_R10Value='" & RegMeasure.MeasureValue(RELAY_NUM.RL10) & "'"
+                       "QC_R10Value='" & RegMeasure.MeasureValue(10) & "'"
 
 
         ' The row is the measured serial's: after a "[START]" scan the serial box holds that text.

@@ -421,10 +421,10 @@ Partial Public Class frmTD_JIG
                         RegMeasure.MeasureOkNg & "," & RegMeasure.MeasureGrade & "," & RegMeasure.MeasureCapacitor & "," &
                         RegMeasure.MeasureValue(RegMeasure.MeasureValue(0)) & "," & RegMeasure.MeasureValue(1) & "," & RegMeasure.MeasureValue(2) & "," &
                         RegMeasure.MeasureValue(3) & "," & RegMeasure.MeasureValue(4) & "," & RegMeasure.MeasureValue(5) & "," &
-                        RegMeasure.MeasureValue(6) & "," & RegMeasure.MeasureValue(7) & "," & RegMeasure.MeasureValue(8) & "," & RegMeasure.MeasureValue(9) & "," & RegMeasure.MeasureValue(RELAY_NUM.RL10) & "," &
+                        RegMeasure.MeasureValue(6) & "," & RegMeasure.MeasureValue(7) & "," & RegMeasure.MeasureValue(8) & "," & RegMeasure.MeasureValue(9) & "," & RegMeasure.MeasureValue(10) & "," &
                         RegTD_VALUE.PV_Date & "," & RegTD_VALUE.PV_Frequency & "," & RegTD_VALUE.PV_Impedance & "," & RegTD_VALUE.PV_Capacitance & "," & RegTD_VALUE.PV_Resistance & "," &
                         RegMesIQC.IQC_TotalCnt & "," & RegMesIQC.IQC_OKCnt & "," & RegMesIQC.IQC_NGCnt & "," & RegMesIQC.IQC_GradeCnt(1) & "," & RegMesIQC.IQC_GradeCnt(2) & "," & RegMesIQC.IQC_GradeCnt(3) & "," &
-                        RegMesIQC.IQC_CapCnt(1) & "," & RegMesIQC.IQC_CapCnt(2) & "," & RegMesIQC.IQC_CapCnt(3) & "," & RegMesIQC.IQC_CapCnt(4) & "," & RegMesIQC.IQC_CapCnt(5) & "," & RegMesIQC.IQC_CapCnt(6) & "," & RegMesIQC.IQC_CapCnt(7) & "," & RegMesIQC.IQC_CapCnt(8) & "," & RegMesIQC.IQC_CapCnt(9) & "," & RegMesIQC.IQC_CapCnt(RELAY_NUM.RL10) & "," &
+                        RegMesIQC.IQC_CapCnt(1) & "," & RegMesIQC.IQC_CapCnt(2) & "," & RegMesIQC.IQC_CapCnt(3) & "," & RegMesIQC.IQC_CapCnt(4) & "," & RegMesIQC.IQC_CapCnt(5) & "," & RegMesIQC.IQC_CapCnt(6) & "," & RegMesIQC.IQC_CapCnt(7) & "," & RegMesIQC.IQC_CapCnt(8) & "," & RegMesIQC.IQC_CapCnt(9) & "," & RegMesIQC.IQC_CapCnt(10) & "," &
                               RegMesIQC.IQC_ReTotalCnt & "," & RegMesIQC.IQC_ReOkCnt & "," & RegMesIQC.IQC_ReNgCnt
 
                     Save_CSV(strMes)

@@ -559,7 +559,7 @@ Partial Public Class frmTD_JIG
               "IQC_R7Cnt='" & RegMesIQC.IQC_CapCnt(7) & "'" & "," &
               "IQC_R8Cnt='" & RegMesIQC.IQC_CapCnt(8) & "'" & "," &
               "IQC_R9Cnt='" & RegMesIQC.IQC_CapCnt(9) & "'" & "," &
-              "IQC_R10Cnt='" & RegMesIQC.IQC_CapCnt(RELAY_NUM.RL10) & "'" & "," &
+              "IQC_R10Cnt='" & RegMesIQC.IQC_CapCnt(10) & "'" & "," &
               "IQC_ReTotalCnt='" & RegMesIQC.IQC_ReTotalCnt & "'" & "," &
               "IQC_ReOkCnt='" & RegMesIQC.IQC_ReOkCnt & "'" & "," &
               "IQC_ReNgCnt='" & RegMesIQC.IQC_ReNgCnt & "'"

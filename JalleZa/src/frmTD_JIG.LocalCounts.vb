@@ -14,7 +14,7 @@ Partial Public Class frmTD_JIG
         ' Every count is sent as a quoted string. Grade and rank arrays are read from index 1.
         Dim setClause As String = "PD1_TotalCnt='" & RegMesPD1.PD1_TotalCnt & "',PD1_OkCnt='" & RegMesPD1.PD1_OKCnt & "',PD1_NgCnt='" & RegMesPD1.PD1_NGCnt & _
                             "',PD1_ProCnt='" & RegMesPD1.PD1_GradeCnt(1) & "',PD1_LuxCnt='" & RegMesPD1.PD1_GradeCnt(2) & "',PD1_EyeCnt='" & RegMesPD1.PD1_GradeCnt(3) & "',PD1_MAXCnt='" & RegMesPD1.PD1_GradeCnt(4) & _
-                            "',PD1_R1Cnt='" & RegMesPD1.PD1_CapCnt(1) & "',PD1_R2Cnt='" & RegMesPD1.PD1_CapCnt(2) & "',PD1_R3Cnt='" & RegMesPD1.PD1_CapCnt(3) & "',PD1_R4Cnt='" & RegMesPD1.PD1_CapCnt(4) & "',PD1_R5Cnt='" & RegMesPD1.PD1_CapCnt(5) & "',PD1_R6Cnt='" & RegMesPD1.PD1_CapCnt(6) & "',PD1_R7Cnt='" & RegMesPD1.PD1_CapCnt(7) & "',PD1_R8Cnt='" & RegMesPD1.PD1_CapCnt(8) & "',PD1_R9Cnt='" & RegMesPD1.PD1_CapCnt(9) & "',PD1_R10Cnt='" & RegMesPD1.PD1_CapCnt(RELAY_NUM.RL10) & "'"
+                            "',PD1_R1Cnt='" & RegMesPD1.PD1_CapCnt(1) & "',PD1_R2Cnt='" & RegMesPD1.PD1_CapCnt(2) & "',PD1_R3Cnt='" & RegMesPD1.PD1_CapCnt(3) & "',PD1_R4Cnt='" & RegMesPD1.PD1_CapCnt(4) & "',PD1_R5Cnt='" & RegMesPD1.PD1_CapCnt(5) & "',PD1_R6Cnt='" & RegMesPD1.PD1_CapCnt(6) & "',PD1_R7Cnt='" & RegMesPD1.PD1_CapCnt(7) & "',PD1_R8Cnt='" & RegMesPD1.PD1_CapCnt(8) & "',PD1_R9Cnt='" & RegMesPD1.PD1_CapCnt(9) & "',PD1_R10Cnt='" & RegMesPD1.PD1_CapCnt(10) & "'"
 
         If ShowDetailLog = True Then cmdDisplay("Enter the 'UploadCntDB_PD1' processor")
 
@@ -81,7 +81,7 @@ Partial Public Class frmTD_JIG
                                         RegLocalPD1.PD1_CapCnt(7) & "," & _
                                         RegLocalPD1.PD1_CapCnt(8) & "," & _
                                         RegLocalPD1.PD1_CapCnt(9) & "," & _
-                                        RegLocalPD1.PD1_CapCnt(RELAY_NUM.RL10)
+                                        RegLocalPD1.PD1_CapCnt(10)
 
             Dim fileText As String = String.Empty
 

@@ -130,7 +130,7 @@ Partial Public Class frmTD_JIG
             RELAY_C(9) = txbRelay9.Text
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
             Me.txbRelay10.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
-            RELAY_C(RELAY_NUM.RL10) = txbRelay10.Text
+            RELAY_C(10) = txbRelay10.Text
             filedata = Mid(filedata, InStr(filedata, ",") + 1, Len(filedata))
 
             Me.txbHSCALE.Text = Mid(filedata, 1, InStr(filedata, ",") - 1)
@@ -320,7 +320,7 @@ Partial Public Class frmTD_JIG
             txbIQC_RCnt(7) = txbR7CntIQC
             txbIQC_RCnt(8) = txbR8CntIQC
             txbIQC_RCnt(9) = txbR9CntIQC
-            txbIQC_RCnt(RELAY_NUM.RL10) = txbR10CntIQC
+            txbIQC_RCnt(10) = txbR10CntIQC
 
 
             txbPD1_GCnt(1) = txbProCntPD1
@@ -337,7 +337,7 @@ Partial Public Class frmTD_JIG
             txbPD1_RCnt(7) = txbR7CntPD1
             txbPD1_RCnt(8) = txbR8CntPD1
             txbPD1_RCnt(9) = txbR9CntPD1
-            txbPD1_RCnt(RELAY_NUM.RL10) = txbR10CntPD1
+            txbPD1_RCnt(10) = txbR10CntPD1
 
             txbPD3_GCnt(1) = TextBox14
             txbPD3_GCnt(2) = TextBox16
@@ -352,7 +352,7 @@ Partial Public Class frmTD_JIG
             txbPD3_RCnt(7) = TextBox7
             txbPD3_RCnt(8) = TextBox6
             txbPD3_RCnt(9) = TextBox5
-            txbPD3_RCnt(RELAY_NUM.RL10) = TextBox4
+            txbPD3_RCnt(10) = TextBox4
 
             ' Items are appended without clearing, so each successful call adds another copy of
             ' every entry.

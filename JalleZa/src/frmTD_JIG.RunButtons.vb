@@ -434,7 +434,7 @@ Partial Public Class frmTD_JIG
         RelayTxb(7) = txbRelay7
         RelayTxb(8) = txbRelay8
         RelayTxb(9) = txbRelay9
-        RelayTxb(RELAY_NUM.RL10) = txbRelay10
+        RelayTxb(10) = txbRelay10
     End Sub
 
 
