@@ -117,6 +117,16 @@ Public Class JalleZaProductionTests
         Jig.Scan(serial)
         Assert.True(Ui.WaitFor(Function() Stored("TestStep", serial) = "21", 20))
         Assert.Equal({"ALPHA", "FACE"}, {Stored("P1_Model", serial), Stored("P1_CartType", serial)})
+
+        ' A body serial on 20mm with a grade below PRO is a LUX body, not the type of the unit before it.
+        Dim unit As String = InspectedUnit()
+        Dim body As String = "DITH" & unit.Substring(4)
+        Jig.Query("DELETE FROM jomtCartridgeTbl WHERE PV_SN = @0", body)
+        Jig.Query("UPDATE jomtCartridgeTbl SET PV_SN = @1, QC_Grade = 'LUX' WHERE PV_SN = @0", unit, body)
+        Check(form, "rdb20mm")
+        Jig.Scan(body)
+        Assert.True(Ui.WaitFor(Function() Stored("TestStep", body) = "21", 20))
+        Assert.Equal({"LUX", "BODY"}, {Stored("P1_Model", body), Stored("P1_CartType", body)})
     End Sub
 
     <Fact>

@@ -23,6 +23,7 @@ Partial Public Class frmTD_JIG
                     motorOnTime = 30000
                     replyTimeout = 30000
                 Else
+                    CartType = CART_TYPE.LUX_BODY
                     motorOnTime = 20000
                     replyTimeout = 20000
                 End If
