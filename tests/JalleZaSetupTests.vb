@@ -67,6 +67,8 @@ Public Class JalleZaSetupTests
         Run(Sub() CType(Ctl(form, "rdbDev2"), RadioButton).Checked = True)
         Assert.Equal("0x178B::CN59280175", Text(form, "txbScopeID"))
 
+        ' 변경 before the printer list is loaded picks nothing.
+        Click(form, "btnName1")
         Click(form, "btPrintref")
         Run(Sub()
                 Dim printers As DataGridView = CType(Ctl(form, "dgvPrinter"), DataGridView)

@@ -424,6 +424,7 @@ Partial Public Class frmTD_JIG
     End Sub
 
     Private Sub btnName1_Click(sender As Object, e As EventArgs) Handles btnName1.Click
+        If dgvPrinter.SelectedRows.Count = 0 Then Exit Sub
         Dim selRow As DataGridViewRow = dgvPrinter.SelectedRows(0)
         ' Column 1 holds the printer name and column 0 the row number.
         Dim printerName As String = selRow.Cells(1).Value.ToString()
